@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BarAndDockingController1 As DevExpress.XtraBars.BarAndDockingController
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents ToolStripSplitButton1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripButton1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripButton4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripButton5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripButton8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripButton6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripButton7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents renombrar11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents borrar11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ubicacion11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents mapas11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents editarmods11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents icono11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents iniciar11 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents RepositoryItemLineSpacing1 As DevExpress.XtraRichEdit.Design.RepositoryItemLineSpacing
+    Friend WithEvents RepositoryItemBorderLineStyle1 As DevExpress.XtraRichEdit.Forms.Design.RepositoryItemBorderLineStyle
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
+    Friend WithEvents BotonAddCrear As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolStripStatusLabel1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker4 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ToolStripStatusLabel2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents ToolStripStatusLabel4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents BarEditItem1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemProgressBar1 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PopupMenu2 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BotonAddModpack As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemImageComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SeparatorControl1 As DevExpress.XtraEditors.SeparatorControl
+    Friend WithEvents BackgroundWorker3 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BarStaticFecha As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BackgroundPlay As System.ComponentModel.BackgroundWorker
+End Class

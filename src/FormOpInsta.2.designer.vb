@@ -1,0 +1,53 @@
+Partial Class FormOpInsta
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BackstageViewTabItem3 As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents BackstageViewTabItem4 As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents BackstageViewTabItem5 As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents BackstageViewClientControl5 As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
+    Friend WithEvents BackstageViewTabItem6 As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents BackstageViewItemSeparator2 As DevExpress.XtraBars.Ribbon.BackstageViewItemSeparator
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GridControl3 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents TileView1 As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents Column1 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents Column2 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents Column3 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Private WithEvents Column6 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Private WithEvents RepositoryItemPictureEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+    Friend WithEvents BackgroundWorker5 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BotonCopiarCarpeta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BotonAbrirCarpeta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BotonComprimirCarpeta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BotonEliminarCarpeta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents Root As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BackgroundWorker6 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker7 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker8 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents BotonEliminarRes As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BotonAbrirCarpetaRes As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GridControl4 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents TileView2 As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents TileViewColumn1 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents TileViewColumn2 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Private WithEvents TileViewColumn4 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Private WithEvents RepositoryItemPictureEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BackgroundWorker9 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents TileViewColumn3 As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents LayoutControl4 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+End Class
