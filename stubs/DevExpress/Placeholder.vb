@@ -1,0 +1,3 @@
+' Stand-in for the DevExpress controls.
+Namespace DevExpress.XtraEditors
+End Namespace
