@@ -43,10 +43,10 @@ Module AnalyticsReporter
 
     Private Function GenerateUserId() As String
         ' In VB this is true for Nothing or an empty string. The new GUID is not saved here.
-        If My.Settings.bua().AnalyticsUser = Nothing Then
+        If My.Settings.AnalyticsUser = Nothing Then
             Return Guid.NewGuid().ToString()
         End If
-        Return My.Settings.bua().AnalyticsUser
+        Return My.Settings.AnalyticsUser
     End Function
 
     Private Function GetAppVersion() As String

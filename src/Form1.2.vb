@@ -28,7 +28,7 @@ Partial Public Class Form1
         ' Downloader events can arrive off the UI thread. BeginInvoke posts the update without
         ' blocking the download.
         BarManager1.Form.BeginInvoke(New MethodInvoker(Sub()
-                                                           BarBotoneraTaskPercentajeTotal_CurrentFilePercent.EditValue = Downloader.CurrentFilePercent
+                                                           BarEditItem1.EditValue = Downloader.CurrentFilePercentage
                                                        End Sub))
 
     End Sub
@@ -98,8 +98,8 @@ Partial Public Class Form1
         BarManager1.Form.BeginInvoke(New MethodInvoker(Sub()
                                                            ToolStripButton4.Enabled = True
                                                        End Sub))
-        AppHelpers.InvokeOnControl(ModernEmbbedThemeLoader.BotonActualizarLauncher, Sub()
-                                                                                        ModernEmbbedThemeLoader.BotonActualizarLauncher.Enabled = True
+        AppHelpers.InvokeOnControl(FormAjustes.BotonActualizarLauncher, Sub()
+                                                                                        FormAjustes.BotonActualizarLauncher.Enabled = True
                                                                                     End Sub)
 
     End Sub
@@ -262,8 +262,8 @@ Partial Public Class Form1
                                                            ToolStripButton4.Enabled = True
 
                                                        End Sub))
-        AppHelpers.InvokeOnControl(ModernEmbbedThemeLoader.BotonActualizarLauncher, Sub()
-                                                                                        ModernEmbbedThemeLoader.BotonActualizarLauncher.Enabled = True
+        AppHelpers.InvokeOnControl(FormAjustes.BotonActualizarLauncher, Sub()
+                                                                                        FormAjustes.BotonActualizarLauncher.Enabled = True
                                                                                     End Sub)
 
         BarManager1.Form.BeginInvoke(New MethodInvoker(Sub()

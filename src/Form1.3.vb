@@ -27,11 +27,11 @@ Partial Public Class Form1
                 ' The button number comes from the control name: "PictureBoxLaunchtitan7" gives 7.
                 ' A name with anything else after the prefix makes Convert throw, and the Catch
                 ' swallows it.
-                Dim Numeroboton As Integer = Convert.ToInt32(PictureBox1.Name.Replace("PictureBoxLaunchtitan", ""))
+                Dim Numeroboton As Integer = Convert.ToInt32(PictureBox1.Name.Replace("b_p", ""))
                 ' The label is found by the same number, so every picture needs a
-                ' "LabelLaunchtitan" partner. Without one, LabelBoton is Nothing and the move
+                ' "l_p" partner. Without one, LabelBoton is Nothing and the move
                 ' stops at its first use.
-                Dim LabelBoton As LabelControl = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & Numeroboton), LabelControl)
+                Dim LabelBoton As LabelControl = CType(XtraScrollableControl1.Controls("l_p" & Numeroboton), LabelControl)
 
                 ' Comportamiento needs at least 11 entries. A shorter array throws here, and the
                 ' Catch drops the move silently.
@@ -287,12 +287,12 @@ Partial Public Class Form1
 
 
             ' VB compares strings with Nothing treated as "", so an unset Ubicacion also lands
-            ' here and opens FormMinecraft instead of launching. The seven action buttons disabled
+            ' here and opens FormVanilla instead of launching. The seven action buttons disabled
             ' above stay disabled on this path.
             Case String.Empty
 
                 AppHelpers.ShowMessageBox("Para añadir instancias, usa el botón + del menu superior", "Mensaje", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                FormMinecraft.ShowDialog()
+                FormVanilla.ShowDialog()
 
 
         End Select
@@ -305,27 +305,27 @@ Partial Public Class Form1
         ' The mode is set before ShowDialog so it is in place when the modal dialog opens. Rename
         ' uses 1, mods use 3 and maps use 4.
         InstanciaModifi = 1
-        FormGestion.ShowDialog()
+        FormOpInsta.ShowDialog()
 
     End Sub
 
     Private Sub Manager_Click(sender As Object, e As EventArgs) Handles icono11.Click, ContextAgregar.ItemClick
 
-        FormPersonalizar.ShowDialog()
+        FormIconUniversal.ShowDialog()
 
     End Sub
 
     Private Sub Editarmods11_Click(sender As Object, e As EventArgs) Handles editarmods11.Click
 
         InstanciaModifi = 3
-        FormGestion.ShowDialog()
+        FormOpInsta.ShowDialog()
 
     End Sub
 
     Private Sub Mapas11_Click(sender As Object, e As EventArgs) Handles mapas11.Click
 
         InstanciaModifi = 4
-        FormGestion.ShowDialog()
+        FormOpInsta.ShowDialog()
 
     End Sub
 
@@ -386,7 +386,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton4_ItemClick(sender As Object, e As ItemClickEventArgs) Handles ToolStripButton4.ItemClick
 
-        FormMinecraft.ShowDialog()
+        FormVanilla.ShowDialog()
 
     End Sub
 
@@ -413,7 +413,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton8_ItemClick(sender As Object, e As ItemClickEventArgs) Handles ToolStripButton8.ItemClick
 
-        FormVersiones.ShowDialog()
+        FormForgeWebModificar.ShowDialog()
 
 
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton7_ItemClick(sender As Object, e As ItemClickEventArgs) Handles ToolStripButton7.ItemClick
 
-        FormSettings.ShowDialog()
+        FormAjustes.ShowDialog()
 
     End Sub
 
@@ -453,7 +453,7 @@ Partial Public Class Form1
 
     Private Sub BotonAddCrear_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BotonAddCrear.ItemClick, ContextAddCarpeta.ItemClick
 
-        FormNew.ShowDialog()
+        FormVanilla.ShowDialog()
 
     End Sub
 
@@ -462,7 +462,7 @@ Partial Public Class Form1
         ' ShowDialog blocks until the modpack dialog closes, so the main form stays hidden exactly
         ' that long.
         Me.Hide()
-        FormMinecraftModpackVanilla.ShowDialog()
+        FormProjectInstall.ShowDialog()
         Me.Show()
 
     End Sub
@@ -470,7 +470,7 @@ Partial Public Class Form1
     Private Sub BotonAddCurse_ItemClick_1(sender As Object, e As ItemClickEventArgs) Handles BotonAddCurse.ItemClick, ContextAddCurse.ItemClick
 
         Me.Hide()
-        FormCurseModpack.ShowDialog()
+        FormCurse.ShowDialog()
         Me.Show()
 
 
@@ -637,9 +637,9 @@ Partial Public Class Form1
                 ' Controls lookup returns Nothing for a slot that has no control of that name, and
                 ' the next call then throws. The Catch at the end then skips every remaining slot
                 ' and group, and shows no message.
-                Botonescontenedor2.FifthTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.FifthTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.FifthTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionFifthLabel)
-                Botonescontenedor2.FifthThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.FifthThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.FifthThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionFifthPicture)
 
                 ' Each step adds 89 to both axes, so 11,23 becomes 100,112 and then 189,201.
@@ -662,9 +662,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.EighthTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.EighthTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.EighthTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionEighthLabel)
-                Botonescontenedor2.EighthThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.EighthThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.EighthThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionEighthPicture)
 
                 Botonescontenedor2.EighthLayoutOffset.OffsetX = Botonescontenedor2.EighthLayoutOffset.OffsetX + 89
@@ -684,9 +684,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.ThirdTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.ThirdTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.ThirdTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionThirdLabel)
-                Botonescontenedor2.ThirdThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.ThirdThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.ThirdThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionThirdPicture)
 
                 Botonescontenedor2.ThirdLayoutOffset.OffsetX = Botonescontenedor2.ThirdLayoutOffset.OffsetX + 89
@@ -706,9 +706,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.TitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.TitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.TitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionLabel)
-                Botonescontenedor2.ThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.ThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.ThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionPicture)
 
                 Botonescontenedor2.LayoutOffset.OffsetX = Botonescontenedor2.LayoutOffset.OffsetX + 89
@@ -728,9 +728,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.SeventhTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.SeventhTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.SeventhTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionSeventhLabel)
-                Botonescontenedor2.SeventhThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.SeventhThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.SeventhThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionSeventhPicture)
 
                 Botonescontenedor2.SeventhLayoutOffset.OffsetX = Botonescontenedor2.SeventhLayoutOffset.OffsetX + 89
@@ -750,9 +750,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.FourthTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.FourthTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.FourthTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionFourthLabel)
-                Botonescontenedor2.FourthThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.FourthThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.FourthThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionFourthPicture)
 
                 Botonescontenedor2.FourthLayoutOffset.OffsetX = Botonescontenedor2.FourthLayoutOffset.OffsetX + 89
@@ -772,9 +772,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.SecondTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.SecondTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.SecondTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionSecondLabel)
-                Botonescontenedor2.SecondThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.SecondThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.SecondThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionSecondPicture)
 
                 Botonescontenedor2.SecondLayoutOffset.OffsetX = Botonescontenedor2.SecondLayoutOffset.OffsetX + 89
@@ -794,9 +794,9 @@ Partial Public Class Form1
 
                 Dim numerodeboton2 = i2
 
-                Botonescontenedor2.SixthTitleLabel = CType(XtraScrollableControl1.Controls("LabelLaunchtitan" & numerodeboton2), LabelControl)
+                Botonescontenedor2.SixthTitleLabel = CType(XtraScrollableControl1.Controls("l_p" & numerodeboton2), LabelControl)
                 Botonescontenedor2.SixthTitleLabel.InvokeOnControl(AddressOf Botonescontenedor2.PositionSixthLabel)
-                Botonescontenedor2.SixthThumbnailPicture = CType(XtraScrollableControl1.Controls("PictureBoxLaunchtitan" & numerodeboton2), PictureEdit)
+                Botonescontenedor2.SixthThumbnailPicture = CType(XtraScrollableControl1.Controls("b_p" & numerodeboton2), PictureEdit)
                 Botonescontenedor2.SixthThumbnailPicture.InvokeOnControl(AddressOf Botonescontenedor2.PositionSixthPicture)
 
                 Botonescontenedor2.SixthLayoutOffset.OffsetX = Botonescontenedor2.SixthLayoutOffset.OffsetX + 89

@@ -106,13 +106,13 @@ Partial Public Class Form1
                         Dim FreePictureX = Math.Abs(Integer.Parse(instanceLocationPoints(0)))
                         Dim FreePictureY = Math.Abs(Integer.Parse(instanceLocationPoints(1)))
 
-                        Dim FreePicture = DirectCast(XtraScrollableControl1.Controls("PictureEditInst" & i), DevExpress.XtraEditors.PictureEdit)
+                        Dim FreePicture = DirectCast(XtraScrollableControl1.Controls("b_p" & i), DevExpress.XtraEditors.PictureEdit)
                         AppHelpers.InvokeOnControl(FreePicture, Sub() FreePicture.Location = New Point(FreePictureX, FreePictureY))
 
                         Dim FreeLabelX = FreePictureX - 12
                         Dim FreeLabelY = FreePictureY + 60
 
-                        Dim FreeLabel = DirectCast(XtraScrollableControl1.Controls("LabelInst" & i), DevExpress.XtraEditors.LabelControl)
+                        Dim FreeLabel = DirectCast(XtraScrollableControl1.Controls("l_p" & i), DevExpress.XtraEditors.LabelControl)
 
                         AppHelpers.InvokeOnControl(FreeLabel, Sub() FreeLabel.Location = New Point(FreeLabelX, FreeLabelY))
                     End If
@@ -152,8 +152,8 @@ Partial Public Class Form1
             For i = 1 To 40
                 Dim grilla = i
                 'IMAGEN
-                Dim ItemPicture = DirectCast(XtraScrollableControl1.Controls("PictureEditInst" & grilla), DevExpress.XtraEditors.PictureEdit)
-                Dim ETCInstaceLabel = DirectCast(XtraScrollableControl1.Controls("LabelInst" & grilla), DevExpress.XtraEditors.LabelControl)
+                Dim ItemPicture = DirectCast(XtraScrollableControl1.Controls("b_p" & grilla), DevExpress.XtraEditors.PictureEdit)
+                Dim ETCInstaceLabel = DirectCast(XtraScrollableControl1.Controls("l_p" & grilla), DevExpress.XtraEditors.LabelControl)
 
                 Dim DirectorionEndApp = UbicacionActualApp & "\Instan\Instanc" & grilla
 

@@ -64,7 +64,7 @@ Partial Public Class Form1
         Else
             ForceLaunchers = False
             BarManager1.Form.BeginInvoke(New MethodInvoker(Sub() ToolStripButton4.Enabled = True))
-            AppHelpers.InvokeOnControl(Opciones.BotonActualizarLauncher, Sub() Opciones.BotonActualizarLauncher.Enabled = True)
+            AppHelpers.InvokeOnControl(FormAjustes.BotonActualizarLauncher, Sub() FormAjustes.BotonActualizarLauncher.Enabled = True)
         End If
         Try
             AppDomain.CurrentDomain.SetPrincipalPolicy(PrincipalPolicy.WindowsPrincipal)
@@ -113,7 +113,7 @@ Partial Public Class Form1
                 Else
                     If Me.MMversion > VersionActual Then
                         If Me.MMtipo = StringResolver.GetString(1216398074) Then
-                            UpdaterForm.ShowDialog()
+                            FormUpdater.ShowDialog()
                             Me.Close()
                             End
                         ElseIf Me.MMtipo = StringResolver.GetString(1216397837) Then
@@ -133,7 +133,7 @@ Partial Public Class Form1
         Try
             If My.Computer.FileSystem.FileExists(UbicacionActualApp & StringResolver.GetString(1216397848)) Then
                 System.IO.File.Delete(UbicacionActualApp & StringResolver.GetString(1216397848))
-                ModsManagerStart.ShowDialog()
+                FormChangelog.ShowDialog()
             End If
             BarManager1.Form.BeginInvoke(New MethodInvoker(Sub() ToolStripButton5.Enabled = True))
         Catch ex As Exception
@@ -321,7 +321,7 @@ Partial Public Class Form1
     Private Sub BackgroundPlay_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundPlay.DoWork
 
         Me.MsgError = Nothing
-        ControlImagenSelec = XtraScrollableControl1.Controls(StringResolver.GetString(1216400224) & ModpackPlay)
+        ControlImagenSelec = XtraScrollableControl1.Controls("b_p" & ModpackPlay)
         AppHelpers.InvokeOnControl(ControlImagenSelec, Sub() ControlImagenSelec.Image = ImageResources.AppSinImagen)
         Dim rutaPacks As String = UbicacionActualApp & StringResolver.GetString(1216401877) & ModpackPlay
         Me.PackNombre = Nothing

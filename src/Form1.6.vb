@@ -57,7 +57,7 @@ Partial Public Class Form1
                 ' Version compares numerically by part, so "1.10" is newer than "1.9", where a
                 ' plain string comparison would say the opposite.
                 If NumVersion.CompareTo(NumVersionActual) > 0 Then
-                    NuevaVersionPack.ShowDialog()
+                    FormUpdaterModpack.ShowDialog()
                 End If
             End If
         End If
@@ -233,7 +233,7 @@ Partial Public Class Form1
             ' launched.
             Case Nothing
                 AppHelpers.ShowMessageBox(StringResolver.GetString(1216412976), StringResolver.GetString(1216401808), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                SeleccionarLauncher.ShowDialog()
+                FormAjustes.ShowDialog()
                 Return
 
         End Select
@@ -262,7 +262,7 @@ Partial Public Class Form1
 
         ' The thumbnail is found by a name prefix plus the instance number and reloaded from the
         ' path kept in its Tag.
-        ControlImagenSelec = Me.XtraScrollableControl1.Controls.Item(StringResolver.GetString(1216400224) & ModpackPlay)
+        ControlImagenSelec = Me.XtraScrollableControl1.Controls.Item("b_p" & ModpackPlay)
         AppHelpers.InvokeOnControl(ControlImagenSelec, Sub() ControlImagenSelec.Image = AppHelpers.LoadImageFile(ControlImagenSelec.Tag.ToString))
 
     End Sub
@@ -277,11 +277,11 @@ Partial Public Class Form1
             AppState.LastSetting = path
         Next
 
-        ' Previous import state is reset before CustomLoader opens, so the dialog starts from the
+        ' Previous import state is reset before FormInstantanea opens, so the dialog starts from the
         ' dropped path alone.
         AppState.LastSettingValue = Nothing
         AppState.LastFile = Nothing
-        CustomLoader.ShowDialog()
+        FormInstantanea.ShowDialog()
     End Sub
 
     Private Sub XtraScrollableControl1_DragEnter(sender As Object, e As DragEventArgs) Handles XtraScrollableControl1.DragEnter

@@ -149,6 +149,7 @@ Partial Public Class Form1
     Public Shared nombreicono As String
     'version
     Public Shared VersionActual As String
+    Public Shared CarpetaVersion As String = "\.minecraft\versions\"
 
 
     Dim BloquearIconos As Boolean
@@ -253,7 +254,9 @@ Partial Public Class Form1
         ' applies the saved skin by name and a name from the bonus set has to resolve by then.
         BonusSkins.Register()
         DevExpress.Skins.SkinManager.EnableFormSkins()
-        Application.Run(New Form1())
+        ' The other forms reach the main window as the default instance Form1, so that is the
+        ' window that runs.
+        Application.Run(My.Forms.Form1)
     End Sub
     ''' <summary>
     ''' Closing the theme menu in instance mode puts the DevExpress skin back, undoing whatever skin

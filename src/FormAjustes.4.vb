@@ -243,7 +243,7 @@ Partial Public Class FormAjustes
     End Sub
 
     Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles SimpleButton4.Click
-        FormActivar.ShowDialog()
+        FormPassword.ShowDialog()
     End Sub
 
     Private Sub BotonActualizarLauncher_Click(sender As Object, e As EventArgs) Handles BotonActualizarLauncher.Click

@@ -79,9 +79,9 @@ Public Class FormCurse
                                 Descrip = "Test"
                             Else
                                 Dim textData = AppHelpers.DownloadText("https://api.curseforge.com/v1/mods/" + root(i).projectID)
-                                ' The text "error" marks a failed download, and the default image
-                                ' is used for that row.
-                                If textData = "error" Then
+                                ' Nothing marks a failed download, and the default image is used
+                                ' for that row.
+                                If textData = Nothing Then
                                     listaModsImgLink.Add(ImgModDefault)
                                 Else
                                     Dim root2 = JsonConvert.DeserializeObject(Of ViewModelFactory.CurseJsonInicio)(textData)
@@ -236,7 +236,7 @@ Public Class FormCurse
     ''' </summary>
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles BotonOk.Click
         If AppHelpers.IsOnline = True Then
-            FormProgressRegistry.ShowDialog()
+            FormInstantanea.ShowDialog()
         Else
             AppHelpers.ShowMessageBox("No hay ninguna instalacion realizada", "Info", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If

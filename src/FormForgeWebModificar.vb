@@ -39,11 +39,11 @@ Public Class FormForgeWebModificar
     End Sub
 
     Private Sub Downloader_FileDownloadAttempting(sender As Object, e As EventArgs) Handles Downloader.FileDownloadAttempting
-        AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = String.Format("Descargando Archivos... ⬇️" & vbLf & "Obteniendo Actualización: {0}", Downloader.CurrentFile.sFileName))
+        AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = String.Format("Descargando Archivos... ⬇️" & vbLf & "Obteniendo Actualización: {0}", Downloader.CurrentFile.FileName))
     End Sub
 
     Private Sub Downloader_FileDownloadStarted(sender As Object, e As EventArgs) Handles Downloader.FileDownloadStarted
-        AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = String.Format("Descargando Archivos... ⬇️" & vbLf & "Obteniendo Actualización: " & Downloader.CurrentFile.sFileName))
+        AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = String.Format("Descargando Archivos... ⬇️" & vbLf & "Obteniendo Actualización: " & Downloader.CurrentFile.FileName))
         AppHelpers.InvokeOnControl(LabelTamaño, Sub() LabelTamaño.Text = String.Format("0/{0}", FileDownloaderPRO.FormatSizeBinary(Downloader.CurrentFileSize, 2)))
     End Sub
     Private Sub Downloader_Completed(sender As Object, e As EventArgs) Handles Downloader.Completed
@@ -108,7 +108,7 @@ Public Class FormForgeWebModificar
                     Form1.Hide()
                     FormOpInsta.Hide()
                     Me.Hide()
-                    FormHideFixer.ShowDialog()
+                    FormInstalador.ShowDialog()
                     Form1.Show()
                     FormOpInsta.Show()
                     Me.Show()

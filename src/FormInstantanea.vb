@@ -4,7 +4,7 @@ Public Class FormInstantanea
     Private Sub FormInstantanea_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AppHelpers.InvokeOnControl(Etiqueta1, Sub() Etiqueta1.Text = "Por favor, espera unos segundos...")
         AppHelpers.InvokeOnControl(Boton1, Sub() Boton1.Image = ImageResources.Espera)
-        AppHelpers.InvokeOnControl(FormPrincipal.GroupControl1, Sub() FormPrincipal.GroupControl1.ContentImage = Nothing)
+        AppHelpers.InvokeOnControl(Form1.GroupControl1, Sub() Form1.GroupControl1.ContentImage = Nothing)
         Try
             If BackgroundWorker1.IsBusy = True Then
                 BackgroundWorker1.CancelAsync()
@@ -139,8 +139,8 @@ Public Class FormInstantanea
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
         ' Tiles are found by name with the slot index as suffix, so they must match the index
         ' chosen at the start.
-        Dim Picture As DevExpress.XtraEditors.PictureEdit = FormPrincipal.XtraScrollableControl1.Controls.Item("Boton1 - " & AppState.LastIndex)
-        Dim Caption As DevExpress.XtraEditors.LabelControl = FormPrincipal.XtraScrollableControl1.Controls.Item("Label1 - " & AppState.LastIndex)
+        Dim Picture As DevExpress.XtraEditors.PictureEdit = Form1.XtraScrollableControl1.Controls.Item("b_p" & AppState.LastIndex)
+        Dim Caption As DevExpress.XtraEditors.LabelControl = Form1.XtraScrollableControl1.Controls.Item("l_p" & AppState.LastIndex)
 
         If AppState.LastPath <> Nothing Then
             AppHelpers.ShowMessageBox(AppState.LastPath, "Hay un fallo", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -187,12 +187,12 @@ Public Class FormInstantanea
         Try
             If AppState.LastStatus <> Nothing Then
                 If My.Computer.FileSystem.DirectoryExists(AppState.LastStatus & Form1.CarpetaVersion & AppState.LastFile) Then
-                    My.Computer.FileSystem.CopyDirectory(AppState.LastStatus & Form1.CarpetaVersion & AppState.LastFile, AppState.LastVersion & "\.minecraft\" & Form1.CarpetaVersion & AppState.LastFile, True)
+                    My.Computer.FileSystem.CopyDirectory(AppState.LastStatus & Form1.CarpetaVersion & AppState.LastFile, AppState.LastVersion & Form1.CarpetaVersion & AppState.LastFile, True)
                 Else
                     AppState.LastPath = "¡Algo ha ido muy mal! Por favor, verifica que no te falte la versión seleccionada en la copia de seguridad."
                 End If
                 If My.Computer.FileSystem.DirectoryExists(AppState.LastStatus & Form1.CarpetaVersion & AppState.LastUrl) Then
-                    My.Computer.FileSystem.CopyDirectory(AppState.LastStatus & Form1.CarpetaVersion & AppState.LastUrl, AppState.LastVersion & "\.minecraft\" & Form1.CarpetaVersion & AppState.LastUrl, True)
+                    My.Computer.FileSystem.CopyDirectory(AppState.LastStatus & Form1.CarpetaVersion & AppState.LastUrl, AppState.LastVersion & Form1.CarpetaVersion & AppState.LastUrl, True)
                 Else
                     AppState.LastPath = "¡Algo ha ido muy mal! Por favor, verifica que no te falte la versión seleccionada en la copia de seguridad."
                 End If

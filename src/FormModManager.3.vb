@@ -23,8 +23,8 @@ Partial Public Class FormModManager
         GridView3.AddNewRow()
         GridView3.UpdateCurrentRow()
         ' The row just added and committed is the last one, hence RowCount - 1.
-        GridView3.SetRowCellValue(GridView3.RowCount - 1, Column1, Downloader.CurrentFile.DestinationFile)
-        Dim Dictionar As New Dictionary(Of String, String) From {{"Andamento", Downloader.CurrentFile.DestinationFile}}
+        GridView3.SetRowCellValue(GridView3.RowCount - 1, Column1, Downloader.CurrentFile.FileName)
+        Dim Dictionar As New Dictionary(Of String, String) From {{"Andamento", Downloader.CurrentFile.FileName}}
         AnalyticsReporter.SendEvent("Descargando", Dictionar)
     End Sub
     Private Sub Downloader_CancelRequested(sender As Object, e As EventArgs) Handles Downloader.CancelRequested
@@ -178,19 +178,19 @@ Partial Public Class FormModManager
             If MiClass.Contains("System.Management.ManagementObject") = True Then MsgGb1 = "MyClassOK" : Exit Sub
             ' Only the markup between the page body tag and "ads_GUI" is searched. If there is no
             ' match, Item(0) throws and the message ends up in MsgGb1.
-            Dim TodoElTag As String = GetTagContents(MiClass, "body itemscope itemtype=""http://schema.org/WebPage"">", "ads_GUI").Item(0)
-            For Each item In GetTagContents(TodoElTag, "class=""media-avatar avatar avatar-lg"">", "data-src=")
+            Dim TodoElTag As String = AppHelpers.SplitBetween(MiClass, "body itemscope itemtype=""http://schema.org/WebPage"">", "ads_GUI")(0)
+            For Each item In AppHelpers.SplitBetween(TodoElTag, "class=""media-avatar avatar avatar-lg"">", "data-src=")
                 Try
                     ' The thumbnail URL is the tenth quote-delimited piece. A shorter piece
                     ' throws, and the default image is added instead, so this list stays aligned
                     ' with the names.
-                    Dim newImg As String = item.Split(""""c).Item(9).ToString.Trim
+                    Dim newImg As String = item.Split(""""c)(9).ToString.Trim
                     listaModsImgLink.Add(newImg)
                 Catch
                     listaModsImgLink.Add(ImgModDefault)
                 End Try
             Next
-            For Each itemX In GetTagContents(TodoElTag, "class=""flex min-w-0 gap-3"">", "class=")
+            For Each itemX In AppHelpers.SplitBetween(TodoElTag, "class=""flex min-w-0 gap-3"">", "class=")
                 ' The page value is a site-relative path. TileView1_Click prefixes it with the
                 ' site root.
                 Dim valorHM As String = itemX.Split(""""c)(1).ToString.Trim
@@ -203,20 +203,20 @@ Partial Public Class FormModManager
                 End If
                 ' An entry too short for piece 2 (or piece 7 below) throws to the outer Catch.
                 ' That aborts the whole parse, and the exception text becomes MsgGb1.
-                Dim valorMN As String = itemX.Split("<"c.ToString).Item(2).Replace("""", Nothing).Trim.Split(">"c.ToString)(0)
+                Dim valorMN As String = itemX.Split("<"c.ToString)(2).Replace("""", Nothing).Trim.Split(">"c.ToString)(0)
                 If valorMN = Nothing Then
                     listaModsNombre.Add("Indefinido")
                 Else
                     listaModsNombre.Add(valorMN)
                 End If
-                Dim valorMA As String = itemX.Split("<"c.ToString).Item(7).ToString.Replace("""", Nothing).Trim.Split(">"c.ToString)(0)
+                Dim valorMA As String = itemX.Split("<"c.ToString)(7).ToString.Replace("""", Nothing).Trim.Split(">"c.ToString)(0)
                 If valorMA = Nothing Then
                     listaModsAutor.Add("Indefinido")
                 Else
                     listaModsAutor.Add(valorMA)
                 End If
             Next
-            For Each itemY As String In GetTagContents(TodoElTag, "div class=""mt-2.5 text-sm text-gray-200 line-clamp-3"">", " </div>")
+            For Each itemY As String In AppHelpers.SplitBetween(TodoElTag, "div class=""mt-2.5 text-sm text-gray-200 line-clamp-3"">", " </div>")
                 Dim valorDescrApl As String = itemY.Split(">"c.ToString)(0).ToString.Replace("""", Nothing).Replace("<", Nothing).Trim
                 If valorDescrApl = Nothing Then
                     listaModsDescripcion.Add("Indefinido")
@@ -224,14 +224,14 @@ Partial Public Class FormModManager
                     listaModsDescripcion.Add(valorDescrApl)
                 End If
             Next
-            For Each itemZ As String In GetTagContents(TodoElTag, "Descargas totales"">", "px-2 py-0.5 rounded bg-gray-500/25")
-                Dim valorDesc As String = itemZ.Split("<"c.ToString).Item(1).ToString.Trim.Split(">"c.ToString)(0).ToString
+            For Each itemZ As String In AppHelpers.SplitBetween(TodoElTag, "Descargas totales"">", "px-2 py-0.5 rounded bg-gray-500/25")
+                Dim valorDesc As String = itemZ.Split("<"c.ToString)(1).ToString.Trim.Split(">"c.ToString)(0).ToString
                 If valorDesc = Nothing Then
                     listaModsDescargas.Add("Indefinido")
                 Else
                     listaModsDescargas.Add(valorDesc)
                 End If
-                Dim valorFech As String = itemZ.Split("<"c.ToString).Item(4).ToString.Trim
+                Dim valorFech As String = itemZ.Split("<"c.ToString)(4).ToString.Trim
                 If valorFech = Nothing Then
                     listaModsFecha.Add("Indefinido")
                 Else

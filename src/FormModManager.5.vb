@@ -47,7 +47,7 @@ Partial Public Class FormModManager
 
             Dim ArchiveLoadJsonInsta As String = Directoryjson + StringResolver.GetString(1216477949)
 
-            If MyServices.Computer.FileSystem.FileExists(ArchiveLoadJsonInsta) Then
+            If My.Computer.FileSystem.FileExists(ArchiveLoadJsonInsta) Then
 
                 Dim perfiles = JsonConvert.DeserializeObject(Of ViewModelFactory.PerfilesInstancia)(AppHelpers.ReadFileText(ArchiveLoadJsonInsta))
 
@@ -60,7 +60,7 @@ Partial Public Class FormModManager
                         ' lastVersionId is inserted twice into the path.
                         Dim JsonVersion As String = Directoryjson + StringResolver.GetString(1216469667) & pro.lastVersionId & StringResolver.GetString(1216403910) & pro.lastVersionId & StringResolver.GetString(1216477720)
 
-                        If MyServices.Computer.FileSystem.FileExists(JsonVersion) Then
+                        If My.Computer.FileSystem.FileExists(JsonVersion) Then
 
                             Dim version = JsonConvert.DeserializeObject(Of JsonVersions)(AppHelpers.ReadFileText(JsonVersion))
 
@@ -91,7 +91,7 @@ Partial Public Class FormModManager
             Dim LeerJson As String = Form1.UbicacionActualApp + StringResolver.GetString(1216400024) & AplicarEnIntancia
 
             ' If either the folder or the info file is missing, the picture stays as it was.
-            If MyServices.Computer.FileSystem.DirectoryExists(LeerJson) AndAlso MyServices.Computer.FileSystem.FileExists(LeerJson + StringResolver.GetString(1216399603)) Then
+            If My.Computer.FileSystem.DirectoryExists(LeerJson) AndAlso My.Computer.FileSystem.FileExists(LeerJson + StringResolver.GetString(1216399603)) Then
 
                 Dim BC = JsonConvert.DeserializeObject(Of ClassInfoInsta)(AppHelpers.ReadFileText(LeerJson + StringResolver.GetString(1216399603)))
                 If BC.Icono = vbNullString Then
@@ -172,7 +172,7 @@ Partial Public Class FormModManager
             MsgGb6 = Nothing
 
             ' The cache folder must exist before WebBrowser1_DocumentCompleted writes into it.
-            If MyServices.Computer.FileSystem.DirectoryExists(SystemManagerCache) = False Then
+            If My.Computer.FileSystem.DirectoryExists(SystemManagerCache) = False Then
                 Directory.CreateDirectory(SystemManagerCache)
             End If
 
@@ -185,10 +185,10 @@ Partial Public Class FormModManager
 
             ' Only the first matching block is parsed. If there is none, indexing the empty list
             ' throws, and the Catch reports it through MsgGb6.
-            Dim ArchivoHtmlLoad = GetTagContents(AppHelpers.ReadFileText(SystemManagerCache + StringResolver.GetString(1216464900)), StringResolver.GetString(1216477823), StringResolver.GetString(1216477576))(0)
+            Dim ArchivoHtmlLoad = AppHelpers.SplitBetween(AppHelpers.ReadFileText(SystemManagerCache + StringResolver.GetString(1216464900)), StringResolver.GetString(1216477823), StringResolver.GetString(1216477576))(0)
 
 
-            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464815), StringResolver.GetString(1216464850))
+            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464815), StringResolver.GetString(1216464850))
                 Try
                     ' Splitting on double quotes puts the quoted values at odd indices. Index 9 is
                     ' the fifth quoted value.
@@ -201,7 +201,7 @@ Partial Public Class FormModManager
                 End Try
             Next
 
-            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464879), StringResolver.GetString(1216464666))
+            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464879), StringResolver.GetString(1216464666))
                 'Seccion de direcciones de vinculo de todos los mods
                 Dim Vinculo = linke.Split(New Char() {""""c})(1).ToString.Trim
 
@@ -235,7 +235,7 @@ Partial Public Class FormModManager
             Next
 
             'Seccion de descripcion
-            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464711), StringResolver.GetString(1216464764))
+            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464711), StringResolver.GetString(1216464764))
                 Dim DescripcionMod = linke.Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString.Replace(StringResolver.GetString(1216464699), StringResolver.GetString(1216464695)).Replace(StringResolver.GetString(1216397799), vbNullString).Trim()
                 If DescripcionMod = vbNullString Then
                     listaModsDescripcion.Add(StringResolver.GetString(1216464681))
@@ -245,7 +245,7 @@ Partial Public Class FormModManager
             Next
 
             'seccion de descargas y fecha
-            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464758), StringResolver.GetString(1216464532))
+            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464758), StringResolver.GetString(1216464532))
                 Dim DescripcionDescargasmod = linke.Split(StringResolver.GetString(1216464675).ToCharArray())(1).ToString.Trim().Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString()
                 If DescripcionDescargasmod = vbNullString Then
                     listaModsDescargas.Add(StringResolver.GetString(1216464681))
@@ -435,19 +435,6 @@ Partial Public Class FormModManager
     ''' then "y". When startTag is not found, IndexOf gives -1, so index becomes startTag.Length - 1
     ''' and the loop ends. A source without startTag yields an empty list.
     ''' </summary>
-    Private Function GetTagContents(Source As String, startTag As String, endTag As String) As List(Of String)
-        Dim index As Integer, result = New List(Of String)()
-        index = Source.IndexOf(startTag) + startTag.Length
-
-        Do Until index = startTag.Length - 1
-            ' If the last start tag has no end tag after it, the length is negative and Substring
-            ' throws.
-            result.Add(Source.Substring(index, Source.IndexOf(endTag, index) - index))
-            index = Source.IndexOf(startTag, index) + startTag.Length
-        Loop
-
-        Return result
-    End Function
 
     Private Function GetData2() As BindingList(Of Custom2)
         Dim result As BindingList(Of Custom2) = New BindingList(Of Custom2)
@@ -568,7 +555,6 @@ Partial Public Class FormModManager
     End Function
 
 
-    Private Property Pageready As Boolean
     ''' <summary>
     ''' Blocks in a DoEvents loop until PageWaiter sets Pageready. There is no other way out of the
     ''' loop.

@@ -483,7 +483,7 @@ Partial Public Class FormOpInsta
 
     Private Sub ImageDemo_Click_1(sender As Object, e As EventArgs) Handles ImageDemo.Click
         Try
-            FormCrearIcono.ShowDialog()
+            FormIconUniversal.ShowDialog()
             ' Set whenever the icon dialog has been shown, whether or not a new icon was chosen.
             GuardarCambios = True
 

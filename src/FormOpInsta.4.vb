@@ -18,8 +18,8 @@ Partial Public Class FormOpInsta
     ''' instance's tile on the main form. The form closes in every case, even after an error.
     ''' </summary>
     Private Sub BackstageViewButtonItem2_ItemClick(sender As Object, e As BackstageViewItemEventArgs) Handles BackstageViewOk.ItemClick
-        Dim Nombre As DevExpress.XtraEditors.PictureEdit = CType(Form1.XtraScrollableControl1.Controls("pic_instancia_" & CStr(NumeroInstancia)), DevExpress.XtraEditors.PictureEdit)
-        Dim NombreLabel As DevExpress.XtraEditors.LabelControl = CType(Form1.XtraScrollableControl1.Controls("label_instancia_" & CStr(NumeroInstancia)), DevExpress.XtraEditors.LabelControl)
+        Dim Nombre As DevExpress.XtraEditors.PictureEdit = CType(Form1.XtraScrollableControl1.Controls("b_p" & CStr(NumeroInstancia)), DevExpress.XtraEditors.PictureEdit)
+        Dim NombreLabel As DevExpress.XtraEditors.LabelControl = CType(Form1.XtraScrollableControl1.Controls("l_p" & CStr(NumeroInstancia)), DevExpress.XtraEditors.LabelControl)
         Try
             If GuardarCambios = True Then
                 Dim JSONS As String
@@ -186,7 +186,7 @@ Partial Public Class FormOpInsta
         End Try
     End Sub
     Private Sub BotonInstallForge_Click(sender As Object, e As EventArgs) Handles BotonInstallForge.Click
-        CrearInstanciaForge.ShowDialog()
+        FormForgeWebModificar.ShowDialog()
         ' ForgeResult is a Shared field read after the modal dialog closes. When True, both the
         ' version list and BackgroundWorker1 are restarted.
         If ForgeResult = True Then
@@ -567,7 +567,7 @@ Partial Public Class FormOpInsta
 
 
     Private Sub BotonManager_Click(sender As Object, e As EventArgs) Handles BotonManager.Click
-        BuscadorModpacks.ShowDialog()
+        FormModManager.ShowDialog()
         ' The rescan is skipped if one is already running.
         If BackgroundWorker2.IsBusy <> True Then
             BackgroundWorker2.RunWorkerAsync()

@@ -446,7 +446,7 @@ Partial Public Class FormOpInsta
         End Try
     End Sub
 
-    Private Sub GalleryControl1_Gallery_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs) Handles GalleryControl1.ItemClick
+    Private Sub GalleryControl1_Gallery_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs) Handles GalleryControl1.Gallery.ItemClick
         Try
             ' The path is rebuilt from the caption plus a fixed suffix rather than taken from Tag,
             ' so only files ending in that suffix open here. Others fail into the Catch.
@@ -458,7 +458,7 @@ Partial Public Class FormOpInsta
         End Try
     End Sub
 
-    Private Sub GalleryControl1_Gallery_GetThumbnailImage(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.Gallery.GalleryThumbnailImageEventArgs) Handles GalleryControl1.GetThumbnailImage
+    Private Sub GalleryControl1_Gallery_GetThumbnailImage(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.Gallery.GalleryThumbnailImageEventArgs) Handles GalleryControl1.Gallery.GetThumbnailImage
         Try
             ' 80×45 keeps a 16:9 ratio. An unreadable file leaves ThumbnailImage unset.
             e.ThumbnailImage = e.CreateThumbnailImage(Image.FromFile(CStr(e.Item.Tag)), New Size(80, 45))

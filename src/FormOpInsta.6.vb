@@ -63,7 +63,7 @@ Partial Public Class FormOpInsta
         If Not UrlScreen = Nothing Then
             Clipboard.Clear()
             Clipboard.SetText(UrlScreen)
-            FormEnlaceSubido.ShowDialog()
+            FormImgur.ShowDialog()
         End If
 
         AppHelpers.InvokeOnControl(SimpleButton1, Sub() SimpleButton1.Enabled = True)

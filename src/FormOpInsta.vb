@@ -18,7 +18,6 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.ColorPick.Picker
 Imports DevExpress.XtraEditors.TextEditController
 
-Imports ValmeLio.FormInstancia
 Imports Newtonsoft.Json
 Imports OSVersionInfo
 

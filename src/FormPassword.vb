@@ -12,19 +12,19 @@ Public Class FormPassword
 
         Control.CheckForIllegalCrossThreadCalls = False
 
-        AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = AppHelpers.StatusMessage2)
+        AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = AppHelpers.AuthorizedEmail)
         AppHelpers.InvokeOnControl(TextEdit1, Sub() TextEdit1.Text = String.Empty)
         AppHelpers.InvokeOnControl(TextEdit1, Sub() TextEdit1.Focus())
 
         ' Cleared on each load so closing without the button leaves Nothing for the caller.
-        AppHelpers.SavedPassword = Nothing
+        AppHelpers.ResponseType = Nothing
         AppHelpers.PendingPassword = Nothing
 
     End Sub
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         ' An empty box yields an empty string, not Nothing.
-        AppHelpers.SavedPassword = TextEdit1.Text
+        AppHelpers.ResponseType = TextEdit1.Text
         Close()
     End Sub
 

@@ -8,6 +8,9 @@ Imports System.IO
 ''' package, unpacks it and writes the instance settings.
 ''' </summary>
 Public Class FormProjectInstall
+    ' The pack JSON to install, and whether the last install finished.
+    Public Shared NombreInstallJson As String
+    Public Shared ModpackInstallOk As Boolean
     ''' <summary>
     ''' Workers set this and completed handlers read it. Nothing means no error, and any text closes
     ''' the dialog after it is shown.
@@ -184,8 +187,8 @@ Public Class FormProjectInstall
         Try
             ' Controls on the main panel are found by name plus instance number. Instance 3 uses
             ' "BotonCubierto3" and "LabelText3".
-            Dim NumeroControlIcon As DevExpress.XtraEditors.PictureEdit = CType(XtraPanorama1.XtraScrollableControl1.Controls.Item("BotonCubierto" & NumeroInstancia), DevExpress.XtraEditors.PictureEdit)
-            Dim NumeroLabel As DevExpress.XtraEditors.LabelControl = CType(XtraPanorama1.XtraScrollableControl1.Controls.Item("LabelText" & NumeroInstancia), DevExpress.XtraEditors.LabelControl)
+            Dim NumeroControlIcon As DevExpress.XtraEditors.PictureEdit = CType(Form1.XtraScrollableControl1.Controls.Item("b_p" & NumeroInstancia), DevExpress.XtraEditors.PictureEdit)
+            Dim NumeroLabel As DevExpress.XtraEditors.LabelControl = CType(Form1.XtraScrollableControl1.Controls.Item("l_p" & NumeroInstancia), DevExpress.XtraEditors.LabelControl)
             ' ProjectIntento is 1 on the first download and 2 after the one retry. A second
             ' mismatch ends the install instead of downloading again.
             Select Case ProjectIntento
@@ -235,7 +238,7 @@ Public Class FormProjectInstall
             AppHelpers.InvokeOnControl(NumeroLabel, Sub() NumeroLabel.Visible = True)
 
 
-            FormProject.ModpackInstallOk = True
+            FormProjectInstall.ModpackInstallOk = True
             ' The form is hidden before the optional success message and closed after it.
             Me.Hide()
             If Form1.Comportamiento(7) = "True" Then AppHelpers.ShowMessageBox("Modpack installed succes.", "", MessageBoxButtons.OK, MessageBoxIcon.None)
@@ -246,7 +249,7 @@ Public Class FormProjectInstall
     End Sub
     Private Sub BotonIcon_Click(sender As Object, e As EventArgs) Handles BotonIcon.Click
         Try
-            FormIcons.ShowDialog()
+            FormIconUniversal.ShowDialog()
             If Form1.rutaicono <> Nothing Then AppHelpers.InvokeOnControl(Me.BotonIcon, Sub() Me.BotonIcon.Image = AppHelpers.LoadImageFile(Form1.rutaicono))
         Catch
         End Try
@@ -303,7 +306,7 @@ Public Class FormProjectInstall
                 ' vnfi.json and "...\instances\3" for the unpacked game files.
                 InstanciaSelecSystem = Form1.UbicacionActualApp & "\Multimc\instances\VNF" & NumeroDontInstance1
                 InstanciaSelec = Form1.UbicacionActualApp & "\Multimc\instances\" & NumeroDontInstance1
-                Dim NombreInstall = FormProject.NombreInstallJson
+                Dim NombreInstall = FormProjectInstall.NombreInstallJson
                 ' The raw text is kept in JsonLeido so BackgroundLoad2 can re-parse it for each
                 ' selection without downloading again.
                 JsonLeido = AppHelpers.DownloadText(NombreInstall)
@@ -439,7 +442,7 @@ Public Class FormProjectInstall
                 ' others download directly.
                 If AppHelpers.ProductName.Contains("https://mediafilez.forgecdn.net") Then
                     AppHelpers.AuthorizedEmail = "CurseForgeLoad"
-                    FormCurseForgeProjectAdd.ShowDialog()
+                    FormPassword.ShowDialog()
                     ' A Nothing ResponseType means the dialog ended without a choice.
                     If AppHelpers.ResponseType = Nothing Then
                         AppHelpers.ShowMessageBox("The operation cannot be performed.", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -211,7 +211,7 @@ Public Class FormUpdaterModpack
         Else
             If TextoError = "Verifica tu conexion a internet." Then
                 AppHelpers.AuthorizedEmail = "Error al descargar actualizador."
-                sForm1.ShowDialog()
+                FormPassword.ShowDialog()
                 If Not AppHelpers.ResponseType = Nothing Then
                     ' This call blocks the UI thread until activation finishes. Restarting the
                     ' worker is allowed here because it is no longer busy once RunWorkerCompleted

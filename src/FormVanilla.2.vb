@@ -80,7 +80,7 @@ Partial Public Class FormVanilla
                 ProgressBarControl1,
                 New System.Windows.Forms.MethodInvoker(
                 Sub()
-                    ProgressBarControl1.EditValue = Downloader.ProgressPercentage
+                    ProgressBarControl1.EditValue = Downloader.CurrentFilePercentage
                 End Sub))
 
         ' segunda etiqueta
@@ -88,7 +88,7 @@ Partial Public Class FormVanilla
                     LabelVel,
                     New System.Windows.Forms.MethodInvoker(
                 Sub()
-                    LabelVel.Text = FileDownloaderPRO.FormatSizeBinary(Downloader.TransferRate, 2) + Language.Label_1622312198_ps
+                    LabelVel.Text = FileDownloaderPRO.FormatSizeBinary(Downloader.DownloadSpeed, 2) + Language.Label_1622312198_ps
 
                 End Sub))
     End Sub
@@ -103,7 +103,7 @@ Partial Public Class FormVanilla
                 LabelEstado,
                 New System.Windows.Forms.MethodInvoker(
                 Sub()
-                    LabelEstado.Text = String.Format(Language.Label_1622312211_Intentando_descargar_archivo, Downloader.CurrentFile.Name)
+                    LabelEstado.Text = String.Format(Language.Label_1622312211_Intentando_descargar_archivo, Downloader.CurrentFile.FileName)
                 End Sub))
     End Sub
 
@@ -117,7 +117,7 @@ Partial Public Class FormVanilla
                 LabelEstado,
                 New System.Windows.Forms.MethodInvoker(
                 Sub()
-                    LabelEstado.Text = String.Format(Language.Label_1622312226_Descargando_archivo_ + Downloader.CurrentFile.Name)
+                    LabelEstado.Text = String.Format(Language.Label_1622312226_Descargando_archivo_ + Downloader.CurrentFile.FileName)
                 End Sub))
 
         AppHelpers.InvokeOnControl(

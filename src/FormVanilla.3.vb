@@ -278,7 +278,7 @@ Partial Public Class FormVanilla
 
     Private Sub BotonIcono_Click(sender As Object, e As EventArgs) Handles BotonIcono.Click
         Try
-            FormIconoNombrePersonal.ShowDialog()
+            FormIconUniversal.ShowDialog()
             AppHelpers.InvokeOnControl(BotonIcono, Sub()
                                                        BotonIcono.Image = AppHelpers.LoadImageFile(Form1.rutaicono)
                                                    End Sub)
@@ -512,8 +512,8 @@ Partial Public Class FormVanilla
             ' Progress selects the card slot in the main window, so a Progress of 3 targets
             ' "PictureIcon3" and "LabelColor3". A name with no matching control gives Nothing from
             ' the Controls lookup. Both lookups run before the error check below.
-            Dim AltCardImage As PictureEdit = CType(FormMain.XtraScrollableControl1.Controls("PictureIcon" & MinecraftVersionLoader.Progress), PictureEdit)
-            Dim AltCardLabel As LabelControl = CType(FormMain.XtraScrollableControl1.Controls("LabelColor" & MinecraftVersionLoader.Progress), LabelControl)
+            Dim AltCardImage As PictureEdit = CType(Form1.XtraScrollableControl1.Controls("b_p" & MinecraftVersionLoader.Progress), PictureEdit)
+            Dim AltCardLabel As LabelControl = CType(Form1.XtraScrollableControl1.Controls("l_p" & MinecraftVersionLoader.Progress), LabelControl)
 
             If MinecraftVersionLoader.ErrorMessage <> Nothing Then
                 AppHelpers.ShowMessageBox("Error al crear nueva versión como: " & MinecraftVersionLoader.ErrorMessage, "Fatal error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -126,8 +126,8 @@ Partial Public Class FormVanilla
             AppHelpers.InvokeOnControl(ProgressBarControl1, BgR)
             ' The card controls are found by a name prefix plus the slot number in Progress,
             ' so Progress must still hold the slot chosen in BackBotonCrear_DoWork.
-            binder.CardImage = DirectCast(FormM.XtraScrollableControl1.Controls(StringResolver.GetString(1216400224) & MinecraftVersionLoader.Progress), PictureEdit)
-            binder.CardLabel = DirectCast(FormM.XtraScrollableControl1.Controls(StringResolver.GetString(1216400252) & MinecraftVersionLoader.Progress), LabelControl)
+            binder.CardImage = DirectCast(Form1.XtraScrollableControl1.Controls("b_p" & MinecraftVersionLoader.Progress), PictureEdit)
+            binder.CardLabel = DirectCast(Form1.XtraScrollableControl1.Controls("l_p" & MinecraftVersionLoader.Progress), LabelControl)
 
             ' The failure check comes before the icon lookup, so nothing on the card changes
             ' when the install failed.
@@ -665,7 +665,7 @@ Partial Public Class FormVanilla
     ''' </summary>
     Private Sub C_BotonIcono_Click(sender As Object, e As EventArgs) Handles C_BotonIcono.Click
         Try
-            SelectVentana.ShowDialog()
+            FormIconUniversal.ShowDialog()
             AppHelpers.InvokeOnControl(C_BotonIcono, New MethodInvoker(Sub()
                                                                           C_BotonIcono.Image = AppHelpers.LoadImageFile(Form1.rutaicono)
                                                                       End Sub))

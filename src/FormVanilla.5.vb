@@ -198,8 +198,8 @@ Partial Public Class FormVanilla
         Try
             ' The controls are found by name plus slot number. A missing one yields Nothing, and
             ' using it later throws into the Catch below.
-            Dim ObtenerIconoforms As PictureEdit = CType(InstanceForm.XtraScrollableControl1.Controls("IconoInstancia" & MinecraftVersionLoader.Progress), PictureEdit)
-            Dim ObtenerNombreInstanciaForm As LabelControl = CType(InstanceForm.XtraScrollableControl1.Controls("NombreInstancia" & MinecraftVersionLoader.Progress), LabelControl)
+            Dim ObtenerIconoforms As PictureEdit = CType(Form1.XtraScrollableControl1.Controls("b_p" & MinecraftVersionLoader.Progress), PictureEdit)
+            Dim ObtenerNombreInstanciaForm As LabelControl = CType(Form1.XtraScrollableControl1.Controls("l_p" & MinecraftVersionLoader.Progress), LabelControl)
 
             ' A worker error closes the dialog without touching the main list.
             If Not MsgErrorBotonCrear = Nothing Then

@@ -57,8 +57,8 @@ Module LauncherConfig
 
             ' Scrolls the settings panel to the top before any positions are read. The saved
             ' positions are then taken at the same scroll offset every time.
-            AppHelpers.InvokeOnControl(frmConfiguracion.XtraScrollableControl1, Sub()
-                                                                                   CType(frmConfiguracion.XtraScrollableControl1.VerticalScroll, DevExpress.XtraEditors.XtraScrollProperties).Value = CType(frmConfiguracion.XtraScrollableControl1.VerticalScroll, DevExpress.XtraEditors.XtraScrollProperties).Minimum
+            AppHelpers.InvokeOnControl(Form1.XtraScrollableControl1, Sub()
+                                                                                   CType(Form1.XtraScrollableControl1.VerticalScroll, DevExpress.XtraEditors.XtraScrollProperties).Value = CType(Form1.XtraScrollableControl1.VerticalScroll, DevExpress.XtraEditors.XtraScrollProperties).Minimum
                                                                                End Sub)
 
             Dim ConFiguracion As String
@@ -105,48 +105,48 @@ Module LauncherConfig
             ' 340) is written as "12,340". If no child has the given name, Controls(...) returns
             ' Nothing and .Location throws. The save then stops before the file is opened, so the
             ' existing file is kept.
-            Lineas(26) = vbTab & vbTab & """X_MMToolBar"": """ & frmConfiguracion.XtraScrollableControl1.Controls("MMToolBar").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("MMToolBar").Location.Y & ""","
-            Lineas(27) = vbTab & vbTab & """Y_MMToolBar"": """ & frmConfiguracion.XtraScrollableControl1.Controls("MMToolBar").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("MMToolBar").Location.Y & ""","
-            Lineas(28) = vbTab & vbTab & """X_Estetica"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Estetica").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Estetica").Location.Y & ""","
-            Lineas(29) = vbTab & vbTab & """Y_Estetica"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Estetica").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Estetica").Location.Y & ""","
-            Lineas(30) = vbTab & vbTab & """X_Funcionalidades"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades").Location.Y & ""","
-            Lineas(31) = vbTab & vbTab & """Y_Funcionalidades"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades").Location.Y & ""","
-            Lineas(32) = vbTab & vbTab & """X_Funcionalidades_2"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades_2").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades_2").Location.Y & ""","
-            Lineas(33) = vbTab & vbTab & """Y_Funcionalidades_2"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades_2").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Funcionalidades_2").Location.Y & ""","
-            Lineas(34) = vbTab & vbTab & """X_Preferencias"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Preferencias").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Preferencias").Location.Y & ""","
-            Lineas(35) = vbTab & vbTab & """Y_Preferencias"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Preferencias").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Preferencias").Location.Y & ""","
-            Lineas(36) = vbTab & vbTab & """X_Sistema"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Sistema").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Sistema").Location.Y & ""","
-            Lineas(37) = vbTab & vbTab & """Y_Sistema"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Sistema").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Sistema").Location.Y & ""","
+            Lineas(26) = vbTab & vbTab & """X_MMToolBar"": """ & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.X & "," & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.Y & ""","
+            Lineas(27) = vbTab & vbTab & """Y_MMToolBar"": """ & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.X & "," & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.Y & ""","
+            Lineas(28) = vbTab & vbTab & """X_Estetica"": """ & Form1.XtraScrollableControl1.Controls("Estetica").Location.X & "," & Form1.XtraScrollableControl1.Controls("Estetica").Location.Y & ""","
+            Lineas(29) = vbTab & vbTab & """Y_Estetica"": """ & Form1.XtraScrollableControl1.Controls("Estetica").Location.X & "," & Form1.XtraScrollableControl1.Controls("Estetica").Location.Y & ""","
+            Lineas(30) = vbTab & vbTab & """X_Funcionalidades"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.Y & ""","
+            Lineas(31) = vbTab & vbTab & """Y_Funcionalidades"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.Y & ""","
+            Lineas(32) = vbTab & vbTab & """X_Funcionalidades_2"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.Y & ""","
+            Lineas(33) = vbTab & vbTab & """Y_Funcionalidades_2"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.Y & ""","
+            Lineas(34) = vbTab & vbTab & """X_Preferencias"": """ & Form1.XtraScrollableControl1.Controls("Preferencias").Location.X & "," & Form1.XtraScrollableControl1.Controls("Preferencias").Location.Y & ""","
+            Lineas(35) = vbTab & vbTab & """Y_Preferencias"": """ & Form1.XtraScrollableControl1.Controls("Preferencias").Location.X & "," & Form1.XtraScrollableControl1.Controls("Preferencias").Location.Y & ""","
+            Lineas(36) = vbTab & vbTab & """X_Sistema"": """ & Form1.XtraScrollableControl1.Controls("Sistema").Location.X & "," & Form1.XtraScrollableControl1.Controls("Sistema").Location.Y & ""","
+            Lineas(37) = vbTab & vbTab & """Y_Sistema"": """ & Form1.XtraScrollableControl1.Controls("Sistema").Location.X & "," & Form1.XtraScrollableControl1.Controls("Sistema").Location.Y & ""","
             ' The Tamaño entries read the panel named "Windows".
-            Lineas(38) = vbTab & vbTab & """X_Tamaño"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Windows").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Windows").Location.Y & ""","
-            Lineas(39) = vbTab & vbTab & """Y_Tamaño"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Windows").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Windows").Location.Y & ""","
-            Lineas(40) = vbTab & vbTab & """X_Interfaz"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Interfaz").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Interfaz").Location.Y & ""","
-            Lineas(41) = vbTab & vbTab & """Y_Interfaz"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Interfaz").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Interfaz").Location.Y & ""","
-            Lineas(42) = vbTab & vbTab & """X_Mensaje"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Mensaje").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Mensaje").Location.Y & ""","
-            Lineas(43) = vbTab & vbTab & """Y_Mensaje"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Mensaje").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Mensaje").Location.Y & ""","
-            Lineas(44) = vbTab & vbTab & """X_Icono"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Icono").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Icono").Location.Y & ""","
-            Lineas(45) = vbTab & vbTab & """Y_Icono"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Icono").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Icono").Location.Y & ""","
-            Lineas(46) = vbTab & vbTab & """X_Descripcion"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Descripcion").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Descripcion").Location.Y & ""","
-            Lineas(47) = vbTab & vbTab & """Y_Descripcion"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Descripcion").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Descripcion").Location.Y & ""","
-            Lineas(48) = vbTab & vbTab & """X_Seguridad"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Seguridad").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Seguridad").Location.Y & ""","
-            Lineas(49) = vbTab & vbTab & """Y_Seguridad"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Seguridad").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Seguridad").Location.Y & ""","
-            Lineas(50) = vbTab & vbTab & """X_SubDescripcion"": """ & frmConfiguracion.XtraScrollableControl1.Controls("SubDescripcion").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("SubDescripcion").Location.Y & ""","
-            Lineas(51) = vbTab & vbTab & """Y_SubDescripcion"": """ & frmConfiguracion.XtraScrollableControl1.Controls("SubDescripcion").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("SubDescripcion").Location.Y & ""","
-            Lineas(52) = vbTab & vbTab & """X_Perfil1"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Perfil1").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Perfil1").Location.Y & ""","
-            Lineas(53) = vbTab & vbTab & """Y_Perfil1"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Perfil1").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Perfil1").Location.Y & ""","
-            Lineas(54) = vbTab & vbTab & """X_Perfil2"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Perfil2").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Perfil2").Location.Y & ""","
-            Lineas(55) = vbTab & vbTab & """Y_Perfil2"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Perfil2").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Perfil2").Location.Y & ""","
-            Lineas(56) = vbTab & vbTab & """X_ModoDeJuego"": """ & frmConfiguracion.XtraScrollableControl1.Controls("ModoDeJuego").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("ModoDeJuego").Location.Y & ""","
-            Lineas(57) = vbTab & vbTab & """Y_ModoDeJuego"": """ & frmConfiguracion.XtraScrollableControl1.Controls("ModoDeJuego").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("ModoDeJuego").Location.Y & ""","
-            Lineas(58) = vbTab & vbTab & """X_GeneraciónDeCarpetasAutomáticas"": """ & frmConfiguracion.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.Y & ""","
-            Lineas(59) = vbTab & vbTab & """Y_GeneraciónDeCarpetasAutomáticas"": """ & frmConfiguracion.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.Y & ""","
-            Lineas(60) = vbTab & vbTab & """X_GarvazaBuildTools"": """ & frmConfiguracion.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.Y & ""","
-            Lineas(61) = vbTab & vbTab & """Y_GarvazaBuildTools"": """ & frmConfiguracion.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.Y & ""","
-            Lineas(62) = vbTab & vbTab & """X_ReparacionJavaJDK"": """ & frmConfiguracion.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.Y & ""","
-            Lineas(63) = vbTab & vbTab & """Y_ReparacionJavaJDK"": """ & frmConfiguracion.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.Y & ""","
-            Lineas(64) = vbTab & vbTab & """X_Backups"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Backups").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Backups").Location.Y & ""","
+            Lineas(38) = vbTab & vbTab & """X_Tamaño"": """ & Form1.XtraScrollableControl1.Controls("Windows").Location.X & "," & Form1.XtraScrollableControl1.Controls("Windows").Location.Y & ""","
+            Lineas(39) = vbTab & vbTab & """Y_Tamaño"": """ & Form1.XtraScrollableControl1.Controls("Windows").Location.X & "," & Form1.XtraScrollableControl1.Controls("Windows").Location.Y & ""","
+            Lineas(40) = vbTab & vbTab & """X_Interfaz"": """ & Form1.XtraScrollableControl1.Controls("Interfaz").Location.X & "," & Form1.XtraScrollableControl1.Controls("Interfaz").Location.Y & ""","
+            Lineas(41) = vbTab & vbTab & """Y_Interfaz"": """ & Form1.XtraScrollableControl1.Controls("Interfaz").Location.X & "," & Form1.XtraScrollableControl1.Controls("Interfaz").Location.Y & ""","
+            Lineas(42) = vbTab & vbTab & """X_Mensaje"": """ & Form1.XtraScrollableControl1.Controls("Mensaje").Location.X & "," & Form1.XtraScrollableControl1.Controls("Mensaje").Location.Y & ""","
+            Lineas(43) = vbTab & vbTab & """Y_Mensaje"": """ & Form1.XtraScrollableControl1.Controls("Mensaje").Location.X & "," & Form1.XtraScrollableControl1.Controls("Mensaje").Location.Y & ""","
+            Lineas(44) = vbTab & vbTab & """X_Icono"": """ & Form1.XtraScrollableControl1.Controls("Icono").Location.X & "," & Form1.XtraScrollableControl1.Controls("Icono").Location.Y & ""","
+            Lineas(45) = vbTab & vbTab & """Y_Icono"": """ & Form1.XtraScrollableControl1.Controls("Icono").Location.X & "," & Form1.XtraScrollableControl1.Controls("Icono").Location.Y & ""","
+            Lineas(46) = vbTab & vbTab & """X_Descripcion"": """ & Form1.XtraScrollableControl1.Controls("Descripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("Descripcion").Location.Y & ""","
+            Lineas(47) = vbTab & vbTab & """Y_Descripcion"": """ & Form1.XtraScrollableControl1.Controls("Descripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("Descripcion").Location.Y & ""","
+            Lineas(48) = vbTab & vbTab & """X_Seguridad"": """ & Form1.XtraScrollableControl1.Controls("Seguridad").Location.X & "," & Form1.XtraScrollableControl1.Controls("Seguridad").Location.Y & ""","
+            Lineas(49) = vbTab & vbTab & """Y_Seguridad"": """ & Form1.XtraScrollableControl1.Controls("Seguridad").Location.X & "," & Form1.XtraScrollableControl1.Controls("Seguridad").Location.Y & ""","
+            Lineas(50) = vbTab & vbTab & """X_SubDescripcion"": """ & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.Y & ""","
+            Lineas(51) = vbTab & vbTab & """Y_SubDescripcion"": """ & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.Y & ""","
+            Lineas(52) = vbTab & vbTab & """X_Perfil1"": """ & Form1.XtraScrollableControl1.Controls("Perfil1").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil1").Location.Y & ""","
+            Lineas(53) = vbTab & vbTab & """Y_Perfil1"": """ & Form1.XtraScrollableControl1.Controls("Perfil1").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil1").Location.Y & ""","
+            Lineas(54) = vbTab & vbTab & """X_Perfil2"": """ & Form1.XtraScrollableControl1.Controls("Perfil2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil2").Location.Y & ""","
+            Lineas(55) = vbTab & vbTab & """Y_Perfil2"": """ & Form1.XtraScrollableControl1.Controls("Perfil2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil2").Location.Y & ""","
+            Lineas(56) = vbTab & vbTab & """X_ModoDeJuego"": """ & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.X & "," & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.Y & ""","
+            Lineas(57) = vbTab & vbTab & """Y_ModoDeJuego"": """ & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.X & "," & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.Y & ""","
+            Lineas(58) = vbTab & vbTab & """X_GeneraciónDeCarpetasAutomáticas"": """ & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.X & "," & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.Y & ""","
+            Lineas(59) = vbTab & vbTab & """Y_GeneraciónDeCarpetasAutomáticas"": """ & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.X & "," & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.Y & ""","
+            Lineas(60) = vbTab & vbTab & """X_GarvazaBuildTools"": """ & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.X & "," & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.Y & ""","
+            Lineas(61) = vbTab & vbTab & """Y_GarvazaBuildTools"": """ & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.X & "," & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.Y & ""","
+            Lineas(62) = vbTab & vbTab & """X_ReparacionJavaJDK"": """ & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.X & "," & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.Y & ""","
+            Lineas(63) = vbTab & vbTab & """Y_ReparacionJavaJDK"": """ & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.X & "," & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.Y & ""","
+            Lineas(64) = vbTab & vbTab & """X_Backups"": """ & Form1.XtraScrollableControl1.Controls("Backups").Location.X & "," & Form1.XtraScrollableControl1.Controls("Backups").Location.Y & ""","
             ' The last position entry has no trailing comma.
-            Lineas(65) = vbTab & vbTab & """Y_Backups"": """ & frmConfiguracion.XtraScrollableControl1.Controls("Backups").Location.X & "," & frmConfiguracion.XtraScrollableControl1.Controls("Backups").Location.Y & """"
+            Lineas(65) = vbTab & vbTab & """Y_Backups"": """ & Form1.XtraScrollableControl1.Controls("Backups").Location.X & "," & Form1.XtraScrollableControl1.Controls("Backups").Location.Y & """"
             Lineas(66) = vbTab & "},"
             Lineas(67) = "'}'"
             Lineas(68) = "}"
@@ -192,9 +192,9 @@ Module LauncherConfig
         Form1.Comportamiento(10) = "Desactivado"
         ' CancelAsync only sets CancellationPending. The running DoWork has to check that flag and
         ' return before the worker stops being busy.
-        If frmConfiguracion.BackgroundVista.IsBusy Then
-            frmConfiguracion.BackgroundVista.CancelAsync()
+        If Form1.BackgroundVista.IsBusy Then
+            Form1.BackgroundVista.CancelAsync()
         End If
-        frmConfiguracion.BackgroundVista.RunWorkerAsync()
+        Form1.BackgroundVista.RunWorkerAsync()
     End Sub
 End Module

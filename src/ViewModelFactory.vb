@@ -184,6 +184,7 @@ Module ViewModelFactory
     Public Class ClassInfoInsta
         Public Property Nombre As String
         Public Property Icono As String
+        Public Property Tipo As String
     End Class
 
     Public Class Version1

@@ -5,11 +5,11 @@ Namespace My
     Friend Module SettingsProvider
 
         <Global.System.ComponentModel.Design.HelpKeyword("My.Settings")>
-        Friend ReadOnly Property Settings() As Global.ValmeLio.My.Settings
+        Friend ReadOnly Property Settings() As Global.ValmeLio.My.MySettings
             Get
-                ' My.Settings is whatever Settings.bua() returns; this property adds no caching of
+                ' My.Settings is whatever MySettings.Default returns; this property adds no caching of
                 ' its own.
-                Return Global.ValmeLio.My.Settings.bua()
+                Return Global.ValmeLio.My.MySettings.[Default]
             End Get
         End Property
     End Module

@@ -1,0 +1,739 @@
+' Stand-in for the DevExpress controls: XtraEditors.Controls (editor buttons, shared enums) and
+' XtraEditors.Repository (the Properties objects of the editors). Values are kept; an editor that
+' owns a repository item listens to PropertiesChanged and applies what WinForms can show.
+Imports System.ComponentModel
+Imports DevExpress.Utils
+
+Namespace DevExpress.XtraEditors.Controls
+
+    Public Enum BorderStyles
+        [Default] = 0
+        NoBorder = 1
+        Simple = 2
+        Flat = 3
+        HotFlat = 4
+        UltraFlat = 5
+        Style3D = 6
+        Office2003 = 7
+    End Enum
+
+    Public Enum ButtonPredefines
+        Glyph = 0
+        Close = 1
+        Right = 2
+        Left = 3
+        Up = 4
+        Down = 5
+        Ellipsis = 6
+        Combo = 7
+        SpinRight = 8
+        SpinLeft = 9
+        SpinUp = 10
+        SpinDown = 11
+        Plus = 12
+        Minus = 13
+        Redo = 14
+        Undo = 15
+        OK = 16
+        Delete = 17
+        Clear = 18
+        Search = 19
+        Separator = 20
+        DropDown = 21
+    End Enum
+
+    Public Enum PictureSizeMode
+        Clip = 0
+        Stretch = 1
+        Zoom = 2
+        StretchHorizontal = 3
+        StretchVertical = 4
+        Squeeze = 5
+    End Enum
+
+    Public Enum CameraMenuItemVisibility
+        Auto = 0
+        Always = 1
+        Never = 2
+    End Enum
+
+    Public Enum TextEditStyles
+        Standard = 0
+        DisableTextEditor = 1
+        HideTextEditor = 2
+    End Enum
+
+    Public Enum ShowDropDown
+        SingleClick = 0
+        DoubleClick = 1
+        Never = 2
+    End Enum
+
+    ''' <summary>A button shown at the right of a ButtonEdit.</summary>
+    Public Class EditorButton
+        Private _kind As ButtonPredefines = ButtonPredefines.Ellipsis
+        Private _caption As String = ""
+        Private _visible As Boolean = True
+        Private _enabled As Boolean = True
+        Public Event Changed As EventHandler
+
+        Public Sub New()
+        End Sub
+        Public Sub New(kind As ButtonPredefines)
+            _kind = kind
+        End Sub
+        Public Sub New(kind As ButtonPredefines, caption As String)
+            _kind = kind
+            _caption = caption
+        End Sub
+
+        Public Property Kind As ButtonPredefines
+            Get
+                Return _kind
+            End Get
+            Set(value As ButtonPredefines)
+                _kind = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(value As String)
+                _caption = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                _visible = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Enabled As Boolean
+            Get
+                Return _enabled
+            End Get
+            Set(value As Boolean)
+                _enabled = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Tag As Object
+        Public Property Width As Integer = -1
+        Public Property ToolTip As String = ""
+        Public Property IsLeft As Boolean
+        Public ReadOnly Property ImageOptions As New ImageOptions()
+        Public ReadOnly Property Appearance As New AppearanceObject()
+
+        ''' <summary>The text drawn on the WinForms button for this kind.</summary>
+        Public Function DisplayText() As String
+            If Not String.IsNullOrEmpty(_caption) Then Return _caption
+            Select Case _kind
+                Case ButtonPredefines.Combo, ButtonPredefines.Down, ButtonPredefines.DropDown, ButtonPredefines.SpinDown : Return "v"
+                Case ButtonPredefines.Up, ButtonPredefines.SpinUp : Return "^"
+                Case ButtonPredefines.Clear, ButtonPredefines.Close, ButtonPredefines.Delete : Return "x"
+                Case ButtonPredefines.Search : Return "?"
+                Case ButtonPredefines.Plus : Return "+"
+                Case ButtonPredefines.Minus : Return "-"
+                Case ButtonPredefines.OK : Return "OK"
+                Case ButtonPredefines.Right, ButtonPredefines.SpinRight : Return ">"
+                Case ButtonPredefines.Left, ButtonPredefines.SpinLeft : Return "<"
+                Case Else : Return "..."
+            End Select
+        End Function
+    End Class
+
+    Public Class EditorButtonCollection
+        Inherits System.Collections.ObjectModel.Collection(Of EditorButton)
+        Public Event CollectionChanged As EventHandler
+
+        Public Sub AddRange(buttons As EditorButton())
+            If buttons Is Nothing Then Return
+            For Each b In buttons
+                Add(b)
+            Next
+        End Sub
+
+        Friend Sub RaiseChanged()
+            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Private Sub OnButtonChanged(sender As Object, e As EventArgs)
+            RaiseChanged()
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As EditorButton)
+            MyBase.InsertItem(index, item)
+            If item IsNot Nothing Then AddHandler item.Changed, AddressOf OnButtonChanged
+            RaiseChanged()
+        End Sub
+        Protected Overrides Sub RemoveItem(index As Integer)
+            Dim item = Me(index)
+            If item IsNot Nothing Then RemoveHandler item.Changed, AddressOf OnButtonChanged
+            MyBase.RemoveItem(index)
+            RaiseChanged()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            For Each item In Me
+                If item IsNot Nothing Then RemoveHandler item.Changed, AddressOf OnButtonChanged
+            Next
+            MyBase.ClearItems()
+            RaiseChanged()
+        End Sub
+        Protected Overrides Sub SetItem(index As Integer, item As EditorButton)
+            MyBase.SetItem(index, item)
+            If item IsNot Nothing Then AddHandler item.Changed, AddressOf OnButtonChanged
+            RaiseChanged()
+        End Sub
+    End Class
+
+    Public Class ButtonPressedEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property Button As EditorButton
+        Public Sub New(button As EditorButton)
+            Me.Button = button
+        End Sub
+    End Class
+
+    Public Delegate Sub ButtonPressedEventHandler(sender As Object, e As ButtonPressedEventArgs)
+
+    ''' <summary>The items of a combo box; bound to the ComboBox's own list once an editor owns it.</summary>
+    Public Class ComboBoxItemCollection
+        Implements IEnumerable
+        Private ReadOnly _own As New ArrayList()
+        Private _target As IList
+
+        Friend Sub Bind(target As IList)
+            If target Is Nothing Then Return
+            target.Clear()
+            For Each o In _own
+                target.Add(o)
+            Next
+            _target = target
+        End Sub
+
+        Private ReadOnly Property List As IList
+            Get
+                If _target IsNot Nothing Then Return _target
+                Return _own
+            End Get
+        End Property
+
+        Public Function Add(item As Object) As Integer
+            Return List.Add(item)
+        End Function
+        Public Sub AddRange(items As Object())
+            If items Is Nothing Then Return
+            For Each o In items
+                List.Add(o)
+            Next
+        End Sub
+        Public Sub AddRange(items As ICollection)
+            If items Is Nothing Then Return
+            For Each o In items
+                List.Add(o)
+            Next
+        End Sub
+        Public Sub Insert(index As Integer, item As Object)
+            List.Insert(index, item)
+        End Sub
+        Public Sub Remove(item As Object)
+            List.Remove(item)
+        End Sub
+        Public Sub RemoveAt(index As Integer)
+            List.RemoveAt(index)
+        End Sub
+        Public Sub Clear()
+            List.Clear()
+        End Sub
+        Public Function Contains(item As Object) As Boolean
+            Return List.Contains(item)
+        End Function
+        Public Function IndexOf(item As Object) As Integer
+            Return List.IndexOf(item)
+        End Function
+        Public ReadOnly Property Count As Integer
+            Get
+                Return List.Count
+            End Get
+        End Property
+        Default Public Property Item(index As Integer) As Object
+            Get
+                Return List(index)
+            End Get
+            Set(value As Object)
+                List(index) = value
+            End Set
+        End Property
+        Public Sub BeginUpdate()
+        End Sub
+        Public Sub EndUpdate()
+        End Sub
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return List.GetEnumerator()
+        End Function
+    End Class
+
+    ''' <summary>An item of an image combo box.</summary>
+    Public Class ImageComboBoxItem
+        Public Property Description As String = ""
+        Public Property Value As Object
+        Public Property ImageIndex As Integer = -1
+        Public Sub New()
+        End Sub
+        Public Sub New(description As String, value As Object, imageIndex As Integer)
+            Me.Description = description
+            Me.Value = value
+            Me.ImageIndex = imageIndex
+        End Sub
+        Public Overrides Function ToString() As String
+            Return Description
+        End Function
+    End Class
+
+    Public Class ContextButtonOptions
+        Public Property ItemCursor As Cursor
+        Public Property PanelCursor As Cursor
+        Public Property AllowHtmlText As Boolean
+    End Class
+
+    Public Class PictureCaption
+        Public Property Text As String = ""
+        Public Property Alignment As ContentAlignment
+        Public ReadOnly Property Appearance As New AppearanceObject()
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraEditors.Repository
+
+    ''' <summary>Base of the Properties objects. Editors listen to PropertiesChanged.</summary>
+    Public Class RepositoryItem
+        Inherits Component
+        Implements ISupportInitialize
+
+        Private _readOnly As Boolean
+        Private _border As Controls.BorderStyles = Controls.BorderStyles.Default
+        Private _initCount As Integer
+        Private ReadOnly _appearance As New AppearanceObject()
+
+        Public Event PropertiesChanged As EventHandler
+
+        Public Sub New()
+            AddHandler _appearance.Changed, Sub(s, e) OnPropertiesChanged()
+        End Sub
+
+        Protected Sub OnPropertiesChanged()
+            If _initCount > 0 Then Return
+            RaiseEvent PropertiesChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Public Property Name As String = ""
+        Public Property Tag As Object
+        Public Property AutoHeight As Boolean = True
+        Public Property AllowFocused As Boolean = True
+        Public Property AllowMouseWheel As Boolean = True
+        Public Property Enabled As Boolean = True
+        Public Property NullText As String = ""
+        Public Property Padding As Padding
+        Public Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
+        Public Property AccessibleName As String
+        Public Property ExportMode As Object
+        Public Property DisplayFormat As New FormatInfo()
+        Public Property EditFormat As New FormatInfo()
+
+        Public Property [ReadOnly] As Boolean
+            Get
+                Return _readOnly
+            End Get
+            Set(value As Boolean)
+                _readOnly = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+
+        Public Property BorderStyle As Controls.BorderStyles
+            Get
+                Return _border
+            End Get
+            Set(value As Controls.BorderStyles)
+                _border = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+
+        Public ReadOnly Property Appearance As AppearanceObject
+            Get
+                Return _appearance
+            End Get
+        End Property
+        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
+        Public ReadOnly Property AppearanceFocused As New AppearanceObject()
+        Public ReadOnly Property AppearanceReadOnly As New AppearanceObject()
+
+        Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initCount += 1
+        End Sub
+        Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
+            If _initCount > 0 Then _initCount -= 1
+            OnPropertiesChanged()
+        End Sub
+        Public Sub BeginUpdate()
+            _initCount += 1
+        End Sub
+        Public Sub EndUpdate()
+            EndInit()
+        End Sub
+    End Class
+
+    Public Class FormatInfo
+        Public Property FormatType As FormatType
+        Public Property FormatString As String = ""
+    End Class
+
+    Public Class RepositoryItemCollection
+        Inherits System.Collections.ObjectModel.Collection(Of RepositoryItem)
+        Public Sub AddRange(items As RepositoryItem())
+            If items Is Nothing Then Return
+            For Each i In items
+                Add(i)
+            Next
+        End Sub
+    End Class
+
+    Public Class RepositoryItemTextEdit
+        Inherits RepositoryItem
+        Private _maxLength As Integer
+        Private _pwd As Boolean
+        Private _pwdChar As Char = ChrW(0)
+        Public Property MaxLength As Integer
+            Get
+                Return _maxLength
+            End Get
+            Set(value As Integer)
+                _maxLength = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property UseSystemPasswordChar As Boolean
+            Get
+                Return _pwd
+            End Get
+            Set(value As Boolean)
+                _pwd = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property PasswordChar As Char
+            Get
+                Return _pwdChar
+            End Get
+            Set(value As Char)
+                _pwdChar = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property AllowNullInput As DefaultBoolean = DefaultBoolean.Default
+        Public Property UseReadOnlyAppearance As Boolean = True
+        Public Property CharacterCasing As CharacterCasing
+        Public Property HideSelection As Boolean = True
+        Public Property ValidateOnEnterKey As Boolean
+        Public Property AdvancedModeOptions As Object
+        Public Property ContextImageOptions As New ImageOptions()
+        Public Property Mask As New MaskProperties()
+        Public Property ShowToolTipForTrimmedText As DefaultBoolean = DefaultBoolean.Default
+    End Class
+
+    Public Class MaskProperties
+        Public Property EditMask As String = ""
+        Public Property MaskType As Object
+        Public Property UseMaskAsDisplayFormat As Boolean
+    End Class
+
+    Public Class RepositoryItemButtonEdit
+        Inherits RepositoryItemTextEdit
+        Private ReadOnly _buttons As New Controls.EditorButtonCollection()
+        Private _style As Controls.TextEditStyles = Controls.TextEditStyles.Standard
+        Public Sub New()
+            _buttons.Add(New Controls.EditorButton())
+        End Sub
+        Public ReadOnly Property Buttons As Controls.EditorButtonCollection
+            Get
+                Return _buttons
+            End Get
+        End Property
+        Public Property TextEditStyle As Controls.TextEditStyles
+            Get
+                Return _style
+            End Get
+            Set(value As Controls.TextEditStyles)
+                _style = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property ButtonsStyle As Controls.BorderStyles
+        Public Property Control As Object
+    End Class
+
+    Public Class RepositoryItemPopupBase
+        Inherits RepositoryItemButtonEdit
+        Public Sub New()
+            Buttons.Clear()
+            Buttons.Add(New Controls.EditorButton(Controls.ButtonPredefines.Combo))
+        End Sub
+        Public Property ShowDropDown As Controls.ShowDropDown
+        Public Property PopupSizeable As Boolean
+        Public Property CloseOnOuterMouseClick As Boolean = True
+        Public ReadOnly Property AppearanceDropDown As New AppearanceObject()
+        Public Property AllowDropDownWhenReadOnly As DefaultBoolean = DefaultBoolean.Default
+    End Class
+
+    Public Class RepositoryItemComboBox
+        Inherits RepositoryItemPopupBase
+        Private ReadOnly _items As New Controls.ComboBoxItemCollection()
+        Public ReadOnly Property Items As Controls.ComboBoxItemCollection
+            Get
+                Return _items
+            End Get
+        End Property
+        Public Property DropDownRows As Integer = 7
+        Public Property AutoComplete As Boolean = True
+        Public Property Sorted As Boolean
+        Public Property CaseSensitiveSearch As Boolean
+        Public Property HighlightedItemStyle As HighlightStyle
+        Public Property DropDownItemHeight As Integer
+        Public Property CycleOnDblClick As Boolean = True
+        Public Property UseCtrlScroll As Boolean
+    End Class
+
+    Public Class RepositoryItemImageComboBox
+        Inherits RepositoryItemComboBox
+        Public Property SmallImages As Object
+        Public Property LargeImages As Object
+        Public Property GlyphAlignment As HorzAlignment
+    End Class
+
+    Public Class RepositoryItemMemoEdit
+        Inherits RepositoryItemTextEdit
+        Private _scroll As ScrollBars = ScrollBars.Vertical
+        Public Property ScrollBars As ScrollBars
+            Get
+                Return _scroll
+            End Get
+            Set(value As ScrollBars)
+                _scroll = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property WordWrap As Boolean = True
+        Public Property AcceptsTab As Boolean
+        Public Property AcceptsReturn As Boolean = True
+        Public Property LinesCount As Integer
+    End Class
+
+    Public Class RepositoryItemSpinEdit
+        Inherits RepositoryItemButtonEdit
+        Public Property MinValue As Decimal
+        Public Property MaxValue As Decimal
+        Public Property Increment As Decimal = 1D
+        Public Property IsFloatValue As Boolean = True
+    End Class
+
+    Public Class RepositoryItemCheckEdit
+        Inherits RepositoryItem
+        Private _caption As String = ""
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(value As String)
+                _caption = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property ContentAlignment As HorzAlignment
+        Public Property GlyphAlignment As HorzAlignment
+        Public Property CheckStyle As Object
+        Public Property AllowGrayed As Boolean
+        Public Property ValueChecked As Object = True
+        Public Property ValueUnchecked As Object = False
+        Public Property ValueGrayed As Object
+        Public Property FullFocusRect As Boolean
+    End Class
+
+    Public Class RepositoryItemPictureEdit
+        Inherits RepositoryItem
+        Private _size As Controls.PictureSizeMode = Controls.PictureSizeMode.Clip
+        Public Property SizeMode As Controls.PictureSizeMode
+            Get
+                Return _size
+            End Get
+            Set(value As Controls.PictureSizeMode)
+                _size = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property ShowMenu As Boolean = True
+        Public Property ShowCameraMenuItem As Controls.CameraMenuItemVisibility
+        Public Property ShowZoomSubMenu As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowEditMenuItem As DefaultBoolean = DefaultBoolean.Default
+        Public Property PictureAlignment As ContentAlignment = ContentAlignment.MiddleCenter
+        Public Property PictureStoreMode As Object
+        Public Property ZoomAccelerationFactor As Double = 1
+        Public Property NullText As String = ""
+        Public Property Caption As New Controls.PictureCaption()
+        Public Property ContextButtonOptions As New Controls.ContextButtonOptions()
+        Public Property CustomHeight As Integer
+        Public Property AllowScrollViaMouseDrag As Boolean
+        Public Property AllowZoomOnMouseWheel As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowScrollBars As Boolean
+    End Class
+
+    Public Class RepositoryItemImageEdit
+        Inherits RepositoryItemPopupBase
+        Public Property SizeMode As Controls.PictureSizeMode
+        Public Property ShowMenu As Boolean = True
+        Public Property PopupFormSize As Size
+    End Class
+
+    Public Class RepositoryItemProgressBar
+        Inherits RepositoryItem
+        Private _min As Integer = 0
+        Private _max As Integer = 100
+        Public Property Minimum As Integer
+            Get
+                Return _min
+            End Get
+            Set(value As Integer)
+                _min = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property Maximum As Integer
+            Get
+                Return _max
+            End Get
+            Set(value As Integer)
+                _max = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property ShowTitle As Boolean
+        Public Property PercentView As Boolean = True
+        Public Property [Step] As Integer = 10
+        Public Property StartColor As Color
+        Public Property EndColor As Color
+        Public Property ProgressViewStyle As Object
+        Public Property ProgressKind As Object
+        Public Property FlowAnimationEnabled As Boolean
+    End Class
+
+    Public Class RepositoryItemMarqueeProgressBar
+        Inherits RepositoryItemProgressBar
+        Public Property MarqueeAnimationSpeed As Integer = 100
+        Public Property Stopped As Boolean
+    End Class
+
+    ''' <summary>One label of a track bar.</summary>
+    Public Class TrackBarLabel
+        Public Property Label As String = ""
+        Public Property Value As Integer
+        Public Property Visible As Boolean = True
+        Public Sub New()
+        End Sub
+        Public Sub New(label As String, value As Integer)
+            Me.Label = label
+            Me.Value = value
+        End Sub
+    End Class
+
+    Public Class TrackBarLabelCollection
+        Inherits System.Collections.ObjectModel.Collection(Of TrackBarLabel)
+        Public Sub AddRange(labels As TrackBarLabel())
+            If labels Is Nothing Then Return
+            For Each l In labels
+                Add(l)
+            Next
+        End Sub
+    End Class
+
+    Public Class RepositoryItemTrackBar
+        Inherits RepositoryItem
+        Private _min As Integer = 0
+        Private _max As Integer = 10
+        Public Property Minimum As Integer
+            Get
+                Return _min
+            End Get
+            Set(value As Integer)
+                _min = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public Property Maximum As Integer
+            Get
+                Return _max
+            End Get
+            Set(value As Integer)
+                _max = value
+                OnPropertiesChanged()
+            End Set
+        End Property
+        Public ReadOnly Property Labels As New TrackBarLabelCollection()
+        Public Property ShowLabels As Boolean
+        Public ReadOnly Property LabelAppearance As New AppearanceObject()
+        Public Property TickFrequency As Integer = 1
+        Public Property SmallChange As Integer = 1
+        Public Property LargeChange As Integer = 5
+        Public Property TickStyle As TickStyle = TickStyle.BottomRight
+        Public Property Orientation As Orientation
+        Public Property HighlightSelectedRange As Boolean
+    End Class
+
+    Public Class RepositoryItemHyperLinkEdit
+        Inherits RepositoryItemButtonEdit
+        Public Property Caption As String = ""
+        Public Property SingleClick As Boolean
+    End Class
+
+    Public Class RepositoryItemDateEdit
+        Inherits RepositoryItemPopupBase
+    End Class
+
+    Public Class RepositoryItemLookUpEdit
+        Inherits RepositoryItemPopupBase
+        Public Property DataSource As Object
+        Public Property DisplayMember As String = ""
+        Public Property ValueMember As String = ""
+    End Class
+
+    Public Class RepositoryItemToggleSwitch
+        Inherits RepositoryItemCheckEdit
+        Public Property OnText As String = ""
+        Public Property OffText As String = ""
+        Public Property ShowText As Boolean = True
+    End Class
+
+    Public Class RepositoryItemColorEdit
+        Inherits RepositoryItemPopupBase
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraRichEdit.Design
+    Public Class RepositoryItemLineSpacing
+        Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraRichEdit.Forms.Design
+    Public Class RepositoryItemBorderLineStyle
+        Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraRichEdit.Model
+End Namespace

@@ -1,3 +1,0 @@
-' Stand-in for the DevExpress controls.
-Namespace DevExpress.XtraEditors
-End Namespace
