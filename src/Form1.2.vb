@@ -114,7 +114,7 @@ Partial Public Class Form1
         LauncherList.Clear()
         Try
 
-            If My.Computer.FileSystem.FileExists(RutaLanzadores + "RensaVelLauncherNuevo.exe") Then
+            If My.Computer.FileSystem.FileExists(RutaLanzadores + StringResolver.GetString(1216400765)) Then
                 ' When no expected hash is set, the file is accepted as it is and its version is
                 ' written. Comparing a String with Nothing in VB also treats an empty string as
                 ' Nothing.
@@ -122,14 +122,14 @@ Partial Public Class Form1
                     ' Select Case on a Boolean. The Case False branch queues the download link
                     ' when the hash differs. The Case exist branch matches True (exist is always
                     ' True), so it records the version only for a file whose hash matches.
-                    Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + "RensaVelLauncherNuevo.exe").Equals(PremiumNuevo_exe_sha1)
+                    Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + StringResolver.GetString(1216400765)).Equals(PremiumNuevo_exe_sha1)
                         Case False
                             LauncherList.Add(PremiumNuevo_exe_link2)
                         Case exist
-                            AppHelpers.WriteTextFile(RutaLanzadores + "PremiumNuevo exe.version", PremiumNuevo_exe_version)
+                            AppHelpers.WriteTextFile(RutaLanzadores + StringResolver.GetString(1216400514), PremiumNuevo_exe_version)
                     End Select
                 Else
-                    AppHelpers.WriteTextFile(RutaLanzadores + "PremiumNuevo exe.version", PremiumNuevo_exe_version)
+                    AppHelpers.WriteTextFile(RutaLanzadores + StringResolver.GetString(1216400514), PremiumNuevo_exe_version)
                 End If
             Else
                 LauncherList.Add(PremiumNuevo_exe_link2)
@@ -137,12 +137,12 @@ Partial Public Class Form1
             End If
 
 
-            If My.Computer.FileSystem.FileExists(RutaLanzadores + "RensaVelLauncherSK.exe") Then
-                Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + "RensaVelLauncherSK.exe").Equals(SK_exe_sha1)
+            If My.Computer.FileSystem.FileExists(RutaLanzadores + StringResolver.GetString(1216400558)) Then
+                Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + StringResolver.GetString(1216400558)).Equals(SK_exe_sha1)
                     Case False
                         LauncherList.Add(SK_exe_link2)
                     Case exist
-                        AppHelpers.WriteTextFile(RutaLanzadores + "SK exe.version", SK_exe_version)
+                        AppHelpers.WriteTextFile(RutaLanzadores + StringResolver.GetString(1216400565), SK_exe_version)
                 End Select
             Else
                 LauncherList.Add(SK_exe_link2)
@@ -150,12 +150,12 @@ Partial Public Class Form1
             End If
 
 
-            If My.Computer.FileSystem.FileExists(RutaLanzadores + "RensaVelLauncherSK.jar") Then
-                Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + "RensaVelLauncherSK.jar").Equals(SK_jar_sha1)
+            If My.Computer.FileSystem.FileExists(RutaLanzadores + StringResolver.GetString(1216400583)) Then
+                Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + StringResolver.GetString(1216400583)).Equals(SK_jar_sha1)
                     Case False
                         LauncherList.Add(SK_jar_link2)
                     Case exist
-                        AppHelpers.WriteTextFile(RutaLanzadores + "SK jar.version", SK_jar_version)
+                        AppHelpers.WriteTextFile(RutaLanzadores + StringResolver.GetString(1216400618), SK_jar_version)
                 End Select
             Else
                 LauncherList.Add(SK_jar_link2)
@@ -163,12 +163,12 @@ Partial Public Class Form1
             End If
 
 
-            If My.Computer.FileSystem.FileExists(RutaLanzadores + "RensaVelLauncherExtreme.exe") Then
-                Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + "RensaVelLauncherExtreme.exe").Equals(Extreme_exe_sha1)
+            If My.Computer.FileSystem.FileExists(RutaLanzadores + StringResolver.GetString(1216400636)) Then
+                Select Case AppHelpers.ComputeDefaultFileHash(RutaLanzadores + StringResolver.GetString(1216400636)).Equals(Extreme_exe_sha1)
                     Case False
                         LauncherList.Add(Extreme_exe_link2)
                     Case exist
-                        AppHelpers.WriteTextFile(RutaLanzadores + "RensaVel Extreme.exe.version", Extreme_exe_version)
+                        AppHelpers.WriteTextFile(RutaLanzadores + StringResolver.GetString(1216400386), Extreme_exe_version)
                 End Select
             Else
                 LauncherList.Add(Extreme_exe_link2)
@@ -238,7 +238,7 @@ Partial Public Class Form1
                 Catch ex As Exception
                     ' Shown when queuing or starting the download throws on the first pass. The
                     ' buttons are still re-enabled below.
-                    AppHelpers.ShowMessageBox("Descarga cancelada por el usuario" + ex.Message, "Error al actualizar", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    AppHelpers.ShowMessageBox("Error al iniciar la descarga de los lanzadores" + vbNewLine + ex.Message, "Error al actualizar", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
             ' On the second pass, a non-empty list means at least one launcher still fails its
@@ -247,7 +247,7 @@ Partial Public Class Form1
                 Try
 
                     If LauncherList.Count <> 0 Then
-                        AppHelpers.ShowMessageBox("Tienes nuevos lanzadores descargados.", "Error al actualizar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        AppHelpers.ShowMessageBox("Algunos lanzadores no se pudieron descargar o no coinciden con la lista.", "Error al actualizar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
                     End If
 
@@ -338,7 +338,7 @@ Partial Public Class Form1
                 LauncherConfig.SaveConfigFile()
 
                 If LauncherConfig.IsLoading = True Then
-                    AppHelpers.ShowMessageBox("Error al cerrar sesión en Discord.", "Error al actualizar", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    AppHelpers.ShowMessageBox("Error al guardar la configuración.", "Error al cerrar", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If
 
@@ -365,9 +365,9 @@ Partial Public Class Form1
         BackgroundWorker3.RunWorkerAsync()
         BackgroundWorker4.RunWorkerAsync()
 
-        ' The presence of the language file decides between loading saved settings and applying
+        ' The presence of the settings file decides between loading saved settings and applying
         ' LauncherConfig defaults.
-        If My.Computer.FileSystem.FileExists(UbicacionActualApp + "\RensaVel-Premium.lng") = True Then
+        If My.Computer.FileSystem.FileExists(UbicacionActualApp + "\ConfiguracionMMDL.json") = True Then
             BackgroundLoad.RunWorkerAsync()
         Else
             LauncherConfig.LoadDefaults()
@@ -507,10 +507,10 @@ Partial Public Class Form1
             ' Retrieve the specific button that was clicked
             NumeroBotonSeleccionado = Convert.ToInt32(CType(sender, DevExpress.XtraEditors.PictureEdit).Name.Replace("b_p", String.Empty))
 
-            ' For instance 12 these paths become <app>\instances-system\instance_12 and
-            ' <app>\instances\instance_12.
-            InstanciaSelecSystem = UbicacionActualApp + "\instances-system\instance_" + NumeroBotonSeleccionado.ToString
-            InstanciaSelec = UbicacionActualApp + "\instances\instance_" + NumeroBotonSeleccionado.ToString
+            ' For instance 12 these are the data and game folders the instance creators write for
+            ' slot 12.
+            InstanciaSelecSystem = UbicacionActualApp + StringResolver.GetString(1216400024) + NumeroBotonSeleccionado.ToString
+            InstanciaSelec = UbicacionActualApp + StringResolver.GetString(1216401877) + NumeroBotonSeleccionado.ToString
 
             ' The status bar shows the selected instance number.
             BarManager1.Form.BeginInvoke(New MethodInvoker(Sub()
@@ -529,8 +529,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' All instance actions are enabled only when instances\instance_N exists. Delete is also
-    ''' allowed when only the instances-system entry exists, so that leftover can be removed.
+    ''' All instance actions are enabled only when the game folder of slot N exists. Delete is also
+    ''' allowed when only the data folder exists, so that leftover can be removed.
     ''' Otherwise every action is disabled.
     ''' </summary>
     Private Sub InstanciasBotones()
@@ -602,8 +602,8 @@ Partial Public Class Form1
             Dim tb As DevExpress.XtraEditors.PictureEdit
             tb = DirectCast(sender, DevExpress.XtraEditors.PictureEdit)
             NumeroBotonSeleccionado = Convert.ToInt32(tb.Name.Replace("b_p", String.Empty))
-            InstanciaSelecSystem = UbicacionActualApp + "\instances-system\instance_" + NumeroBotonSeleccionado.ToString
-            InstanciaSelec = UbicacionActualApp + "\instances\instance_" + NumeroBotonSeleccionado.ToString
+            InstanciaSelecSystem = UbicacionActualApp + StringResolver.GetString(1216400024) + NumeroBotonSeleccionado.ToString
+            InstanciaSelec = UbicacionActualApp + StringResolver.GetString(1216401877) + NumeroBotonSeleccionado.ToString
 
             Dim ctrlL As DevExpress.XtraEditors.LabelControl
             ' If the label is missing, DirectCast yields Nothing and BringToFront throws. The

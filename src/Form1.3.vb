@@ -37,7 +37,7 @@ Partial Public Class Form1
                 ' Catch drops the move silently.
                 Select Case Comportamiento(10)
 
-                    Case "Mover editando nombre"
+                    Case StringResolver.GetString(1216400035)
 
                         ' In this mode only right-button drags move the icon. The other two modes
                         ' drag with the left button.
@@ -79,7 +79,7 @@ Partial Public Class Form1
                         End If
 
 
-                    Case "Mover sin editar nombre"
+                    Case StringResolver.GetString(1216400063)
 
                         If e.Button = MouseButtons.Left Then
 
@@ -203,15 +203,15 @@ Partial Public Class Form1
             Select Case E2.Name
 
                 Case "LauncherN"
-                    Launcher2 = "Launcher"
+                    Launcher2 = StringResolver.GetString(1216399915)
                 Case "LauncherVjar"
                     Launcher2 = "Vanilajar"
                 Case "LauncherVexe"
                     Launcher2 = "Vanilaexe"
                 Case "LauncherSKexe"
-                    Launcher2 = "SKLauncherexe"
+                    Launcher2 = StringResolver.GetString(1216399948)
                 Case "LauncherSKjar"
-                    Launcher2 = "SKLauncherjar"
+                    Launcher2 = StringResolver.GetString(1216399956)
 
             End Select
 
@@ -225,8 +225,8 @@ Partial Public Class Form1
 
     Private Sub Iniciar11_Click(sender As Object, e As EventArgs) Handles iniciar11.Click, ContextPlay.ItemClick
 
-        ' All seven actions are disabled before the launch starts, and nothing in this handler
-        ' turns them back on.
+        ' All seven actions are disabled before the launch starts; BackgroundPlay's completed
+        ' handler turns them back on.
         iniciar11.InvokeOnControl(Sub()
 
                                       iniciar11.Enabled = False
@@ -341,7 +341,7 @@ Partial Public Class Form1
 
 
             Select Case Comportamiento(5)
-                Case "Cerrar programa en despliegue"
+                Case StringResolver.GetString(1216399843)
 
 
                     ' End stops the process right after Close, so no code after this point runs.

@@ -12,13 +12,14 @@ Partial Public Class Form1
             Array.Clear(UbicacionBotonInst, 0, UbicacionBotonInst.Length)
 
             Try
-                Dim ConfiguracionMulti = JsonConvert.DeserializeObject(Of ViewModelFactory.MultiAjustes)(AppHelpers.ReadFileText(UbicacionActualApp & "\MultiMC\InsDelx.json"))
+                Dim ConfiguracionMulti = JsonConvert.DeserializeObject(Of ViewModelFactory.MultiAjustes)(AppHelpers.ReadFileText(UbicacionActualApp & "\ConfiguracionMMDL.json"))
                 RutaUniversal = ConfiguracionMulti.rutaUni.Replace("/"c, "\"c)
                 VersionConf = ConfiguracionMulti.verCfg
                 Ubicacion = ConfiguracionMulti.ubica
                 Launcher = ConfiguracionMulti.launch
                 RamMax = ConfiguracionMulti.ramMax
                 RamMin = ConfiguracionMulti.ramMin
+                JavaRuta = ConfiguracionMulti.javaR
                 JavaArgum = ConfiguracionMulti.javaA
                 Vista = ConfiguracionMulti.vista
 
@@ -155,7 +156,7 @@ Partial Public Class Form1
                 Dim ItemPicture = DirectCast(XtraScrollableControl1.Controls("b_p" & grilla), DevExpress.XtraEditors.PictureEdit)
                 Dim ETCInstaceLabel = DirectCast(XtraScrollableControl1.Controls("l_p" & grilla), DevExpress.XtraEditors.LabelControl)
 
-                Dim DirectorionEndApp = UbicacionActualApp & "\Instan\Instanc" & grilla
+                Dim DirectorionEndApp = UbicacionActualApp & StringResolver.GetString(1216400024) & grilla
 
                 If My.Computer.FileSystem.DirectoryExists(DirectorionEndApp) Then
 
@@ -163,7 +164,7 @@ Partial Public Class Form1
                     Try
                         Dim ClassInfo As ViewModelFactory.ClassInfoInsta
 
-                        If Not My.Computer.FileSystem.FileExists(DirectorionEndApp & "\Cfg.json") Then
+                        If Not My.Computer.FileSystem.FileExists(DirectorionEndApp & StringResolver.GetString(1216399603)) Then
                             Dim iconoEndx = AppHelpers.ReadFileText(DirectorionEndApp & "\imagename.txt")
                             Dim tipoe = AppHelpers.ResolveAssetPath(AppHelpers.ReadFileText(DirectorionEndApp & "\datainstance.txt"))
                             Dim rutaappl = UbicacionActualApp & "\imagenInst_" & tipoe
@@ -174,7 +175,7 @@ Partial Public Class Form1
                             Dim s = New JObject
                             s("Icono") = iconoEndx
                             s("Tipo") = tipoe
-                            AppHelpers.WriteTextFile(DirectorionEndApp & "\Cfg.json", s.ToString)
+                            AppHelpers.WriteTextFile(DirectorionEndApp & StringResolver.GetString(1216399603), s.ToString)
                         End If
                         Try
                             Dim rootDirectory = UbicacionActualApp & "\CfgDeluxe\" & grilla & "\"
@@ -203,17 +204,18 @@ Partial Public Class Form1
                         Catch
                         End Try
 
-                        ClassInfo = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(DirectorionEndApp & "\Cfg.json"))
+                        ClassInfo = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(DirectorionEndApp & StringResolver.GetString(1216399603)))
 
                         Try
                             'CUSTOMIZAR ICONO
                             Dim ImageName As String
 
-                            Dim IconDere1 = Directory.GetFiles(UbicacionActualApp & "\imagenInst_", ClassInfo.Icono & ".png")
+                            Dim IconDere1 = Directory.GetFiles(UbicacionActualApp & "\images\icon", ClassInfo.Icono & ".*")
 
                             ImageName = IconDere1(0)
 
-                            AppHelpers.InvokeOnControl(ItemPicture, Sub() ItemPicture.Image = Image.FromFile(ImageName))
+                            AppHelpers.InvokeOnControl(ItemPicture, Sub() ItemPicture.Image = AppHelpers.LoadImageFile(ImageName))
+                            AppHelpers.InvokeOnControl(ItemPicture, Sub() ItemPicture.Tag = ImageName)
                             AppHelpers.InvokeOnControl(ItemPicture, Sub() ItemPicture.Cursor = System.Windows.Forms.Cursors.Hand)
 
                         Catch
@@ -221,7 +223,7 @@ Partial Public Class Form1
                             AppHelpers.InvokeOnControl(ItemPicture, Sub() ItemPicture.Cursor = System.Windows.Forms.Cursors.Default)
                         End Try
 
-                        AppHelpers.InvokeOnControl(ETCInstaceLabel, Sub() ETCInstaceLabel.Text = ClassInfo.Tipo & " " & ClassInfo.Icono)
+                        AppHelpers.InvokeOnControl(ETCInstaceLabel, Sub() ETCInstaceLabel.Text = ClassInfo.Nombre)
 
                     Catch
                     End Try
@@ -286,25 +288,8 @@ Partial Public Class Form1
 
         'VERIFICANDO ARCHIVOS TXT SI NO EXISTE LOS CREAMOS
         If Not My.Computer.FileSystem.FileExists(DatosInfo) Then
-            Dim valoresXum(9) As String
-
-            valoresXum(0) = "False"
-            valoresXum(1) = String.Empty
-            valoresXum(2) = String.Empty
-            valoresXum(3) = String.Empty
-            valoresXum(4) = String.Empty
-            valoresXum(5) = String.Empty
-            valoresXum(6) = "Delx"
-            valoresXum(7) = "False"
-            valoresXum(8) = "159700032"
-
-            'SE AGREGO LICENCIA
-            Dim s As New StreamWriter(DatosInfo)
-            For i As Integer = 0 To 8
-                s.WriteLine(valoresXum(i))
-            Next
-            s.Close()
-
+            ' A new licence file has the shape read below, with every code empty (no key).
+            AppHelpers.WriteTextFile(DatosInfo, JsonConvert.SerializeObject(New ViewModelFactory.MultiLicencia()))
         End If
         Dim Jota = JsonConvert.DeserializeObject(Of ViewModelFactory.MultiLicencia)(AppHelpers.ReadFileText(DatosInfo))
         setting = TryCast(JsonConvert.DeserializeObject(AppHelpers.ReadFileText(DatosInfo)), JObject)
@@ -318,8 +303,9 @@ Partial Public Class Form1
         code7 = Jota.code7
 
         If AppHelpers.IsOnline Then
-            If Not code6 = "Nothing" AndAlso Not code6 = Nothing Then
-                Dim fecha As DateTime = Convert.ToDateTime(code6.ToString)
+            ' code7 holds the time of the last online check (written below).
+            If Not code7 = "Nothing" AndAlso Not code7 = Nothing Then
+                Dim fecha As DateTime = Convert.ToDateTime(code7.ToString)
                 fecha = fecha.AddHours(12)
                 Select Case DateTime.Compare(ofca, fecha)
                     Case Is < 0
@@ -351,7 +337,16 @@ Partial Public Class Form1
                     Case Else
 
                         Dim json As JObject
-                        json = JObject.Parse(AppHelpers.RequestValueAsync("https://licensing.example/RensaVel/MarketPlace/validateKeyPrem", code1, Environ("COMPUTERNAME"), "App").GetAwaiter.GetResult())
+                        Try
+                            json = JObject.Parse(AppHelpers.RequestValueAsync("https://licensing.example/RensaVel/MarketPlace/validateKeyPrem", code1, Environ("COMPUTERNAME"), "App").GetAwaiter.GetResult())
+                        Catch
+                            ' The licence server could not be reached or gave no answer: the free
+                            ' limits apply.
+                            codeFinal = "ERRORCON"
+                            Total = 20
+                            iconoInstancia = False
+                            Exit Sub
+                        End Try
                         Dim R3 As String = json("result").Value(Of String)()
                         Select Case R3
                             Case "Key no existe"
@@ -445,8 +440,8 @@ Partial Public Class Form1
         Else
             Total = 20
             iconoInstancia = False
-            MsgActivacionImagen = ImageResources.NewMsgLagLicense64()
-            MsgActivacion = "Ahora puedes disfrutar de todos los beneficios" & vbNewLine & "de RensaVel" & vbNewLine & "Elite Versión con MAS de 40 Instancias."
+            MsgActivacionImagen = ImageResources.NewMsgLagLicense()
+            MsgActivacion = "Obteniendo Licencia Online" & vbNewLine & "Has realizado demasiados intentos y fallaste de servidor" & vbNewLine & "Activa tu licencia en el Marketplace."
 
 
         End If

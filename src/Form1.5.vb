@@ -27,12 +27,12 @@ Partial Public Class Form1
                 Me.MMjsonCache = AppHelpers.DownloadText(AppHelpers.DecryptText(Me.MMjson1))
             Catch
             End Try
-            If Me.MMjsonCache.Contains(StringResolver.GetString(1216401808)) = False Then
+            If (Me.MMjsonCache & String.Empty).Contains(StringResolver.GetString(1216401808)) = False Then
                 Try
                     Me.MMjsonCache = AppHelpers.DownloadText(AppHelpers.DecryptText(Me.MMjson2))
                 Catch
                 End Try
-                If Me.MMjsonCache.Contains(StringResolver.GetString(1216401808)) = False Then
+                If (Me.MMjsonCache & String.Empty).Contains(StringResolver.GetString(1216401808)) = False Then
                     Exit Sub
                 End If
             End If
@@ -111,7 +111,7 @@ Partial Public Class Form1
                 If MMjsonCache.Contains(StringResolver.GetString(1216401808)) = False Then
                     AppHelpers.ShowMessageBox(StringResolver.GetString(1216397975), StringResolver.GetString(1216401808), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
-                    If Me.MMversion > VersionActual Then
+                    If New Version(Me.MMversion) > New Version(VersionActual) Then
                         If Me.MMtipo = StringResolver.GetString(1216398074) Then
                             FormUpdater.ShowDialog()
                             Me.Close()
@@ -216,7 +216,7 @@ Partial Public Class Form1
             'Determina si el Launchar principal debe ser actualizado o no
             Dim RutaPremiumNuevo As String = RutaLanzadores & StringResolver.GetString(1216400514)
             If My.Computer.FileSystem.FileExists(RutaPremiumNuevo) Then
-                If PremiumNuevo_exe_version > AppHelpers.ReadFileText(RutaPremiumNuevo) Then
+                If New Version(PremiumNuevo_exe_version) > New Version(AppHelpers.ReadFileText(RutaPremiumNuevo)) Then
                     LauncherList.Add(PremiumNuevo_exe_link1)
                 Else
                     If (Not PremiumNuevo_exe_sha1 = Nothing) Then
@@ -233,7 +233,7 @@ Partial Public Class Form1
             'Determina si el Launchar del servidor  debe ser actualizado o no
             Dim RutaSK_exe As String = RutaLanzadores & StringResolver.GetString(1216400565)
             If My.Computer.FileSystem.FileExists(RutaSK_exe) Then
-                If SK_exe_version > AppHelpers.ReadFileText(RutaSK_exe) Then
+                If New Version(SK_exe_version) > New Version(AppHelpers.ReadFileText(RutaSK_exe)) Then
                     LauncherList.Add(SK_exe_link1)
                 Else
                     Dim ShaSkExe As Boolean = AppHelpers.ComputeDefaultFileHash(RutaLanzadores & StringResolver.GetString(1216400558)).Equals(SK_exe_sha1)
@@ -248,7 +248,7 @@ Partial Public Class Form1
             'Determina si el Launchar del servidor jar debe ser actualizado o no
             Dim RutaSK_jar As String = RutaLanzadores & StringResolver.GetString(1216400618)
             If My.Computer.FileSystem.FileExists(RutaSK_jar) Then
-                If SK_jar_version > AppHelpers.ReadFileText(RutaSK_jar) Then
+                If New Version(SK_jar_version) > New Version(AppHelpers.ReadFileText(RutaSK_jar)) Then
                     LauncherList.Add(SK_jar_link1)
                 Else
                     Dim ShaSkJar As Boolean = AppHelpers.ComputeDefaultFileHash(RutaLanzadores & StringResolver.GetString(1216400583)).Equals(SK_jar_sha1)
@@ -263,7 +263,7 @@ Partial Public Class Form1
             'Determina si el Launchar de extreme debe ser actualizado o no
             Dim RutaExtreme As String = RutaLanzadores & StringResolver.GetString(1216400386)
             If My.Computer.FileSystem.FileExists(RutaExtreme) Then
-                If Extreme_exe_version > AppHelpers.ReadFileText(RutaExtreme) Then
+                If New Version(Extreme_exe_version) > New Version(AppHelpers.ReadFileText(RutaExtreme)) Then
                     LauncherList.Add(Extreme_exe_link1)
 
                 Else

@@ -23,6 +23,8 @@ Partial Public Class Form1
     ''' then record the play time.
     ''' </summary>
     Private Sub BackgroundPlay_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundPlay.RunWorkerCompleted
+        ' The actions Iniciar disabled come back as the selected instance's folders allow.
+        InstanciasBotones()
         ' In VB, comparing a String to Nothing treats Nothing as "", so both a null and an empty
         ' MsgError skip the message.
         If Not MsgError = Nothing Then
@@ -263,7 +265,7 @@ Partial Public Class Form1
         ' The thumbnail is found by a name prefix plus the instance number and reloaded from the
         ' path kept in its Tag.
         ControlImagenSelec = Me.XtraScrollableControl1.Controls.Item("b_p" & ModpackPlay)
-        AppHelpers.InvokeOnControl(ControlImagenSelec, Sub() ControlImagenSelec.Image = AppHelpers.LoadImageFile(ControlImagenSelec.Tag.ToString))
+        If ControlImagenSelec.Tag IsNot Nothing Then AppHelpers.InvokeOnControl(ControlImagenSelec, Sub() ControlImagenSelec.Image = AppHelpers.LoadImageFile(ControlImagenSelec.Tag.ToString))
 
     End Sub
 

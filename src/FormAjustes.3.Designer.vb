@@ -421,7 +421,7 @@ Partial Class FormAjustes
         LabelControl27.TabIndex = 74
         LabelControl27.Text = "Su licencia se desactivara por completo al reiniciar el programa o si sufre algún" &
     " error grave."
-        TextEditRegistrar.EditValue = "Ingrese aquí su licencia de producto..."
+        TextEditRegistrar.EditValue = "Key de activación"
         TextEditRegistrar.Location = New Point(29, 538)
         TextEditRegistrar.Name = "TextEditRegistrar"
         TextEditRegistrar.Properties.Appearance.Font = New Font("Times New Roman", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
@@ -528,7 +528,7 @@ Partial Class FormAjustes
         SimpleButton1.StyleController = LayoutControl4
         SimpleButton1.TabIndex = 57
         SimpleButton1.Text = "Activar / Renovar"
-        TextBoxActivar.EditValue = "Ingrese aquí su licencia de producto..."
+        TextBoxActivar.EditValue = "Key de activación"
         TextBoxActivar.Location = New Point(29, 430)
         TextBoxActivar.Name = "RegistroEdit"
         TextBoxActivar.Properties.Appearance.Font = New Font("Times New Roman", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))

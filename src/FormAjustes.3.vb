@@ -35,7 +35,7 @@ Partial Public Class FormAjustes
         Me.Close()
     End Sub
 
-    Private Sub FormAjustes_Load(sender As Object, e As EventArgs)
+    Private Sub FormAjustes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Turns off the cross-thread check. The workers below also read controls directly, not
         ' only through InvokeOnControl.
         CheckForIllegalCrossThreadCalls = False
@@ -72,7 +72,7 @@ Partial Public Class FormAjustes
         Try
             AppHelpers.InvokeOnControl(TextBox2, Sub()
 
-                                                     TextBox2.Text = Form1.UbicacionActualApp
+                                                     TextBox2.Text = Form1.RutaUniversal
 
                                                  End Sub)
             AppHelpers.InvokeOnControl(TextEdit2, Sub()

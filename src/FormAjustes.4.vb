@@ -5,7 +5,7 @@ Partial Public Class FormAjustes
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
-        If TextBoxActivar.Text <> "Key de activación" Or TextBoxActivar.Text = Nothing Then
+        If TextBoxActivar.Text <> "Key de activación" AndAlso TextBoxActivar.Text <> Nothing Then
             If Timer1.Enabled = True Then
                 AppHelpers.ShowMessageBox("Por favor espere un momento para poder usar este botón nuevamente", "RensaVel - Advertencia", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -45,12 +45,12 @@ Partial Public Class FormAjustes
                         Form1.code3 = estado("usuario")("ultimoingreso").Value(Of String)()
                         Form1.code4 = estado("usuario")("proximopago").Value(Of String)()
                         Form1.code5 = estado("usuario")("avatar").Value(Of String)()
-                        DatosUsuario.SelectToken("usuario.licencia").Replace(Form1.code1)
-                        DatosUsuario.SelectToken("usuario.nombre").Replace(AppHelpers.EncryptText(Form1.code2))
-                        DatosUsuario.SelectToken("usuario.ultimoingreso").Replace(AppHelpers.EncryptText(Form1.code3))
-                        DatosUsuario.SelectToken("usuario.proximopago").Replace(AppHelpers.EncryptText(Form1.code4))
-                        DatosUsuario.SelectToken("usuario.avatar").Replace(AppHelpers.EncryptText(Form1.code5))
-                        DatosUsuario.SelectToken("ultimasincronizacion").Replace(AppHelpers.EncryptText(Ahora.ToString))
+                        DatosUsuario.SelectToken("code1").Replace(Form1.code1)
+                        DatosUsuario.SelectToken("code2").Replace(AppHelpers.EncryptText(Form1.code2))
+                        DatosUsuario.SelectToken("code3").Replace(AppHelpers.EncryptText(Form1.code3))
+                        DatosUsuario.SelectToken("code4").Replace(AppHelpers.EncryptText(Form1.code4))
+                        DatosUsuario.SelectToken("code5").Replace(AppHelpers.EncryptText(Form1.code5))
+                        DatosUsuario.SelectToken("code6").Replace(AppHelpers.EncryptText(Ahora.ToString))
                         AppHelpers.WriteTextFile(Form1.DatosInfo, DatosUsuario.ToString)
                         AppHelpers.WriteTextFile(Form1.DatosCookie, "Session1")
                         MsgCodeActivar = "Activada"
@@ -81,7 +81,7 @@ Partial Public Class FormAjustes
                 End Select
             Else
                 Form1.Total = 20
-                Form1.iconoInstancia = True
+                Form1.iconoInstancia = False
                 Form1.MsgActivacionImagen = ImageResources.database_x
                 Form1.MsgActivacion = "Inactiva"
             End If
@@ -129,7 +129,7 @@ Partial Public Class FormAjustes
     End Sub
 
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
-        If TextEditRegistrar.Text <> "Key de activación" Or TextEditRegistrar.Text = Nothing Then
+        If TextEditRegistrar.Text <> "Key de activación" AndAlso TextEditRegistrar.Text <> Nothing Then
             If Timer2.Enabled = True Then
                 AppHelpers.ShowMessageBox("Por favor espere un momento para poder usar este botón nuevamente", "RensaVel - Advertencia", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -166,12 +166,12 @@ Partial Public Class FormAjustes
                         MsgCodeReactiva = "Suspendida"
                     Case "Reactivada"
                         Form1.Variables1()
-                        DatosUsuario.SelectToken("usuario.licencia").Replace(Form1.code1)
-                        DatosUsuario.SelectToken("usuario.nombre").Replace(AppHelpers.EncryptText(Form1.code2))
-                        DatosUsuario.SelectToken("usuario.ultimoingreso").Replace(AppHelpers.EncryptText(Form1.code3))
-                        DatosUsuario.SelectToken("usuario.proximopago").Replace(AppHelpers.EncryptText(Form1.code4))
-                        DatosUsuario.SelectToken("usuario.avatar").Replace(AppHelpers.EncryptText(Form1.code5))
-                        DatosUsuario.SelectToken("ultimasincronizacion").Replace(AppHelpers.EncryptText(Ahora.ToString))
+                        DatosUsuario.SelectToken("code1").Replace(Form1.code1)
+                        DatosUsuario.SelectToken("code2").Replace(AppHelpers.EncryptText(Form1.code2))
+                        DatosUsuario.SelectToken("code3").Replace(AppHelpers.EncryptText(Form1.code3))
+                        DatosUsuario.SelectToken("code4").Replace(AppHelpers.EncryptText(Form1.code4))
+                        DatosUsuario.SelectToken("code5").Replace(AppHelpers.EncryptText(Form1.code5))
+                        DatosUsuario.SelectToken("code6").Replace(AppHelpers.EncryptText(Ahora.ToString))
                         AppHelpers.WriteTextFile(Form1.DatosInfo, DatosUsuario.ToString)
                         If My.Computer.FileSystem.FileExists(Form1.DatosCookie) = True Then
                             System.IO.File.Delete(Form1.DatosCookie)
@@ -191,12 +191,12 @@ Partial Public Class FormAjustes
                         MsgCodeReactiva = "Expirada"
                     Case "Desactivada"
                         Form1.Variables1()
-                        DatosUsuario.SelectToken("usuario.licencia").Replace(Form1.code1)
-                        DatosUsuario.SelectToken("usuario.nombre").Replace(AppHelpers.EncryptText(Form1.code2))
-                        DatosUsuario.SelectToken("usuario.ultimoingreso").Replace(AppHelpers.EncryptText(Form1.code3))
-                        DatosUsuario.SelectToken("usuario.proximopago").Replace(AppHelpers.EncryptText(Form1.code4))
-                        DatosUsuario.SelectToken("usuario.avatar").Replace(AppHelpers.EncryptText(Form1.code5))
-                        DatosUsuario.SelectToken("ultimasincronizacion").Replace(AppHelpers.EncryptText(Ahora.ToString))
+                        DatosUsuario.SelectToken("code1").Replace(Form1.code1)
+                        DatosUsuario.SelectToken("code2").Replace(AppHelpers.EncryptText(Form1.code2))
+                        DatosUsuario.SelectToken("code3").Replace(AppHelpers.EncryptText(Form1.code3))
+                        DatosUsuario.SelectToken("code4").Replace(AppHelpers.EncryptText(Form1.code4))
+                        DatosUsuario.SelectToken("code5").Replace(AppHelpers.EncryptText(Form1.code5))
+                        DatosUsuario.SelectToken("code6").Replace(AppHelpers.EncryptText(Ahora.ToString))
                         AppHelpers.WriteTextFile(Form1.DatosInfo, DatosUsuario.ToString)
                         If My.Computer.FileSystem.FileExists(Form1.DatosCookie) = True Then
                             System.IO.File.Delete(Form1.DatosCookie)
@@ -220,7 +220,7 @@ Partial Public Class FormAjustes
                 End Select
             Else
                 Form1.Total = 20
-                Form1.iconoInstancia = True
+                Form1.iconoInstancia = False
                 Form1.MsgActivacionImagen = ImageResources.database_x
                 Form1.MsgActivacion = "Inactiva"
             End If
@@ -290,7 +290,7 @@ Partial Public Class FormAjustes
 
     End Sub
 
-    Private Sub FormAjustes_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FormAjustes_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If LauncherConfig.IsSaved = False Then
             RevisionDeCambios()
             If LauncherConfig.IsLoading = True Then

@@ -115,7 +115,7 @@ Partial Public Class FormAjustes
         If LauncherConfig.UniversalPath <> Form1.RutaUniversal Then
             LauncherConfig.IsLoading = True
             Exit Sub
-        ElseIf LauncherConfig.InstallPath <> StringResolver.GetString(1216399785) Then
+        ElseIf LauncherConfig.InstallPath <> Form1.Ubicacion Then
             LauncherConfig.IsLoading = True
             Exit Sub
         ElseIf LauncherConfig.LauncherName <> Form1.Launcher Then

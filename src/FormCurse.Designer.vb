@@ -80,7 +80,7 @@ Partial Class FormCurse
         'Column1
         '
         Me.Column1.Caption = "Nombre"
-        Me.Column1.FieldName = "Nombre"
+        Me.Column1.FieldName = "Column1"
         Me.Column1.Name = "Nombre"
         Me.Column1.Visible = True
         Me.Column1.VisibleIndex = 0
@@ -88,7 +88,7 @@ Partial Class FormCurse
         'Column2
         '
         Me.Column2.Caption = "Descripcion"
-        Me.Column2.FieldName = "Descripcion"
+        Me.Column2.FieldName = "Column2"
         Me.Column2.Name = "Descripcion"
         Me.Column2.Visible = True
         Me.Column2.VisibleIndex = 1
@@ -96,7 +96,7 @@ Partial Class FormCurse
         'Column3
         '
         Me.Column3.Caption = "Jugado por ultima vez"
-        Me.Column3.FieldName = "Jugado por ultima vez"
+        Me.Column3.FieldName = "Column3"
         Me.Column3.Name = "Jugado por ultima vez"
         Me.Column3.Visible = True
         Me.Column3.VisibleIndex = 3
@@ -104,7 +104,7 @@ Partial Class FormCurse
         'Column4
         '
         Me.Column4.Caption = "Version"
-        Me.Column4.FieldName = "Version"
+        Me.Column4.FieldName = "Column4"
         Me.Column4.Name = "Version"
         Me.Column4.Visible = True
         Me.Column4.VisibleIndex = 2
@@ -112,7 +112,7 @@ Partial Class FormCurse
         'Column5
         '
         Me.Column5.Caption = "Icono Descript"
-        Me.Column5.FieldName = "Icono Descript"
+        Me.Column5.FieldName = "Column5"
         Me.Column5.Name = "Icono Descript"
         Me.Column5.Visible = True
         Me.Column5.VisibleIndex = 7
@@ -121,7 +121,7 @@ Partial Class FormCurse
         '
         Me.Column6.Caption = "Icono"
         Me.Column6.ColumnEdit = Me.RepositoryItemPictureEdit1
-        Me.Column6.FieldName = "Icono"
+        Me.Column6.FieldName = "Column6"
         Me.Column6.Name = "Icono"
         Me.Column6.Visible = True
         Me.Column6.VisibleIndex = 4
@@ -133,7 +133,7 @@ Partial Class FormCurse
         'Column7
         '
         Me.Column7.Caption = "Ruta"
-        Me.Column7.FieldName = "Ruta"
+        Me.Column7.FieldName = "Column7"
         Me.Column7.Name = "Ruta"
         Me.Column7.Visible = True
         Me.Column7.VisibleIndex = 5
@@ -141,7 +141,7 @@ Partial Class FormCurse
         'Column8
         '
         Me.Column8.Caption = "Version Minecraft"
-        Me.Column8.FieldName = "Version Minecraft"
+        Me.Column8.FieldName = "Column8"
         Me.Column8.Name = "Version Minecraft"
         Me.Column8.Visible = True
         Me.Column8.VisibleIndex = 6

@@ -72,6 +72,7 @@ Public Class FormCurse
                     For i = 0 To root.Count - 1
                         ' Packs whose folder no longer exists get no row and no logo link.
                         If My.Computer.FileSystem.DirectoryExists(root(i).installPath) Then
+                            Descrip = Nothing
                             ' The "Info" entry uses the default image and fixed text without
                             ' calling the API.
                             If root(i).projectID = "Info" Then
@@ -119,9 +120,10 @@ Public Class FormCurse
                                                                      End Sub)
 
                             AppHelpers.InvokeOnControl(GridControl1, Sub()
-                                                                         ' This is a placeholder icon until BackgroundLogos
-                                                                         ' replaces it.
+                                                                         ' This is a placeholder icon (and its extension) until
+                                                                         ' BackgroundLogos replaces it.
                                                                          TileView1.SetRowCellValue(TileView1.RowCount - 1, Column6, ImageResources.Png_GetMinecraft_1_18_1)
+                                                                         TileView1.SetRowCellValue(TileView1.RowCount - 1, Column5, ".png")
                                                                      End Sub)
 
                             AppHelpers.InvokeOnControl(GridControl1, Sub()

@@ -290,7 +290,7 @@ Partial Class FormForgeWebModificar
         'GridColumn4
         '
         Me.GridColumn4.Caption = "ID"
-        Me.GridColumn4.FieldName = "id"
+        Me.GridColumn4.FieldName = Global.StringResolver.GetString(1216359659)
         Me.GridColumn4.ImageOptions.Alignment = System.Drawing.StringAlignment.Center
         Me.GridColumn4.Name = "GridColumn4"
         Me.GridColumn4.Visible = True
@@ -302,7 +302,7 @@ Partial Class FormForgeWebModificar
         Me.GridColumn5.AppearanceCell.Font = New System.Drawing.Font("Segoe UI Semibold", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GridColumn5.AppearanceCell.Options.UseFont = True
         Me.GridColumn5.Caption = "Versiones Disponibles"
-        Me.GridColumn5.FieldName = "name"
+        Me.GridColumn5.FieldName = Global.StringResolver.GetString(1216359673)
         Me.GridColumn5.MinWidth = 138
         Me.GridColumn5.Name = "GridColumn5"
         Me.GridColumn5.Visible = True
@@ -316,13 +316,13 @@ Partial Class FormForgeWebModificar
         Me.GridColumn6.AppearanceCell.Options.UseTextOptions = True
         Me.GridColumn6.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn6.Caption = "GridColumn6"
-        Me.GridColumn6.FieldName = "type"
+        Me.GridColumn6.FieldName = Global.StringResolver.GetString(1216359671)
         Me.GridColumn6.Name = "GridColumn6"
         '
         'GridColumn7
         '
         Me.GridColumn7.Caption = "GridColumn7"
-        Me.GridColumn7.FieldName = "releaseTime"
+        Me.GridColumn7.FieldName = Global.StringResolver.GetString(1216359429)
         Me.GridColumn7.Name = "GridColumn7"
         '
         'Root

@@ -30,9 +30,9 @@ Public Class FormInstantanea
             Exit Sub
         End If
         AppState.LastIndex = indexe
-        AppState.LastVersion = Form1.UbicacionActualApp & "\Instantánea " & indexe & "\Copia de seguridad"
-        AppState.LastTag = Form1.UbicacionActualApp & "\Instantánea " & indexe
-        AppState.LastFolder = Form1.UbicacionActualApp & "\Configura " & indexe & "\Configuracion.json"
+        AppState.LastVersion = Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & indexe
+        AppState.LastTag = Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & indexe
+        AppState.LastFolder = Form1.UbicacionActualApp & StringResolver.GetString(1216400024) & indexe
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
@@ -74,8 +74,8 @@ Public Class FormInstantanea
             Exit Sub
         End Try
         Try
-            If My.Computer.FileSystem.FileExists(AppState.LastFolder & "\Configuracion.json") Then
-                System.IO.File.Delete(AppState.LastFolder & "\Configuracion.json")
+            If My.Computer.FileSystem.FileExists(AppState.LastFolder & StringResolver.GetString(1216399603)) Then
+                System.IO.File.Delete(AppState.LastFolder & StringResolver.GetString(1216399603))
             End If
 
             ' Without a chosen name, a default like "Copia de seguridad 3" is used, and the
@@ -96,16 +96,17 @@ Public Class FormInstantanea
                 ' before LastPath is checked.
                 CopiaVersions()
 
-                ProfileWriter.ImportInstallations(AppState.LastTag)
+                ProfileWriter.ImportInstallations(AppState.LastTag & "\.minecraft")
 
                 If AppState.LastPath <> Nothing Then
                     BorraCarpetas()
                     Exit Sub
                 Else
                     ' Spaces become underscores, so "Copia de seguridad 3" is saved as
-                    ' "Copia_de_seguridad_3" plus LastNote. The tile lookup searches for LastName
-                    ' & ".png", so only a ".png" ending is found there.
-                    AppState.LastImage.Save(Form1.UbicacionActualApp & "\Registro\" & AppState.LastSettingValue.Replace(" "c, "_"c) & AppState.LastNote)
+                    ' "Copia_de_seguridad_3" plus LastNote in the icon library, where the tile
+                    ' lookup searches for LastName & ".*".
+                    IO.Directory.CreateDirectory(Form1.UbicacionActualApp & "\images\icon")
+                    AppState.LastImage.Save(Form1.UbicacionActualApp & "\images\icon\" & AppState.LastSettingValue.Replace(" "c, "_"c) & AppState.LastNote)
                     AppState.LastName = AppState.LastSettingValue.Replace(" "c, "_"c)
                     ' Done after LastName is set, so the folder name never carries the suffix. For
                     ' example, "Mi copia" with LastUrl "X" is shown as "Mi copia de X".
@@ -115,12 +116,11 @@ Public Class FormInstantanea
                 End If
             End If
 
-            Dim objectoAjustes As JObject = New JObject()
+            Dim objectoAjustes As New ViewModelFactory.ClassInfoInsta With {.Nombre = AppState.LastSettingValue, .Icono = AppState.LastName}
 
-            objectoAjustes("NombreCopia") = AppState.LastSettingValue
-            objectoAjustes("NombreCarpeta") = AppState.LastName
+            IO.Directory.CreateDirectory(AppState.LastFolder)
 
-            AppHelpers.WriteTextFile(AppState.LastFolder & "\Configuracion.json", objectoAjustes.ToString())
+            AppHelpers.WriteTextFile(AppState.LastFolder & StringResolver.GetString(1216399603), Newtonsoft.Json.JsonConvert.SerializeObject(objectoAjustes))
 
             Dim objectoAjustes2 As JObject = New JObject()
             objectoAjustes2("TiempoSS") = stringtime
@@ -149,10 +149,10 @@ Public Class FormInstantanea
         End If
         Try
 
-            Dim archivos As String() = IO.Directory.GetFiles(Form1.UbicacionActualApp & "\Registro\", AppState.LastName & ".png")
-            ' Throws when no preview file matches. The Catch below shows that message.
-            Dim FilePath As String = archivos(0)
-            AppHelpers.InvokeOnControl(Picture, Sub() Picture.Image = AppHelpers.LoadImageFile(FilePath))
+            Dim archivos As String() = If(IO.Directory.Exists(Form1.UbicacionActualApp & "\images\icon"), IO.Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon", AppState.LastName & ".*"), New String() {})
+            ' With no preview file (a backup without a chosen name) the tile shows the default image.
+            Dim FilePath As String = If(archivos.Length > 0, archivos(0), Nothing)
+            AppHelpers.InvokeOnControl(Picture, Sub() Picture.Image = If(FilePath = Nothing, My.Resources.Imagenn0, AppHelpers.LoadImageFile(FilePath)))
             AppHelpers.InvokeOnControl(Picture, Sub() Picture.Tag = FilePath)
             AppHelpers.InvokeOnControl(Picture, Sub() Picture.Visible = True)
             AppHelpers.InvokeOnControl(Picture, Sub() Picture.Select())
@@ -166,8 +166,8 @@ Public Class FormInstantanea
             ' Hidden first so the wait dialog is gone while the optional completion message is up.
             Me.Hide()
 
-            ' The completion message appears only when this behaviour flag is "1".
-            If Form1.Comportamiento(7) = "1" Then
+            ' The completion message appears only when this behaviour flag is set in the settings.
+            If Form1.Comportamiento(7) = StringResolver.GetString(1216399843) Then
                 AppHelpers.ShowMessageBox("La copia de seguridad está terminada.", "Atención", MessageBoxButtons.OK, MessageBoxIcon.None)
             End If
 
@@ -175,6 +175,7 @@ Public Class FormInstantanea
 
         Catch X As Exception
             AppHelpers.ShowMessageBox(X.Message, "Algo a fallado", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
         End Try
     End Sub
 

@@ -23,7 +23,7 @@ Partial Public Class FormModManager
         GridView3.AddNewRow()
         GridView3.UpdateCurrentRow()
         ' The row just added and committed is the last one, hence RowCount - 1.
-        GridView3.SetRowCellValue(GridView3.RowCount - 1, Column1, Downloader.CurrentFile.FileName)
+        GridView3.SetRowCellValue(GridView3.RowCount - 1, GridColumn1, Downloader.CurrentFile.FileName)
         Dim Dictionar As New Dictionary(Of String, String) From {{"Andamento", Downloader.CurrentFile.FileName}}
         AnalyticsReporter.SendEvent("Descargando", Dictionar)
     End Sub
@@ -42,6 +42,7 @@ Partial Public Class FormModManager
         ' CambioCategoria.
         AppHelpers.InvokeOnControl(ComboBoxEdit2, Sub() ComboBoxEdit2.SelectedIndex = 0)
         If BackgroundWorker4.IsBusy Then BackgroundWorker4.CancelAsync()
+        Do While BackgroundWorker4.IsBusy : Application.DoEvents() : Loop
         BackgroundWorker4.RunWorkerAsync()
         ' Runs only while fewer than two buttons exist, so the clear button is not added again.
         If TextEdit1.Properties.Buttons.Count < 2 Then
@@ -63,18 +64,18 @@ Partial Public Class FormModManager
 
     Private Sub BackgroundWorker4_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker4.DoWork
         AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Clear())
-        ' "Todas" sits at index 0, so instance names start at index 1.
-        AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Add("Todas"))
+        ' The placeholder item sits at index 0, so instance items ("N - Name") start at index 1.
+        AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Add(StringResolver.GetString(1216468295)))
         Dim MsgOhNo As String = Nothing
         Try
-            ' Instances are numbered folders 1 to 40 under the app folder. Folders without
-            ' Info.json are skipped.
+            ' Instances are numbered data folders 1 to 40 under the app folder. Folders without
+            ' the info file are skipped.
             For i0 As Integer = 1 To 40 'FOR PRINCIPAL QUE EVALUA LOS 40 CUADROS.
-                Dim ConNumInt As String = Form1.UbicacionActualApp + "\" + CStr(i0)
+                Dim ConNumInt As String = Form1.UbicacionActualApp + StringResolver.GetString(1216400024) + CStr(i0)
                 If My.Computer.FileSystem.DirectoryExists(ConNumInt) = True Then
-                    If My.Computer.FileSystem.FileExists(ConNumInt + "\Info.json") = True Then
-                        Dim readTextInfo As ViewModelFactory.ClassInfoInsta = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(ConNumInt + "\Info.json"))
-                        AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Add(readTextInfo.Nombre))
+                    If My.Computer.FileSystem.FileExists(ConNumInt + StringResolver.GetString(1216399603)) = True Then
+                        Dim readTextInfo As ViewModelFactory.ClassInfoInsta = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(ConNumInt + StringResolver.GetString(1216399603)))
+                        AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Add(CStr(i0) & " - " & readTextInfo.Nombre))
                         If i0 = Form1.NumeroBotonSeleccionado Then
                             MsgOhNo = CStr(i0) & " - " & readTextInfo.Nombre
                             SelecInstaNumero = readTextInfo.Nombre
@@ -88,7 +89,7 @@ Partial Public Class FormModManager
                     End If
                 End If
             Next
-            ' No folder matched the selected number, so the default picture is shown, "Todas" is
+            ' No folder matched the selected number, so the default picture is shown, the placeholder is
             ' selected and AplicarEnIntancia is 0.
             If MsgOhNo = Nothing Then
                 AppHelpers.InvokeOnControl(PictureInstancia, Sub() PictureInstancia.Image = ImageResources.ImagenZoobie())
@@ -158,6 +159,7 @@ Partial Public Class FormModManager
         ' The page load is waited for before the parse worker starts.
         WaitForPageLoad()
         If BackgroundWorker1.IsBusy Then BackgroundWorker1.CancelAsync()
+        Do While BackgroundWorker1.IsBusy : Application.DoEvents() : Loop
         BackgroundWorker1.RunWorkerAsync()
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
@@ -172,7 +174,7 @@ Partial Public Class FormModManager
         listaModsFecha.Clear()
         Try
             MsgGb1 = Nothing
-            Dim MiClass As String = AppHelpers.ReadFileText(SystemManagerCache & "\Ext.txt")
+            Dim MiClass As String = AppHelpers.ReadFileText(SystemManagerCache & StringResolver.GetString(1216464900))
             ' A cache file containing this marker skips all parsing. RunWorkerCompleted reads
             ' "MyClassOK" as a failed load, switches to page 2 and shows a notice.
             If MiClass.Contains("System.Management.ManagementObject") = True Then MsgGb1 = "MyClassOK" : Exit Sub
@@ -272,6 +274,7 @@ Partial Public Class FormModManager
             ' Select Case compares with "=", so an empty string also lands here as success.
             Case Nothing
                 If BackgroundWorker7.IsBusy Then BackgroundWorker7.CancelAsync()
+                Do While BackgroundWorker7.IsBusy : Application.DoEvents() : Loop
                 BackgroundWorker7.RunWorkerAsync()
             Case Else
                 AppHelpers.ShowMessageBox("Error - " & MsgGb1, "No hay mods para la busqueda solicitada.", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -283,6 +286,7 @@ Partial Public Class FormModManager
             Dim conteo As Integer = 0
             If listaModsImgLink.Count > 0 Then
                 For Each ImgLink In listaModsImgLink
+                    If BackgroundWorker7.CancellationPending Then Exit For
                     Dim nuevaImg As Image
                     Try
                         ' If the item's image fails, the default is fetched. If that also fails,
@@ -319,6 +323,7 @@ Partial Public Class FormModManager
             AppHelpers.InvokeOnControl(ComboBoxEdit1, Sub() ComboBoxEdit1.SelectedItem = VersionDeMineInstancia)
             AppHelpers.InvokeOnControl(GridControl2, Sub() GridControl2.DataSource = GetData2())
             If BackgroundWorker2.IsBusy Then BackgroundWorker2.CancelAsync()
+            Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
             BackgroundWorker2.RunWorkerAsync()
             ' Page 1 is the detail view; page 2 is used when the cache marker blocks loading.
             AppHelpers.InvokeOnControl(NavigationFrame1, Sub() NavigationFrame1.SelectedPageIndex = 1)

@@ -11,7 +11,7 @@ Partial Public Class FormModManager
     Inherits XtraForm
 
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
-        VersionDeMineInstancia = ComboBoxEdit1.SelectedText.ToString
+        VersionDeMineInstancia = CStr(ComboBoxEdit1.SelectedItem)
         Me.listaFilesTipo.Clear()
         Me.listaFilesNombre.Clear()
         Me.listaFilesPagina.Clear()
@@ -240,20 +240,20 @@ Partial Public Class FormModManager
                         Case StringResolver.GetString(1216478156)
                             rT = 2
                     End Select
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column1, rT)))
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column2, listaFilesNombre(r))))
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column3, listaFilesPagina(r))))
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column4, listaFilesPeso(r))))
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column5, listaFilesFecha(r))))
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column6, listaFilesVersion(r))))
-                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column7, listaFilesDescargas(r))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn1, ImageListTipoFiles.Images(rT))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn2, listaFilesNombre(r))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn3, listaFilesPagina(r))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn4, listaFilesPeso(r))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn5, listaFilesFecha(r))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn6, listaFilesVersion(r))))
+                    AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn7, listaFilesDescargas(r))))
                     r = r + 1
                 Next
             Else
                 AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.AddNewRow()))
                 AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.UpdateCurrentRow()))
-                AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column1, ImageResources.EmptyListImage())))
-                AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, Column2, StringResolver.GetString(1216477688))))
+                AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn1, ImageResources.EmptyListImage())))
+                AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.SetRowCellValue(GridView1.RowCount - 1, TileViewColumn2, StringResolver.GetString(1216477688))))
             End If
             AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridView1.FocusedRowHandle = 0))
         Catch ex As Exception
@@ -289,10 +289,11 @@ Partial Public Class FormModManager
             AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.DeleteRow(0)))
             AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.AddNewRow()))
             AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.UpdateCurrentRow()))
-            AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.SetRowCellValue(GridView2.RowCount - 1, Column2, NombreVisualDescarga)))
-            AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.SetRowCellValue(GridView2.RowCount - 1, Column4, StringResolver.GetString(1216477423))))
-            AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.SetRowCellValue(GridView2.RowCount - 1, Column5, 0)))
+            AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.SetRowCellValue(GridView2.RowCount - 1, GridColumn2, NombreVisualDescarga)))
+            AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.SetRowCellValue(GridView2.RowCount - 1, GridColumn4, StringResolver.GetString(1216477423))))
+            AppHelpers.InvokeOnControl(GridControl3, New MethodInvoker(Sub() GridView2.SetRowCellValue(GridView2.RowCount - 1, GridColumn5, 0)))
             If BackgroundWorker3.IsBusy Then BackgroundWorker3.CancelAsync()
+            Do While BackgroundWorker3.IsBusy : Application.DoEvents() : Loop
             BackgroundWorker3.RunWorkerAsync()
         End If
     End Sub
@@ -331,6 +332,7 @@ Partial Public Class FormModManager
                 .Start()
             End With
         Else
+            AppHelpers.InvokeOnControl(GridControl2, New MethodInvoker(Sub() GridControl2.Enabled = True))
             AppHelpers.ShowMessageBox(StringResolver.GetString(1216358952) & MsgGb3, StringResolver.GetString(1216477916), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class FormOpInsta
 
             NumeroInstancia = Form1.NumeroBotonSeleccionado
             InstanciaSelec = Form1.InstanciaSelec
-            InstanciaSelecSystem = Form1.UbicacionActualApp & "Game\"
+            InstanciaSelecSystem = Form1.UbicacionActualApp & StringResolver.GetString(1216400024)
 
             NombreScreen = Nothing
             GuardarCambios = False
@@ -164,7 +164,7 @@ Partial Public Class FormOpInsta
                                                              ComboModsCarpeta.Properties.Items.Add("Todos los archivos")
                                                          End Sub)
 
-            Dim Path As String = InstanciaSelec & "Game\"
+            Dim Path As String = InstanciaSelec & "\.minecraft\"
             If My.Computer.FileSystem.DirectoryExists(Path) = False Then
                 Directory.CreateDirectory(Path)
             End If
@@ -201,24 +201,24 @@ Partial Public Class FormOpInsta
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' Per-slot data lives at Game\<NumeroInstancia>\Info.json under the app folder, apart
+            ' Per-slot data lives in the instance data folder of slot NumeroInstancia, apart
             ' from the instance folder itself.
             Dim classInfoInsta As ViewModelFactory.ClassInfoInsta = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(InstanciaSelecSystem &
                                                                                             NumeroInstancia &
-                                                                                                "\" &
-                                                                                                "Info.json"))
+                                                                                                StringResolver.GetString(1216399603)))
 
             Dim FilesIcon() As String = Directory.GetFiles(Form1.UbicacionActualApp &
-                                                               "\Iconos\", classInfoInsta.Icono &
-                                                                           ".png")
+                                                               "\images\icon\", classInfoInsta.Icono &
+                                                                           ".*")
 
-            ' GetFiles matches the icon file name exactly. With no match this index throws, the
-            ' empty Catch skips every later step, the move combo stays disabled and the profile
-            ' grid stays empty.
-            Dim RutaIconoDemo As String = FilesIcon(0)
-            AppHelpers.InvokeOnControl(ImageDemo, Sub()
-                                                      ImageDemo.Image = AppHelpers.LoadImageFile(RutaIconoDemo)
-                                                  End Sub)
+            ' GetFiles matches the icon by base name with any extension. With no match the
+            ' default image stays and the later steps still run.
+            If FilesIcon.Length > 0 Then
+                Dim RutaIconoDemo As String = FilesIcon(0)
+                AppHelpers.InvokeOnControl(ImageDemo, Sub()
+                                                          ImageDemo.Image = AppHelpers.LoadImageFile(RutaIconoDemo)
+                                                      End Sub)
+            End If
             Form1.nombreicono = classInfoInsta.Icono
 
             AppHelpers.InvokeOnControl(TextBox1, Sub()
@@ -233,9 +233,12 @@ Partial Public Class FormOpInsta
                                                            LabelEjecucion.Text = Form1.InstaJugado
                                                        End Sub)
 
-            ' A slot is offered only when its folder under Game is absent. The Instance folder is
+            ' A slot is offered only when its data folder is absent. The instance folder is
             ' checked later, on selection. For example, with Total 5 and slots 1 and 3 in use, the
-            ' list is 2, 4, 5.
+            ' list is 2, 4, 5. The list is rebuilt on every run.
+            AppHelpers.InvokeOnControl(ComboNumeroMover, Sub()
+                                                             ComboNumeroMover.Properties.Items.Clear()
+                                                         End Sub)
             For i As Integer = 1 To Form1.Total
 
                 If My.Computer.FileSystem.DirectoryExists(InstanciaSelecSystem & i) = False Then
@@ -262,11 +265,11 @@ Partial Public Class FormOpInsta
 
 
             Dim PerfilesInfo As ViewModelFactory.PerfilesInstancia = JsonConvert.DeserializeObject(Of ViewModelFactory.PerfilesInstancia)(AppHelpers.ReadFileText(InstanciaSelec &
-                                                                                                  "\Profiles.json"))
+                                                                                                  "\launcher_profiles.json"))
 
             For Each dictionaryItem As KeyValuePair(Of String, ViewModelFactory.NombrePerfil) In PerfilesInfo.profiles
                 ' Profiles without a name are left out of the grid. The row click reads the
-                ' "Perfil Padre" cell, and BotonBorrarPerfil_Click removes by that value as a key
+                ' profile key cell, and BotonBorrarPerfil_Click removes by that value as a key
                 ' of profiles, so that cell has to carry this key.
                 If Not dictionaryItem.Value.name = Nothing Then dt3.Rows.Add(dictionaryItem.Value.name(),
                                                                    dictionaryItem.Value.lastVersionId(),
@@ -308,7 +311,7 @@ Partial Public Class FormOpInsta
 
     Private Sub GridView2_RowClick(sender As Object, e As RowClickEventArgs) Handles GridView2.RowClick
         Try
-            Dim NombrePerfil As String = GridView2.GetRowCellValue(e.RowHandle, "Perfil Padre").ToString()
+            Dim NombrePerfil As String = GridView2.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359671)).ToString()
             NombrePerfilSeleccionado = NombrePerfil
             ' In Visual Basic an empty string compares equal to Nothing, so a blank cell also
             ' disables deletion. A cell value of Nothing makes ToString throw, and the Catch then
@@ -332,7 +335,7 @@ Partial Public Class FormOpInsta
         AppHelpers.InvokeOnControl(BotonBorrarPerfil, Sub()
                                                           BotonBorrarPerfil.Enabled = False
                                                       End Sub)
-        Dim PathJsonPerfil As String = InstanciaSelec & "\Profiles.json"
+        Dim PathJsonPerfil As String = InstanciaSelec & "\launcher_profiles.json"
 
         Dim result As DialogResult = AppHelpers.ShowMessageBox("¿Deseas borrar el perfil seleccionado? ",
                                                                "RENSAVEL",
@@ -403,7 +406,7 @@ Partial Public Class FormOpInsta
 
         ' If the Instance slot is taken or the source folder is missing, this returns without any
         ' message.
-        If My.Computer.FileSystem.DirectoryExists(Form1.UbicacionActualApp & "\Instance\" & NumeroCarpeta) = False Then
+        If My.Computer.FileSystem.DirectoryExists(Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & NumeroCarpeta) = False Then
             If My.Computer.FileSystem.DirectoryExists(InstanciaSelec) = True Then
 
                 Dim result As DialogResult = AppHelpers.ShowMessageBox("¿Deseas mover la instancia al espacio " & NumeroCarpeta & "?",
@@ -434,12 +437,12 @@ Partial Public Class FormOpInsta
     Private Sub BackgroundWorker12_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker12.DoWork
         Try
 
-            ' The instance folder moves first and the per-slot folder under Game second. If the
+            ' The instance folder moves first and the per-slot data folder second. If the
             ' second move throws, the first has already happened and only MsgErrorMover reports
             ' it. With overwrite True, MoveDirectory merges into an existing target instead of
             ' failing.
             Dim UbicacionNuevaInstancia As String = Form1.UbicacionActualApp &
-                                                                "\Instance\" &
+                                                                StringResolver.GetString(1216401877) &
                                                                 ComboNumeroMover.SelectedItem.ToString
 
             My.Computer.FileSystem.MoveDirectory(InstanciaSelec, UbicacionNuevaInstancia, True)

@@ -14,7 +14,7 @@ Partial Public Class FormOpInsta
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
-    ''' Saves only when GuardarCambios is set, then writes DataDeluxe.json and updates this
+    ''' Saves only when GuardarCambios is set, then writes the name/icon file and updates this
     ''' instance's tile on the main form. The form closes in every case, even after an error.
     ''' </summary>
     Private Sub BackstageViewButtonItem2_ItemClick(sender As Object, e As BackstageViewItemEventArgs) Handles BackstageViewOk.ItemClick
@@ -23,28 +23,29 @@ Partial Public Class FormOpInsta
         Try
             If GuardarCambios = True Then
                 Dim JSONS As String
-                ' With no icon chosen, "FondoNegro.png" is used so the JSON always has an image
+                ' With no icon chosen, "FondoNegro" is used so the JSON always has an image
                 ' name and the search below has a pattern.
                 If (Form1.nombreicono = Nothing) Then
-                    Form1.nombreicono = "FondoNegro.png"
+                    Form1.nombreicono = "FondoNegro"
                 End If
 
-                If My.Computer.FileSystem.FileExists(InstanciaSelecSystem & NumeroInstancia & "\DataDeluxe.json") Then
+                Dim DataJson As New ViewModelFactory.ClassInfoInsta
+                If My.Computer.FileSystem.FileExists(InstanciaSelecSystem & NumeroInstancia & StringResolver.GetString(1216399603)) Then
+                    DataJson = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(ReadFileText(InstanciaSelecSystem & NumeroInstancia & StringResolver.GetString(1216399603)))
                 Else
 
                 End If
-                Dim DataJson As New JObject
-                DataJson("Nombre") = TextBox1.Text
-                DataJson("Imagen") = Form1.nombreicono
-                JSONS = DataJson.ToString()
-                WriteTextFile(InstanciaSelecSystem & NumeroInstancia & "\DataDeluxe.json", JSONS)
+                DataJson.Nombre = TextBox1.Text
+                DataJson.Icono = Form1.nombreicono
+                JSONS = JsonConvert.SerializeObject(DataJson)
+                WriteTextFile(InstanciaSelecSystem & NumeroInstancia & StringResolver.GetString(1216399603), JSONS)
 
 
                 Try
                     ' The icon is found by base name with any extension, and the first match wins.
                     ' With no match, DirectorioImg(0) throws, the empty Catch skips the image
                     ' updates, and the label and name are still set below.
-                    Dim DirectorioImg() As String = System.IO.Directory.GetFiles(Form1.UbicacionActualApp & "\img_instances\", Form1.nombreicono & ".*")
+                    Dim DirectorioImg() As String = System.IO.Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon\", Form1.nombreicono & ".*")
                     InvokeOnControl(Nombre, Sub()
                                                 Nombre.Image = Bitmap.FromFile(DirectorioImg(0))
                                             End Sub)
@@ -56,7 +57,7 @@ Partial Public Class FormOpInsta
                                                              Form1.PictureDeluxe.Visible = False
                                                          End Sub)
                     InvokeOnControl(Form1.SeleccionImagen, Sub()
-                                                               Form1.SeleccionImagen.ImageLocation = DirectorioImg(0)
+                                                               Form1.SeleccionImagen.Image = LoadImageFile(DirectorioImg(0))
                                                            End Sub)
                     InvokeOnControl(Form1.SeleccionNombre, Sub()
                                                                Form1.SeleccionNombre.Text = TextBox1.Text
@@ -148,9 +149,9 @@ Partial Public Class FormOpInsta
     Private Sub GridView3_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles GridView3.RowClick
         Try
             Dim RightC As MouseEventArgs = e
-            ' Column "_name1" holds the loader folder name. The "No_Info_Load" placeholder is
+            ' The name column holds the loader folder name. The "No_Info_Load" placeholder is
             ' excluded so the delete button never targets it.
-            NombreForge = GridView3.GetRowCellValue(e.RowHandle, "_name1").ToString
+            NombreForge = GridView3.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359673)).ToString
 
             If NombreForge <> "No_Info_Load" Then
                 InvokeOnControl(BotonDelForge, Sub()
@@ -366,7 +367,7 @@ Partial Public Class FormOpInsta
 
             ' The name is kept exactly as shown, suffix included, because the enable, disable and
             ' delete handlers build the file path from it.
-            NombreModDesactivar = GridView1.GetRowCellValue(e.RowHandle, "_name1").ToString
+            NombreModDesactivar = GridView1.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359673)).ToString
 
             If NombreModDesactivar <> "No_Info_Load" Then
                 InvokeOnControl(BotonDelMod, Sub()
@@ -428,9 +429,9 @@ Partial Public Class FormOpInsta
             InvokeOnControl(BotonDelMod, Sub()
                                              BotonDelMod.Enabled = False
                                          End Sub)
-            ' The folder is rebuilt from the instance number and the combo selection. It must
-            ' resolve to the same folder the list was read from, or the rename misses the file.
-            Dim Carpetas As String = Form1.UbicacionActualApp & "\instances\Instance" + CStr(NumeroInstancia) & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\"
+            ' The folder is rebuilt from the instance folder and the combo selection, the same
+            ' folder the list was read from.
+            Dim Carpetas As String = InstanciaSelec & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\"
 
             Dim Nombre2 As String = NombreModDesactivar & ".disable"
 
@@ -441,8 +442,8 @@ Partial Public Class FormOpInsta
             ' rescanned.
             My.Computer.FileSystem.MoveFile(file_in, file_dis, True)
             With GridView1
-                .SetRowCellValue(.FocusedRowHandle, "_image1", pic_grid_unchecked())
-                .SetRowCellValue(.FocusedRowHandle, "_name1", Nombre2)
+                .SetRowCellValue(.FocusedRowHandle, StringResolver.GetString(1216359659), pic_grid_unchecked())
+                .SetRowCellValue(.FocusedRowHandle, StringResolver.GetString(1216359673), Nombre2)
             End With
         Catch ex As Exception
             ShowMessageBox("Exception occurred: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -459,14 +460,14 @@ Partial Public Class FormOpInsta
             InvokeOnControl(BotonDelMod, Sub()
                                              BotonDelMod.Enabled = False
                                          End Sub)
-            Dim Carpetas As String = Form1.UbicacionActualApp & "\instances\Instance" + CStr(NumeroInstancia) & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\"
-            Dim Nombre2 As String = NombreModDesactivar.Replace(".jar.disable", Nothing)
+            Dim Carpetas As String = InstanciaSelec & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\"
+            Dim Nombre2 As String = NombreModDesactivar.Replace(".jar.disable", ".jar")
             Dim file_in As String = Carpetas & NombreModDesactivar
-            Dim file_dis As String = Carpetas & NombreModDesactivar.Replace(".jar.disable", Nothing)
+            Dim file_dis As String = Carpetas & NombreModDesactivar.Replace(".jar.disable", ".jar")
             My.Computer.FileSystem.MoveFile(file_in, file_dis, True)
             With GridView1
-                .SetRowCellValue(.FocusedRowHandle, "_image1", pic_grid_enabled())
-                .SetRowCellValue(.FocusedRowHandle, "_name1", Nombre2)
+                .SetRowCellValue(.FocusedRowHandle, StringResolver.GetString(1216359659), pic_grid_enabled())
+                .SetRowCellValue(.FocusedRowHandle, StringResolver.GetString(1216359673), Nombre2)
             End With
         Catch ex As Exception
             ShowMessageBox("Exception occurred: " & ex.Message, "Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -474,7 +475,7 @@ Partial Public Class FormOpInsta
     End Sub
     Private Sub BotonDelMod_Click(sender As Object, e As EventArgs) Handles BotonDelMod.Click, BarButtonItem3.ItemClick
         Try
-            Dim Carpetas As String = Form1.UbicacionActualApp & "\instances\Instance" + CStr(NumeroInstancia) & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\"
+            Dim Carpetas As String = InstanciaSelec & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\"
             If ShowMessageBox("Do you want to delete the mod " & vbCr & NombreModDesactivar.Replace(".jar.disable", Nothing) & "?", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
                 InvokeOnControl(BotonActMod, Sub()
@@ -500,7 +501,7 @@ Partial Public Class FormOpInsta
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         ' The folder is created when missing so Process.Start always opens an existing folder in
         ' Explorer.
-        Dim ModsFolder As String = Form1.UbicacionActualApp & "\instances\Instance" & CStr(NumeroInstancia) & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\")
+        Dim ModsFolder As String = InstanciaSelec & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\")
         If My.Computer.FileSystem.DirectoryExists(ModsFolder) Then
             Process.Start(ModsFolder)
         Else
@@ -513,9 +514,9 @@ Partial Public Class FormOpInsta
     Private Sub GridControl1_DragDrop(sender As Object, e As DragEventArgs) Handles GridControl1.DragDrop
 
         Try
+            RutasMods = CType(e.Data.GetData(System.Windows.Forms.DataFormats.FileDrop), String())
             If BackgroundWorker11.IsBusy Then BackgroundWorker11.CancelAsync()
             BackgroundWorker11.RunWorkerAsync()
-            RutasMods = CType(e.Data.GetData(System.Windows.Forms.DataFormats.FileDrop), String())
 
         Catch
         End Try
@@ -542,7 +543,7 @@ Partial Public Class FormOpInsta
                 ' loop.
                 If Path.GetExtension(i2).ToLower.Length > 0 Then
                     Dim NombreArchivo As String = Path.GetFileName(i2)
-                    Dim filepath As String = Form1.UbicacionActualApp & "\instances\Instance" + CStr(NumeroInstancia) & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\" & NombreArchivo
+                    Dim filepath As String = InstanciaSelec & "\.minecraft\" & ComboModsCarpeta.SelectedItem.ToString.Replace("/", "\") & "\" & NombreArchivo
 
                     My.Computer.FileSystem.CopyFile(i2, filepath, True)
                 End If
@@ -595,7 +596,7 @@ Partial Public Class FormOpInsta
         listaSavePeso.Clear()
         listaSaveFecha.Clear()
         SaveNombre = Nothing
-        Dim DirectorioWorld As String = InstanciaSelec + "\.minecraft\saves"
+        Dim DirectorioWorld As String = InstanciaSelec & StringResolver.GetString(1216474194)
         ' Creating the saves folder when missing lets the scan run over an empty folder instead of
         ' failing.
         If Not My.Computer.FileSystem.DirectoryExists(DirectorioWorld) Then Directory.CreateDirectory(DirectorioWorld)
@@ -604,6 +605,7 @@ Partial Public Class FormOpInsta
         Dim SizeSaveString As String = Nothing
         Dim ContadorIcon As Int32 = 0
         Dim DirectorioSave As New IO.DirectoryInfo(DirectorioWorld)
+        ReDim imgPictures(DirectorioSave.GetDirectories.Length)
 
         For Each subdir In DirectorioSave.GetDirectories
 
@@ -619,8 +621,8 @@ Partial Public Class FormOpInsta
             If My.Computer.FileSystem.FileExists(DirectorioWorld & "\" & subdir.Name & "\icon.png") Then
 
                 Dim RutaIcon As String = DirectorioWorld & "\" & subdir.Name & "\icon.png"
-                ' imgPictures is indexed by ContadorIcon in step with the lists. It must already
-                ' have at least one slot per world folder.
+                ' imgPictures is indexed by ContadorIcon in step with the lists. It is sized above
+                ' with one slot per world folder.
                 imgPictures(ContadorIcon) = LoadImageFile(RutaIcon)
 
 

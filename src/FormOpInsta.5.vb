@@ -144,14 +144,14 @@ Partial Public Class FormOpInsta
     Private Sub BackgroundWorker6_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker6.DoWork
         Try
             Dim origenFolder As String = InstanciaSelec & StringResolver.GetString(1216474194)
-            If My.Computer.FileSystem.DirectoryExists(origenFolder & SaveNombre) Then
+            If My.Computer.FileSystem.DirectoryExists(I.Path.Combine(origenFolder, SaveNombre)) Then
                 Dim contador As Integer = 1
                 While contador <= 100
                     ' Takes the first numbered copy name from 1 to 100 that is free. For example,
                     ' with copies 1 and 2 present, the new copy gets 3. If all 100 exist, nothing
                     ' is copied and no message is shown.
-                    If My.Computer.FileSystem.DirectoryExists(origenFolder & SaveNombre & StringResolver.GetString(1216474069) & contador.ToString) = False Then
-                        My.Computer.FileSystem.CopyDirectory(origenFolder & SaveNombre, origenFolder & SaveNombre & StringResolver.GetString(1216474069) & contador.ToString, True)
+                    If My.Computer.FileSystem.DirectoryExists(I.Path.Combine(origenFolder, SaveNombre & StringResolver.GetString(1216474069) & contador.ToString)) = False Then
+                        My.Computer.FileSystem.CopyDirectory(I.Path.Combine(origenFolder, SaveNombre), I.Path.Combine(origenFolder, SaveNombre & StringResolver.GetString(1216474069) & contador.ToString), True)
                         Exit While
                     Else
                         contador += 1
@@ -174,7 +174,7 @@ Partial Public Class FormOpInsta
 
     Private Sub BackgroundWorker7_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker7.DoWork
         Try
-            AppHelpers.DeleteDirectoryToRecycleBin(InstanciaSelec & StringResolver.GetString(1216474194) & SaveNombre)
+            AppHelpers.DeleteDirectoryToRecycleBin(I.Path.Combine(InstanciaSelec & StringResolver.GetString(1216474194), SaveNombre))
             ' Set only after DeleteDirectoryToRecycleBin returns without throwing. The click
             ' handler cleared it beforehand.
             MsgSave = True
@@ -202,15 +202,15 @@ Partial Public Class FormOpInsta
 
     Private Sub BackgroundWorker8_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker8.DoWork
         Dim origenFolder As String = InstanciaSelec & StringResolver.GetString(1216474194)
-        If My.Computer.FileSystem.DirectoryExists(origenFolder & SaveNombre) Then
+        If My.Computer.FileSystem.DirectoryExists(I.Path.Combine(origenFolder, SaveNombre)) Then
             Dim zippy As New ZipFile()
             Try
                 ' The archive is written into the saves folder next to the world. Its name is the
                 ' world name plus the same suffix that BackgroundWorker3 uses to tell a zip pack
                 ' from a folder.
-                zippy.AddDirectory(origenFolder & SaveNombre & StringResolver.GetString(1216403910))
+                zippy.AddDirectory(I.Path.Combine(origenFolder, SaveNombre))
                 zippy.Comment = StringResolver.GetString(1216473942)
-                zippy.Save(origenFolder & SaveNombre & StringResolver.GetString(1216473753))
+                zippy.Save(I.Path.Combine(origenFolder, SaveNombre & StringResolver.GetString(1216473753)))
                 MsgSave = True
             Catch
                 MsgSave = False
@@ -253,20 +253,21 @@ Partial Public Class FormOpInsta
         listaResourceDescrip.Clear()
         ResourceNombre = Nothing
         ' The folder is created when missing, so the listing below never fails on a new instance.
-        Dim origenFolder As String = InstanciaSelec & StringResolver.GetString(1216473839)
+        Dim origenFolder As String = InstanciaSelec & StringResolver.GetString(1216473485)
         If My.Computer.FileSystem.DirectoryExists(origenFolder) = False Then
             I.Directory.CreateDirectory(origenFolder)
         End If
         ' contadorImagenes runs on across both loops, folders first and then zips, so
         ' listaResourcePictures(n) matches listaResourceNombre(n). The pictures are assigned by
-        ' index, not added, so that collection must already have a slot for every folder and zip.
+        ' index, not added; that collection is sized with a slot for every folder and file.
         Dim contadorImagenes As Integer = 0
         Dim directorioInfo0 = New I.DirectoryInfo(origenFolder)
         Dim directorioInfo = directorioInfo0.GetDirectories
+        ReDim listaResourcePictures(directorioInfo.Length + directorioInfo0.GetFiles.Length)
         GetData()
         For Each resource In directorioInfo
             ' Two name lists are kept. The stripped name is only for display. The raw name goes to
-            ' Column3, and TileView2_Click copies it into ResourceNombre for the delete path, so
+            ' TileViewColumn3, and TileView2_Click copies it into ResourceNombre for the delete path, so
             ' file operations must keep using the raw one.
             listaResourceNombre.Add(AppHelpers.StripMarkers(resource.Name))
             listaResourceNombreFull.Add(resource.Name)
@@ -331,18 +332,18 @@ Partial Public Class FormOpInsta
                 For Each resourceName In listaResourceNombre
                     TileView2.AddNewRow()
                     TileView2.UpdateCurrentRow()
-                    TileView2.SetRowCellValue(TileView2.RowCount - 1, Column1, resourceName)
-                    TileView2.SetRowCellValue(TileView2.RowCount - 1, Column2, listaResourceDescrip(contador))
-                    TileView2.SetRowCellValue(TileView2.RowCount - 1, Column3, listaResourceNombreFull(contador))
-                    TileView2.SetRowCellValue(TileView2.RowCount - 1, Column6, listaResourcePictures(contador))
+                    TileView2.SetRowCellValue(TileView2.RowCount - 1, TileViewColumn1, resourceName)
+                    TileView2.SetRowCellValue(TileView2.RowCount - 1, TileViewColumn2, listaResourceDescrip(contador))
+                    TileView2.SetRowCellValue(TileView2.RowCount - 1, TileViewColumn3, listaResourceNombreFull(contador))
+                    TileView2.SetRowCellValue(TileView2.RowCount - 1, TileViewColumn4, listaResourcePictures(contador))
 
                     contador += 1
                 Next
             Else
                 TileView2.AddNewRow()
                 TileView2.UpdateCurrentRow()
-                TileView2.SetRowCellValue(TileView2.RowCount - 1, Column1, StringResolver.GetString(1216473667))
-                TileView2.SetRowCellValue(TileView2.RowCount - 1, Column6, ImageResources.DefaultPicture())
+                TileView2.SetRowCellValue(TileView2.RowCount - 1, TileViewColumn1, StringResolver.GetString(1216473667))
+                TileView2.SetRowCellValue(TileView2.RowCount - 1, TileViewColumn4, ImageResources.DefaultPicture())
             End If
             TileView2.FocusedRowHandle = 0
         Catch
@@ -355,13 +356,13 @@ Partial Public Class FormOpInsta
             Dim ArgumentoClick = CType(e, MouseEventArgs)
             Dim ClickPosicion As TileViewHitInfo = TileView2.CalcHitInfo(ArgumentoClick.Location)
             If ClickPosicion.InItem Then
-                If TileView2.GetRowCellValue(ClickPosicion.RowHandle, Column1).ToString = StringResolver.GetString(1216473667) Then
+                If TileView2.GetRowCellValue(ClickPosicion.RowHandle, TileViewColumn1).ToString = StringResolver.GetString(1216473667) Then
                     AppHelpers.InvokeOnControl(BotonEliminarRes, New MethodInvoker(Sub() BotonEliminarRes.Enabled = False))
                 Else
                     AppHelpers.InvokeOnControl(BotonEliminarRes, New MethodInvoker(Sub() BotonEliminarRes.Enabled = True))
-                    ' The raw name from Column3 is stored, not the stripped caption, because it is
+                    ' The raw name from TileViewColumn3 is stored, not the stripped caption, because it is
                     ' joined to the folder path when deleting.
-                    ResourceNombre = TileView2.GetRowCellValue(ClickPosicion.RowHandle, Column3).ToString
+                    ResourceNombre = TileView2.GetRowCellValue(ClickPosicion.RowHandle, TileViewColumn3).ToString
                 End If
             End If
         Catch EX As Exception
@@ -399,15 +400,15 @@ Partial Public Class FormOpInsta
             ' name includes it takes the file branch, where FileExists is false, nothing is
             ' removed and MsgResource stays False.
             If ResourceNombre.Contains(StringResolver.GetString(1216473753)) Then
-                If My.Computer.FileSystem.FileExists(origenFolder & ResourceNombre) = True Then
+                If My.Computer.FileSystem.FileExists(I.Path.Combine(origenFolder, ResourceNombre)) = True Then
                     ' Zip packs are deleted outright with File.Delete, while folder packs go to
                     ' the recycle bin.
-                    I.File.Delete(origenFolder & ResourceNombre)
+                    I.File.Delete(I.Path.Combine(origenFolder, ResourceNombre))
                     MsgResource = True
                 End If
             Else
-                If My.Computer.FileSystem.DirectoryExists(origenFolder & ResourceNombre) Then
-                    AppHelpers.DeleteDirectoryToRecycleBin(origenFolder & ResourceNombre)
+                If My.Computer.FileSystem.DirectoryExists(I.Path.Combine(origenFolder, ResourceNombre)) Then
+                    AppHelpers.DeleteDirectoryToRecycleBin(I.Path.Combine(origenFolder, ResourceNombre))
                     MsgResource = True
                 End If
             End If
@@ -434,6 +435,7 @@ Partial Public Class FormOpInsta
         Try
             If My.Computer.FileSystem.DirectoryExists(InstanciaSelec & StringResolver.GetString(1216473381)) Then
                 Dim group As GalleryItemGroup = GalleryControl1.Gallery.Groups(0)
+                group.Items.Clear()
                 AppHelpers.InvokeOnControl(GalleryControl1, New MethodInvoker(Sub() GalleryControl1.Gallery.BeginUpdate()))
                 For Each s As String In I.Directory.GetFiles(InstanciaSelec & StringResolver.GetString(1216473381))
                     ' Items start with no image and keep the full path in Tag. GetThumbnailImage
@@ -448,12 +450,11 @@ Partial Public Class FormOpInsta
 
     Private Sub GalleryControl1_Gallery_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs) Handles GalleryControl1.Gallery.ItemClick
         Try
-            ' The path is rebuilt from the caption plus a fixed suffix rather than taken from Tag,
-            ' so only files ending in that suffix open here. Others fail into the Catch.
-            NombreScreen = e.Item.Caption & StringResolver.GetString(1216399426)
-            Dim CarpetaLeer As String = InstanciaSelec & StringResolver.GetString(1216473381) & NombreScreen
-            ' Image.FromFile keeps the file locked until the Image is disposed.
-            AppHelpers.InvokeOnControl(PictureEdit1, New MethodInvoker(Sub() PictureEdit1.Image = Image.FromFile(CarpetaLeer)))
+            ' The file name is taken from the path kept in Tag.
+            NombreScreen = I.Path.GetFileName(CStr(e.Item.Tag))
+            Dim CarpetaLeer As String = I.Path.Combine(InstanciaSelec & StringResolver.GetString(1216473381), NombreScreen)
+            ' LoadImageFile does not keep the file locked, so it can still be deleted.
+            AppHelpers.InvokeOnControl(PictureEdit1, New MethodInvoker(Sub() PictureEdit1.Image = AppHelpers.LoadImageFile(CarpetaLeer)))
         Catch
         End Try
     End Sub
@@ -461,7 +462,7 @@ Partial Public Class FormOpInsta
     Private Sub GalleryControl1_Gallery_GetThumbnailImage(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.Gallery.GalleryThumbnailImageEventArgs) Handles GalleryControl1.Gallery.GetThumbnailImage
         Try
             ' 80×45 keeps a 16:9 ratio. An unreadable file leaves ThumbnailImage unset.
-            e.ThumbnailImage = e.CreateThumbnailImage(Image.FromFile(CStr(e.Item.Tag)), New Size(80, 45))
+            e.ThumbnailImage = e.CreateThumbnailImage(AppHelpers.LoadImageFile(CStr(e.Item.Tag)), New Size(80, 45))
         Catch
         End Try
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class FormOpInsta
     End Sub
 
     Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
-        Dim id As String = InstanciaSelec & StringResolver.GetString(1216473410)
+        Dim id As String = InstanciaSelec & StringResolver.GetString(1216473381)
         If FileIO.FileSystem.DirectoryExists(id) Then
             Process.Start(id)
         Else
@@ -41,8 +41,8 @@ Partial Public Class FormOpInsta
             ' Deletes only when a screenshot is chosen and its file still exists. Clearing the
             ' name makes a second click do nothing.
             If Not NombreScreen = Nothing Then
-                If FileIO.FileSystem.FileExists(InstanciaSelec & StringResolver.GetString(1216473381) & NombreScreen) Then
-                    File.Delete(InstanciaSelec & StringResolver.GetString(1216473381) & NombreScreen)
+                If FileIO.FileSystem.FileExists(Path.Combine(InstanciaSelec & StringResolver.GetString(1216473381), NombreScreen)) Then
+                    File.Delete(Path.Combine(InstanciaSelec & StringResolver.GetString(1216473381), NombreScreen))
                     NombreScreen = Nothing
                 End If
             End If
@@ -52,9 +52,9 @@ Partial Public Class FormOpInsta
     End Sub
 
     Private Sub BackgroundWorker4_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker4.DoWork
-        ' Any failure is swallowed here. UrlScreen then stays Nothing, and the completion handler
-        ' only re-enables the controls.
-        Try : PostToImgur(InstanciaSelec & StringResolver.GetString(1216473381) & NombreScreen, StringResolver.GetString(1216473231)) : Catch : End Try
+        ' A failure leaves UrlScreen as Nothing and hands its text to the completion handler,
+        ' which shows it and re-enables the controls.
+        Try : PostToImgur(Path.Combine(InstanciaSelec & StringResolver.GetString(1216473381), NombreScreen), StringResolver.GetString(1216473231)) : Catch ex As Exception : e.Result = ex.Message : End Try
     End Sub
 
     Private Sub BackgroundWorker4_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker4.RunWorkerCompleted
@@ -64,6 +64,8 @@ Partial Public Class FormOpInsta
             Clipboard.Clear()
             Clipboard.SetText(UrlScreen)
             FormImgur.ShowDialog()
+        ElseIf e.Result IsNot Nothing Then
+            AppHelpers.ShowMessageBox(StringResolver.GetString(1216358952) & CStr(e.Result), StringResolver.GetString(1216473440), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End If
 
         AppHelpers.InvokeOnControl(SimpleButton1, Sub() SimpleButton1.Enabled = True)
@@ -185,11 +187,8 @@ Partial Public Class FormOpInsta
             End If
             ' The info file is written even when no mod list was found, but not when an earlier
             ' step threw. The new InstaDev value is stored with the other two values.
-            Dim jso As JObject = New JObject()
-            jso.Add(StringResolver.GetString(1216399347), Form1.InstaCreado)
-            jso.Add(StringResolver.GetString(1216399118), Form1.InstaJugado)
-            jso.Add(StringResolver.GetString(1216399133), Form1.InstaDev)
-            AppHelpers.WriteTextFile(InstanciaSelec & StringResolver.GetString(1216413031), jso.ToString())
+            Dim jso As New ViewModelFactory.DatosInstancia With {.creado = Form1.InstaCreado, .jugado = Form1.InstaJugado, .developer = Form1.InstaDev}
+            AppHelpers.WriteTextFile(InstanciaSelec & StringResolver.GetString(1216413031), JsonConvert.SerializeObject(jso))
         Catch
         End Try
     End Sub

@@ -8,8 +8,8 @@ Imports System.IO
 ''' package, unpacks it and writes the instance settings.
 ''' </summary>
 Public Class FormProjectInstall
-    ' The pack JSON to install, and whether the last install finished.
-    Public Shared NombreInstallJson As String
+    ' The pack JSON to install (the launcher's modpack list address), and whether the last install finished.
+    Public Shared NombreInstallJson As String = Form1.JsonModpackList
     Public Shared ModpackInstallOk As Boolean
     ''' <summary>
     ''' Workers set this and completed handlers read it. Nothing means no error, and any text closes
@@ -30,8 +30,8 @@ Public Class FormProjectInstall
     Private InstanciaSelecSystem As String
     Private InstanciaSelec As String
     ''' <summary>
-    ''' This is read once when the form is built. The reset of Form1.nombreicono in Load and later
-    ''' icon picks do not change it.
+    ''' The icon picked in FormIconUniversal (Form1.nombreicono), taken when the install writes its
+    ''' settings.
     ''' </summary>
     Private NombreIcono2 As String = Form1.nombreicono
 
@@ -117,7 +117,7 @@ Public Class FormProjectInstall
     Private Sub BackgroundFinal_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundFinal.DoWork
         Dim Folder As String = InstanciaSelec & "\" & NombreFile
         ' This is a stamp taken from the current minute and hour and written as the Version field.
-        Dim NombreVersiones As String = Format(Now(), "mm") & " " & Format(Now(), "h").Replace(" ", Nothing).Replace(":", Nothing)
+        Dim NombreVersiones As String = Format(Now(), "mm") & " " & Format(Now(), "%h").Replace(" ", Nothing).Replace(":", Nothing)
         AppHelpers.InvokeOnControl(Me.LabelEstado, Sub() Me.LabelEstado.Text = "Hashing....")
         ' NombreFile comes from the downloaded JSON, so a name with ".." or a rooted path that
         ' resolves outside the instance folder is refused before hashing or unzipping.
@@ -149,13 +149,15 @@ Public Class FormProjectInstall
         Try
             AppHelpers.InvokeOnControl(Me.LabelEstado, Sub() Me.LabelEstado.Text = "Make Json....")
 
-            ' With no icon chosen, the instance uses the default TntIcon.png.
-            If NombreIcono2 = Nothing Then NombreIcono2 = "TntIcon.png"
+            ' With no icon chosen, the instance uses the default TntIcon.
+            NombreIcono2 = Form1.nombreicono
+            If NombreIcono2 = Nothing Then NombreIcono2 = "TntIcon"
 
-            Dim jsonObject3 = New JObject From {{"Name", TextBox1.Text}, {"Icon", NombreIcono2}}
+            Dim jsonObject3 = New ViewModelFactory.ClassInfoInsta With {.Nombre = TextBox1.Text, .Icono = NombreIcono2}
 
-            ' vnfi.json holds the display name and icon. Versiones.json goes with the game files.
-            AppHelpers.WriteTextFile(InstanciaSelecSystem & "\vnfi.json", jsonObject3.ToString)
+            ' The data folder's info file holds the display name and icon. Versiones.json goes with the game files.
+            System.IO.Directory.CreateDirectory(InstanciaSelecSystem)
+            AppHelpers.WriteTextFile(InstanciaSelecSystem & StringResolver.GetString(1216399603), JsonConvert.SerializeObject(jsonObject3))
 
             Dim jsonObject2 = New JObject From {{"Version", NombreVersiones}, {"InstalledModpacks", "True"}, {"isUpdate", False}}
             AppHelpers.WriteTextFile(InstanciaSelec & "\Versiones.json", jsonObject2.ToString)
@@ -163,7 +165,7 @@ Public Class FormProjectInstall
             ' A Nothing NombreModpack cannot be a dictionary key. The exception lands in the Catch
             ' below and both folders are removed.
             Dim values As New Dictionary(Of String, String) From {{NombreModpack, "ModpackUpdate"}}
-            Call AnalyticsReporter.SendEvent("https://discord.com/api/webhooks/WEBHOOK_ID/WEBHOOK_TOKEN", values)
+            Call AnalyticsReporter.SendEvent("Instalando Modpack", values)
         Catch ex As Exception
             TextoError = ex.Message & vbCrLf & "Error, problem generating json file."
             ' When the settings files fail, both instance folders are recycled so no half-built
@@ -186,7 +188,7 @@ Public Class FormProjectInstall
     Private Sub BackgroundFinal_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundFinal.RunWorkerCompleted
         Try
             ' Controls on the main panel are found by name plus instance number. Instance 3 uses
-            ' "BotonCubierto3" and "LabelText3".
+            ' "b_p3" and "l_p3".
             Dim NumeroControlIcon As DevExpress.XtraEditors.PictureEdit = CType(Form1.XtraScrollableControl1.Controls.Item("b_p" & NumeroInstancia), DevExpress.XtraEditors.PictureEdit)
             Dim NumeroLabel As DevExpress.XtraEditors.LabelControl = CType(Form1.XtraScrollableControl1.Controls.Item("l_p" & NumeroInstancia), DevExpress.XtraEditors.LabelControl)
             ' ProjectIntento is 1 on the first download and 2 after the one retry. A second
@@ -224,13 +226,12 @@ Public Class FormProjectInstall
                 Exit Sub
             End If
 
-            Dim files2 = System.IO.Directory.GetFiles(Form1.UbicacionActualApp & "\Multimc\instances\", NombreIcono2 & ".png")
+            Dim files2 = If(Directory.Exists(Form1.UbicacionActualApp & "\images\icon"), Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon", NombreIcono2 & ".*"), New String() {})
 
 
-            ' With no matching file, files2(0) throws. The Catch below reports it and the form
-            ' stays open.
-            Dim IconoNuevo As String = files2(0)
-            AppHelpers.InvokeOnControl(NumeroControlIcon, Sub() NumeroControlIcon.Image = AppHelpers.LoadImageFile(IconoNuevo))
+            ' With no matching file in the icon library, the tile shows the default TntIcon.
+            Dim IconoNuevo As String = If(files2.Length > 0, files2(0), Nothing)
+            AppHelpers.InvokeOnControl(NumeroControlIcon, Sub() NumeroControlIcon.Image = If(IconoNuevo = Nothing, ImageResources.TntIcon, AppHelpers.LoadImageFile(IconoNuevo)))
             AppHelpers.InvokeOnControl(NumeroControlIcon, Sub() NumeroControlIcon.Tag = IconoNuevo)
             AppHelpers.InvokeOnControl(NumeroControlIcon, Sub() NumeroControlIcon.Visible = True)
             AppHelpers.InvokeOnControl(NumeroControlIcon, Sub() NumeroControlIcon.Select())
@@ -241,7 +242,7 @@ Public Class FormProjectInstall
             FormProjectInstall.ModpackInstallOk = True
             ' The form is hidden before the optional success message and closed after it.
             Me.Hide()
-            If Form1.Comportamiento(7) = "True" Then AppHelpers.ShowMessageBox("Modpack installed succes.", "", MessageBoxButtons.OK, MessageBoxIcon.None)
+            If Form1.Comportamiento(7) = StringResolver.GetString(1216399843) Then AppHelpers.ShowMessageBox("Modpack installed succes.", "", MessageBoxButtons.OK, MessageBoxIcon.None)
             Me.Close()
         Catch ex As Exception
             AppHelpers.ShowMessageBox(ex.Message, "Error Installing Modpack.", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -302,10 +303,10 @@ Public Class FormProjectInstall
                     Exit Sub
                 End If
                 NumeroInstancia = NumeroDontInstance1
-                ' Each instance number gets two folders. Number 3 gives "...\instances\VNF3" for
-                ' vnfi.json and "...\instances\3" for the unpacked game files.
-                InstanciaSelecSystem = Form1.UbicacionActualApp & "\Multimc\instances\VNF" & NumeroDontInstance1
-                InstanciaSelec = Form1.UbicacionActualApp & "\Multimc\instances\" & NumeroDontInstance1
+                ' Each instance number gets two folders: the data folder for the name and icon, and
+                ' the instance folder for the unpacked game files.
+                InstanciaSelecSystem = Form1.UbicacionActualApp & StringResolver.GetString(1216400024) & NumeroDontInstance1
+                InstanciaSelec = Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & NumeroDontInstance1
                 Dim NombreInstall = FormProjectInstall.NombreInstallJson
                 ' The raw text is kept in JsonLeido so BackgroundLoad2 can re-parse it for each
                 ' selection without downloading again.
@@ -411,7 +412,7 @@ Public Class FormProjectInstall
         ProjectList.Clear()
         TextoError = Nothing
         If AppHelpers.IsOnline Then
-            ' An existing VNF folder means the number is taken, so nothing is overwritten. The
+            ' An existing data folder means the number is taken, so nothing is overwritten. The
             ' numbered folder is recycled and recreated empty instead.
             If My.Computer.FileSystem.DirectoryExists(InstanciaSelecSystem) Then
                 TextoError = "Error, there is already a modpack installed, please try with another name."

@@ -133,7 +133,7 @@ Public Class FormUpdaterModpack
         IntentoDescarga = 1
         ListaModsDescargar.Clear()
 
-        FolderInstancia = Form1.UbicacionActualApp & "\Minecraft\" & Form1.ModpackPlay
+        FolderInstancia = Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & Form1.ModpackPlay
         Dim UriApp As String = FolderInstancia & "\updater.jar"
         Try
             Dim UpdatersJson As UpdateModpack = JsonConvert.DeserializeObject(Of UpdateModpack)(Form1.JsonLeidoUpdater)
@@ -313,17 +313,17 @@ Public Class FormUpdaterModpack
                 For Each borrarMod As Borrar In UpdatersJson.borrar
                     Select Case borrarMod.tipo
                         Case "archivo"
-                            ' The target is FolderInstancia & "\Minecraft\" & ruta & nombre, so a
-                            ' non-empty ruta must end with a separator. For example, ruta "mods\"
-                            ' and nombre "a.jar" give "...\Minecraft\mods\a.jar".
-                            If EstaDentroDe(FolderInstancia & "\Minecraft\", FolderInstancia & "\Minecraft\" & Replace(borrarMod.ruta, "\mods", "\mods") & borrarMod.nombre) AndAlso My.Computer.FileSystem.FileExists(FolderInstancia & "\Minecraft\" & Replace(borrarMod.ruta, "\mods", "\mods") & borrarMod.nombre) Then
+                            ' The target is FolderInstancia & "\.minecraft\" & ruta & nombre, so a
+                            ' non-empty ruta must end with a separator. For example, ruta "mods/"
+                            ' and nombre "a.jar" give "...\.minecraft\mods\a.jar".
+                            If EstaDentroDe(FolderInstancia & "\.minecraft\", FolderInstancia & "\.minecraft\" & Replace(borrarMod.ruta, "/", "\") & borrarMod.nombre) AndAlso My.Computer.FileSystem.FileExists(FolderInstancia & "\.minecraft\" & Replace(borrarMod.ruta, "/", "\") & borrarMod.nombre) Then
                                 AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = "Borrando..." + borrarMod.nombre)
-                                File.Delete(FolderInstancia & "\Minecraft\" & Replace(borrarMod.ruta, "\mods", "\mods") & borrarMod.nombre)
+                                File.Delete(FolderInstancia & "\.minecraft\" & Replace(borrarMod.ruta, "/", "\") & borrarMod.nombre)
                             End If
                         Case "carpeta"
-                            If EstaDentroDe(FolderInstancia & "\Minecraft\", FolderInstancia & "\Minecraft\" & Replace(borrarMod.ruta, "\mods", "\mods") & borrarMod.nombre) AndAlso My.Computer.FileSystem.DirectoryExists(FolderInstancia & "\Minecraft\" & Replace(borrarMod.ruta, "\mods", "\mods") & borrarMod.nombre) Then
+                            If EstaDentroDe(FolderInstancia & "\.minecraft\", FolderInstancia & "\.minecraft\" & Replace(borrarMod.ruta, "/", "\") & borrarMod.nombre) AndAlso My.Computer.FileSystem.DirectoryExists(FolderInstancia & "\.minecraft\" & Replace(borrarMod.ruta, "/", "\") & borrarMod.nombre) Then
                                 AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = "Borrando..." + borrarMod.nombre)
-                                AppHelpers.DeleteDirectoryToRecycleBin(FolderInstancia & "\Minecraft\" & Replace(borrarMod.ruta, "\mods", "\mods") & borrarMod.nombre)
+                                AppHelpers.DeleteDirectoryToRecycleBin(FolderInstancia & "\.minecraft\" & Replace(borrarMod.ruta, "/", "\") & borrarMod.nombre)
 
                             End If
 
@@ -332,23 +332,23 @@ Public Class FormUpdaterModpack
                 For Each descargaMod As Descargar In UpdatersJson.descargar
                     Select Case descargaMod.tipo
                         Case "archivo"
-                            If EstaDentroDe(FolderInstancia & "\descargas\", FolderInstancia & "\descargas\" & descargaMod.nombre) AndAlso EstaDentroDe(FolderInstancia & "\Minecraft\", FolderInstancia & "\Minecraft\" & Replace(descargaMod.ruta, "\mods", "\mods") & descargaMod.nombre) AndAlso My.Computer.FileSystem.FileExists(FolderInstancia & "\descargas\" & descargaMod.nombre) Then
+                            If EstaDentroDe(FolderInstancia & "\descargas\", FolderInstancia & "\descargas\" & descargaMod.nombre) AndAlso EstaDentroDe(FolderInstancia & "\.minecraft\", FolderInstancia & "\.minecraft\" & Replace(descargaMod.ruta, "/", "\") & descargaMod.nombre) AndAlso My.Computer.FileSystem.FileExists(FolderInstancia & "\descargas\" & descargaMod.nombre) Then
                                 AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = "Copiando.. " + descargaMod.nombre)
-                                My.Computer.FileSystem.CopyFile(FolderInstancia & "\descargas\" & descargaMod.nombre, FolderInstancia & "\Minecraft\" & Replace(descargaMod.ruta, "\mods", "\mods") & descargaMod.nombre, True)
+                                My.Computer.FileSystem.CopyFile(FolderInstancia & "\descargas\" & descargaMod.nombre, FolderInstancia & "\.minecraft\" & Replace(descargaMod.ruta, "/", "\") & descargaMod.nombre, True)
                             End If
                         Case "zip"
                             ' Only the target folder is checked against the Minecraft folder here.
                             ' The entries inside the archive are not checked.
-                            If EstaDentroDe(FolderInstancia & "\descargas\", FolderInstancia & "\descargas\" & descargaMod.nombre) AndAlso EstaDentroDe(FolderInstancia & "\Minecraft\", FolderInstancia & "\Minecraft\" & Replace(descargaMod.ruta, "\mods", "\mods")) AndAlso My.Computer.FileSystem.FileExists(FolderInstancia & "\descargas\" & descargaMod.nombre) Then
+                            If EstaDentroDe(FolderInstancia & "\descargas\", FolderInstancia & "\descargas\" & descargaMod.nombre) AndAlso EstaDentroDe(FolderInstancia & "\.minecraft\", FolderInstancia & "\.minecraft\" & Replace(descargaMod.ruta, "/", "\")) AndAlso My.Computer.FileSystem.FileExists(FolderInstancia & "\descargas\" & descargaMod.nombre) Then
                                 AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = "Extrayendo.. " + descargaMod.nombre)
-                                AppHelpers.ExtractZipArchive(FolderInstancia & "\descargas\" & descargaMod.nombre, FolderInstancia & "\Minecraft\" & Replace(descargaMod.ruta, "\mods", "\mods"))
+                                AppHelpers.ExtractZipArchive(FolderInstancia & "\descargas\" & descargaMod.nombre, FolderInstancia & "\.minecraft\" & Replace(descargaMod.ruta, "/", "\"))
                             End If
                     End Select
                 Next
                 If DescargarModificado = Nothing Then
                 Else
                     If My.Computer.FileSystem.FileExists(DescargarModificado) Then
-                        AppHelpers.ExtractZipArchive(DescargarModificado, FolderInstancia & "\Minecraft\")
+                        AppHelpers.ExtractZipArchive(DescargarModificado, FolderInstancia & "\.minecraft\")
                     End If
                 End If
 
@@ -386,6 +386,7 @@ Public Class FormUpdaterModpack
                             Next
                             .Start()
                         End With
+                        Exit Sub
                     End If
                 Case 2
                     If ListaModsDescargar.Count = 0 Then

@@ -135,6 +135,13 @@ Partial Public Class FormVanilla
 
     Private Sub Downloader_Completed(sender As Object, e As EventArgs) Handles Downloader.Completed
 
+        ' The downloader raises Completed on its own thread; the steps below open dialogs, close the
+        ' form and start the final workers, so they run on the form's thread.
+        If Me.InvokeRequired Then
+            Me.Invoke(New EventHandler(AddressOf Downloader_Completed), sender, e)
+            Exit Sub
+        End If
+
         ' Etiqueta estado
         AppHelpers.InvokeOnControl(
                 LabelEstado, New System.Windows.Forms.MethodInvoker(Sub() LabelEstado.Text = String.Format(Language.Label_1622312251_Descarga_completa___Archivos__0_, Downloader.Files.Count.ToString)))
@@ -153,7 +160,7 @@ Partial Public Class FormVanilla
         MinecraftVersionLoader.ErrorMessage = Nothing
 
         Select Case Plataforma
-            Case Language.Label_1622311861_Bukkit_Vanilla
+            Case StringResolver.GetString(1216358383)
                 If BgFinalVanilla.IsBusy = True Then
                     BgFinalVanilla.CancelAsync()
                 End If
@@ -161,7 +168,7 @@ Partial Public Class FormVanilla
 
             Case Language.Label_1622311970_Cliente_Vanilla
 
-            Case Language.Label_1622312001_Cliente_Forge
+            Case StringResolver.GetString(1216358170)
                 Dim CarpetaInstaladora As String = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion
 
                 ' Cambio la señal de progreso
@@ -174,15 +181,15 @@ Partial Public Class FormVanilla
 
                 Dim Informacion As FileInfo
 
-                ArchivoJar = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + Language.Label_1622311964_Vanilla + MinecraftVersionLoader.ServerUrl
+                ArchivoJar = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl
 
                 Informacion = My.Computer.FileSystem.GetFileInfo(ArchivoJar)
-                If Informacion.Length > CLng(Language.key1) Then
-                    ' Continúa si el archivo es verdadero
+                If Not Informacion.Exists OrElse Informacion.Length > CLng(Language.key1) Then
+                    ' Continúa si el archivo es verdadero; si no se descargó, el aviso de abajo lo dice
                 Else
 
                     ' Elimina el archivo falso.
-                    File.Delete(MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + Language.Label_1622311964_Vanilla + MinecraftVersionLoader.ServerUrl)
+                    File.Delete(MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl)
 
                     ' Limpia la lista de archivos para descargar
                     MinecraftVersionLoader.DownloadUrls.Clear()
@@ -192,7 +199,7 @@ Partial Public Class FormVanilla
                     With Downloader
                         'Limpia lo que tenga dentro
                         .Files.Clear()
-                        .LocalDirectory = CarpetaInstaladora + Language.Label_1622311964_Vanilla
+                        .LocalDirectory = CarpetaInstaladora + StringResolver.GetString(1216403910)
 
                         ' Vuelve añadir
                         For Each _FileUrl As String In MinecraftVersionLoader.DownloadUrls
@@ -222,16 +229,16 @@ Partial Public Class FormVanilla
                                          StringResolver.GetString(1216357960))
 
                 Dim Origen As String = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216357955)
-                Dim Destino As String = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + Language.Label_1622311964_Vanilla + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216357973)
+                Dim Destino As String = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216403910) + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216357973)
 
-                My.Computer.FileSystem.MoveFile(Origen, Destino, True) ' Esto permite sobreescribir el archivo
+                If File.Exists(Origen) Then My.Computer.FileSystem.MoveFile(Origen, Destino, True) ' Esto permite sobreescribir el archivo
 
                 Try
 
                     ' Ejecutando el archivo la primera vez
 
-                    If My.Computer.FileSystem.FileExists(CarpetaInstaladora + Language.Label_1622311964_Vanilla + MinecraftVersionLoader.ServerUrl) Then
-                        System.Diagnostics.Process.Start(CarpetaInstaladora + Language.Label_1622311964_Vanilla + MinecraftVersionLoader.ServerUrl)
+                    If My.Computer.FileSystem.FileExists(CarpetaInstaladora + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl) Then
+                        System.Diagnostics.Process.Start(CarpetaInstaladora + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl)
                     Else
                         AppHelpers.ShowMessageBox(Language.Label_1622312309_Archivo_inexistente__no_se_creó_la_primera_vez__Borrando_el_directorio,
                                                   Language.Label_1622303255_ERROR_CRÍTICO,

@@ -24,7 +24,7 @@ Partial Public Class FormVanilla
             ' Resets the icon chosen in an earlier session, so a new installation starts with the
             ' default icon.
             Form1.rutaicono = Nothing
-            Form1.nombreicono = "EmeraldOreRandomColors.ico"
+            Form1.nombreicono = "EmeraldOreRandomColors"
 
             IconoModificado = False
             ' ErrorMessage is shared, and every RunWorkerCompleted handler closes the form when it
@@ -328,7 +328,7 @@ Partial Public Class FormVanilla
             Select Case Plataforma
                 Case "Fabric"
 
-                Case "Forge"
+                Case StringResolver.GetString(1216358170)
                     If BackVersionesForge.IsBusy Then
                         BackVersionesForge.CancelAsync()
                     End If
@@ -402,10 +402,8 @@ Partial Public Class FormVanilla
                     ' Clears the previous queue so that a repeated install does not fetch the last
                     ' run's files again.
                     .Files.Clear()
-                    ' No separator is added between the parts, so InstallDirectory must end with
-                    ' one. For example, "C:\Games\" plus "1.20.1" gives
-                    ' "C:\Games\1.20.1\.minecraft".
-                    .LocalDirectory = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & "\.minecraft"
+                    ' The same game folder the Forge path and the version installer download into.
+                    .LocalDirectory = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910)
                     For Each Url As String In MinecraftVersionLoader.DownloadUrls
                         .Files.Add(New FileDownloaderPRO.DownloadFile(Url))
                     Next
@@ -427,15 +425,17 @@ Partial Public Class FormVanilla
         Dim ModpackBuildHash As String = Format(Now, "dd/MM/yyyy") & "-" & Format(Now, "HH:mm:ss").Replace(":", Nothing).Replace("/", Nothing)
 
         Try
-            ' ForgeVersionUrl is used as a folder path that already ends in a separator, because
-            ' "Extraccion.zip" and "complement.json" are appended to it directly.
-            ProfileWriter.WriteLaunchConfig(MinecraftVersionLoader.ForgeVersionUrl & "Extraccion.zip", MinecraftVersionLoader.SelectedVersion)
+            ' The instance folder and its data folder (name and icon) are what the main window lists.
+            Directory.CreateDirectory(MinecraftVersionLoader.ForgeVersionUrl)
+            Directory.CreateDirectory(MinecraftVersionLoader.OptifineVersionUrl)
+            ' ForgeVersionUrl ends in the slot number, so the file name gets its own separator.
+            ProfileWriter.WriteLaunchConfig(MinecraftVersionLoader.ForgeVersionUrl & "\Extraccion.zip", MinecraftVersionLoader.SelectedVersion)
 
             Dim origen As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & "\NoEliminar.ini"
-            Dim destino As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & "\.minecraft" & MinecraftVersionLoader.SelectedVersion & "\NoEliminar.ini"
+            Dim destino As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.SelectedVersion & "\NoEliminar.ini"
             ' overwrite:=True replaces a NoEliminar.ini already at the destination instead of
-            ' failing.
-            My.Computer.FileSystem.MoveFile(origen, destino, overwrite:=True)
+            ' failing. Nothing in the download makes the marker, so it is moved only when present.
+            If File.Exists(origen) Then My.Computer.FileSystem.MoveFile(origen, destino, overwrite:=True)
         Catch ex As Exception
             ' A failure while writing the config or moving the file sends both folders to the
             ' Recycle Bin. ErrorMessage carries the reason to RunWorkerCompleted, which shows it,
@@ -443,30 +443,24 @@ Partial Public Class FormVanilla
             AppHelpers.DeleteDirectoryToRecycleBin(MinecraftVersionLoader.ForgeVersionUrl)
             AppHelpers.DeleteDirectoryToRecycleBin(MinecraftVersionLoader.OptifineVersionUrl)
             MinecraftVersionLoader.ErrorMessage = ex.Message
-            Me.Close()
             Exit Sub
         End Try
 
         '####################### JSON DEL ICONO Y TEXTO #######################
         If Form1.nombreicono = Nothing Then
-            Form1.nombreicono = "EmeraldOreRandomColors.ico"
+            Form1.nombreicono = "EmeraldOreRandomColors"
         End If
 
 
-        Dim jsonObject_IconAndText As New JObject()
         ' If the name field was never clicked, the placeholder "Escribe el nombre" is saved as the
-        ' name.
-        jsonObject_IconAndText("text") = TextEditNombre.Text
-        jsonObject_IconAndText("icon") = Form1.nombreicono
-        AppHelpers.WriteTextFile(MinecraftVersionLoader.OptifineVersionUrl & "\IconAndText.json", jsonObject_IconAndText.ToString())
+        ' name. The file is the one the main window reads the name and icon from.
+        Dim jsonObject_IconAndText As New ViewModelFactory.ClassInfoInsta With {.Nombre = TextEditNombre.Text, .Icono = Form1.nombreicono}
+        AppHelpers.WriteTextFile(MinecraftVersionLoader.OptifineVersionUrl & StringResolver.GetString(1216399603), JsonConvert.SerializeObject(jsonObject_IconAndText))
         '################### JSON DEL COMPLEMENTO ##################
-        Dim jsonObject_Complement As New JObject()
-        jsonObject_Complement("Hash") = ModpackBuildHash
-        jsonObject_Complement("ModpackVersion") = "1.0"
-        ' Stored as JSON false, not as a number or a string.
-        jsonObject_Complement("TwitchProjectID") = False
+        ' The instance's dates, read when it is played; developer is stored as JSON false.
+        Dim jsonObject_Complement As New ViewModelFactory.DatosInstancia With {.creado = ModpackBuildHash, .jugado = StringResolver.GetString(1216399336), .developer = False}
 
-        AppHelpers.WriteTextFile(MinecraftVersionLoader.ForgeVersionUrl & "complement.json", jsonObject_Complement.ToString())
+        AppHelpers.WriteTextFile(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216413031), JsonConvert.SerializeObject(jsonObject_Complement))
 
         AppHelpers.InvokeOnControl(ProgressBarControl1, Sub()
                                                             ' 75 marks the files and metadata as written.
@@ -521,12 +515,15 @@ Partial Public Class FormVanilla
                 Exit Sub
             End If
 
-            ' With no matching file, GetFiles returns an empty array and RutaIconoFinal(0) throws
-            ' IndexOutOfRangeException. The Catch then shows the message and the form stays open.
-            Dim RutaIconoFinal As String() = Directory.GetFiles(Form1.UbicacionActualApp & "Data", Form1.nombreicono & ".ico")
-            Dim AltCardImagePath As String = RutaIconoFinal(0)
+            ' The icon comes from the icon library; with no file of that name (or no library) the
+            ' card shows the main window's default image.
+            Dim AltCardImagePath As String = Nothing
+            Try
+                AltCardImagePath = Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon", Form1.nombreicono & ".*")(0)
+            Catch
+            End Try
             AppHelpers.InvokeOnControl(AltCardImage, Sub()
-                                                         AltCardImage.Image = RutasIconos.IconoPeque(AltCardImagePath)
+                                                         AltCardImage.Image = If(AltCardImagePath Is Nothing, My.Resources.Imagenn0, RutasIconos.IconoPeque(AltCardImagePath))
                                                      End Sub)
             AppHelpers.InvokeOnControl(AltCardImage, Sub()
                                                          AltCardImage.Visible = True

@@ -189,7 +189,7 @@ Partial Class FormVanilla
         'GridColumn1
         '
         Me.GridColumn1.Caption = "MOD"
-        Me.GridColumn1.FieldName = "Mod"
+        Me.GridColumn1.FieldName = Global.StringResolver.GetString(1216359659)
         Me.GridColumn1.ImageOptions.Alignment = System.Drawing.StringAlignment.Center
         Me.GridColumn1.Name = "GridColumn1"
         Me.GridColumn1.Visible = True
@@ -201,7 +201,7 @@ Partial Class FormVanilla
         Me.GridColumn2.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GridColumn2.AppearanceCell.Options.UseFont = True
         Me.GridColumn2.Caption = "NAME"
-        Me.GridColumn2.FieldName = "Names_Mods"
+        Me.GridColumn2.FieldName = Global.StringResolver.GetString(1216359673)
         Me.GridColumn2.MinWidth = 138
         Me.GridColumn2.Name = "GridColumn2"
         Me.GridColumn2.Visible = True
@@ -215,13 +215,13 @@ Partial Class FormVanilla
         Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
         Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn3.Caption = "RELEASE"
-        Me.GridColumn3.FieldName = "Release"
+        Me.GridColumn3.FieldName = Global.StringResolver.GetString(1216359671)
         Me.GridColumn3.Name = "GridColumn3"
         '
         'GridColumn4
         '
         Me.GridColumn4.Caption = "URL"
-        Me.GridColumn4.FieldName = "Url"
+        Me.GridColumn4.FieldName = Global.StringResolver.GetString(1216359429)
         Me.GridColumn4.Name = "GridColumn4"
         '
         'Root
@@ -431,7 +431,7 @@ Partial Class FormVanilla
         '
         'ComboRelease
         '
-        Me.ComboRelease.EditValue = "RELEASE"
+        Me.ComboRelease.EditValue = "Stable"
         Me.ComboRelease.Enabled = False
         Me.ComboRelease.Location = New System.Drawing.Point(253, 97)
         Me.ComboRelease.Name = "ComboRelease"
@@ -443,7 +443,7 @@ Partial Class FormVanilla
         Me.ComboRelease.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboRelease.Properties.AppearanceDropDown.Options.UseFont = True
         Me.ComboRelease.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ComboRelease.Properties.Items.AddRange(New Object() {"RELEASE", "BETA", "ALPHA"})
+        Me.ComboRelease.Properties.Items.AddRange(New Object() {"Stable", "Snapshot", "All Versions"})
         Me.ComboRelease.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         Me.ComboRelease.Size = New System.Drawing.Size(100, 24)
         Me.ComboRelease.TabIndex = 180

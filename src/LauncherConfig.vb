@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Holds imported launcher settings until they are applied to Form1, and writes or resets the
 ''' settings that Form1 holds. The settings file is ConfiguracionMMDL.json in
-''' Form1.UbicacionActualApp.
+''' Form1.UbicacionActualApp, read back by Form1.BackgroundLoad.
 ''' </summary>
 Module LauncherConfig
     Public UniversalPath As String
@@ -43,7 +43,7 @@ Module LauncherConfig
     End Sub
 
     ''' <summary>
-    ''' Writes Form1's current settings and the settings panel positions to the JSON file, replacing
+    ''' Writes Form1's current settings and the icon positions to the JSON file, replacing
     ''' any existing file. Any exception is swallowed. The old file and both flags are then left as
     ''' they were, unless the failure happens after the writer is opened.
     ''' </summary>
@@ -74,84 +74,45 @@ Module LauncherConfig
             ' Backslashes in the files folder path become forward slashes, so the value contains
             ' no JSON escape sequences. For example, C:\Juegos is written as C:/Juegos. The other
             ' values are written exactly as held.
-            Lineas(1) = vbTab & """RutaArchivos""" & " : " & """" & Form1.RutaUniversal.Replace("\"c, "/"c) & ""","
-            Lineas(2) = vbTab & """Version""" & " : " & """" & Form1.VersionConf & ""","
-            Lineas(3) = vbTab & """Ubicacion""" & " : " & """" & Form1.Ubicacion & ""","
-            Lineas(4) = vbTab & """Launcher""" & " : " & """" & Form1.Launcher & ""","
-            Lineas(5) = vbTab & """RamMax""" & " : " & """" & Form1.RamMax & ""","
-            Lineas(6) = vbTab & """RamMin""" & " : " & """" & Form1.RamMin & ""","
-            Lineas(7) = vbTab & """JavaRuta""" & " : " & """" & Form1.JavaRuta & ""","
-            Lineas(8) = vbTab & """JavaArgum""" & " : " & """" & Form1.JavaArgum & ""","
-            Lineas(9) = vbTab & """Vista""" & " : " & """" & Form1.Vista & ""","
-            Lineas(10) = vbTab & """Comportamiento"" :"
+            Lineas(1) = vbTab & """rutaUni""" & " : " & """" & Form1.RutaUniversal.Replace("\"c, "/"c) & ""","
+            Lineas(2) = vbTab & """verCfg""" & " : " & """" & Form1.VersionConf & ""","
+            Lineas(3) = vbTab & """ubica""" & " : " & """" & Form1.Ubicacion & ""","
+            Lineas(4) = vbTab & """launch""" & " : " & """" & Form1.Launcher & ""","
+            Lineas(5) = vbTab & """ramMax""" & " : " & """" & Form1.RamMax & ""","
+            Lineas(6) = vbTab & """ramMin""" & " : " & """" & Form1.RamMin & ""","
+            Lineas(7) = vbTab & """javaR""" & " : " & """" & Form1.JavaRuta & ""","
+            Lineas(8) = vbTab & """javaA""" & " : " & """" & Form1.JavaArgum & ""","
+            Lineas(9) = vbTab & """vista""" & " : " & """" & Form1.Vista & ""","
+            Lineas(10) = vbTab & """comportamiento"" : ["
             Lineas(11) = vbTab & "{"
-            Lineas(12) = vbTab & vbTab & """Comportamiento_1"": """ & Form1.Comportamiento(1) & ""","
-            Lineas(13) = vbTab & vbTab & """Comportamiento_2"": """ & Form1.Comportamiento(2) & ""","
-            Lineas(14) = vbTab & vbTab & """Comportamiento_3"": """ & Form1.Comportamiento(3) & ""","
-            Lineas(15) = vbTab & vbTab & """Comportamiento_4"": """ & Form1.Comportamiento(4) & ""","
-            Lineas(16) = vbTab & vbTab & """Comportamiento_5"": """ & Form1.Comportamiento(5) & ""","
-            Lineas(17) = vbTab & vbTab & """Comportamiento_6"": """ & Form1.Comportamiento(6) & ""","
-            Lineas(18) = vbTab & vbTab & """Comportamiento_7"": """ & Form1.Comportamiento(7) & ""","
-            Lineas(19) = vbTab & vbTab & """Comportamiento_8"": """ & Form1.Comportamiento(8) & ""","
-            Lineas(20) = vbTab & vbTab & """Comportamiento_9"": """ & Form1.Comportamiento(9) & ""","
+            Lineas(12) = vbTab & vbTab & """comp1"": """ & Form1.Comportamiento(1) & ""","
+            Lineas(13) = vbTab & vbTab & """comp2"": """ & Form1.Comportamiento(2) & ""","
+            Lineas(14) = vbTab & vbTab & """comp3"": """ & Form1.Comportamiento(3) & ""","
+            Lineas(15) = vbTab & vbTab & """comp4"": """ & Form1.Comportamiento(4) & ""","
+            Lineas(16) = vbTab & vbTab & """comp5"": """ & Form1.Comportamiento(5) & ""","
+            Lineas(17) = vbTab & vbTab & """comp6"": """ & Form1.Comportamiento(6) & ""","
+            Lineas(18) = vbTab & vbTab & """comp7"": """ & Form1.Comportamiento(7) & ""","
+            Lineas(19) = vbTab & vbTab & """comp8"": """ & Form1.Comportamiento(8) & ""","
+            Lineas(20) = vbTab & vbTab & """comp9"": """ & Form1.Comportamiento(9) & ""","
             ' The last entry of the Comportamiento object has no trailing comma.
-            Lineas(21) = vbTab & vbTab & """Comportamiento_10"": """ & Form1.Comportamiento(10) & """"
-            Lineas(22) = vbTab & "},"
-            Lineas(23) = vbTab & """Designación"" :"
-            Lineas(24) = vbTab & "{"
+            Lineas(21) = vbTab & vbTab & """comp10"": """ & Form1.Comportamiento(10) & """"
+            Lineas(22) = vbTab & "}],"
+            Lineas(23) = vbTab & """instancias"" :"
+            Lineas(24) = vbTab & "["
             Lineas(25) = vbTab & "{"
 
-            ' Each value is the panel's location as one "X,Y" string. For example, a panel at (12,
-            ' 340) is written as "12,340". If no child has the given name, Controls(...) returns
-            ' Nothing and .Location throws. The save then stops before the file is opened, so the
-            ' existing file is kept.
-            Lineas(26) = vbTab & vbTab & """X_MMToolBar"": """ & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.X & "," & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.Y & ""","
-            Lineas(27) = vbTab & vbTab & """Y_MMToolBar"": """ & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.X & "," & Form1.XtraScrollableControl1.Controls("MMToolBar").Location.Y & ""","
-            Lineas(28) = vbTab & vbTab & """X_Estetica"": """ & Form1.XtraScrollableControl1.Controls("Estetica").Location.X & "," & Form1.XtraScrollableControl1.Controls("Estetica").Location.Y & ""","
-            Lineas(29) = vbTab & vbTab & """Y_Estetica"": """ & Form1.XtraScrollableControl1.Controls("Estetica").Location.X & "," & Form1.XtraScrollableControl1.Controls("Estetica").Location.Y & ""","
-            Lineas(30) = vbTab & vbTab & """X_Funcionalidades"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.Y & ""","
-            Lineas(31) = vbTab & vbTab & """Y_Funcionalidades"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades").Location.Y & ""","
-            Lineas(32) = vbTab & vbTab & """X_Funcionalidades_2"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.Y & ""","
-            Lineas(33) = vbTab & vbTab & """Y_Funcionalidades_2"": """ & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Funcionalidades_2").Location.Y & ""","
-            Lineas(34) = vbTab & vbTab & """X_Preferencias"": """ & Form1.XtraScrollableControl1.Controls("Preferencias").Location.X & "," & Form1.XtraScrollableControl1.Controls("Preferencias").Location.Y & ""","
-            Lineas(35) = vbTab & vbTab & """Y_Preferencias"": """ & Form1.XtraScrollableControl1.Controls("Preferencias").Location.X & "," & Form1.XtraScrollableControl1.Controls("Preferencias").Location.Y & ""","
-            Lineas(36) = vbTab & vbTab & """X_Sistema"": """ & Form1.XtraScrollableControl1.Controls("Sistema").Location.X & "," & Form1.XtraScrollableControl1.Controls("Sistema").Location.Y & ""","
-            Lineas(37) = vbTab & vbTab & """Y_Sistema"": """ & Form1.XtraScrollableControl1.Controls("Sistema").Location.X & "," & Form1.XtraScrollableControl1.Controls("Sistema").Location.Y & ""","
-            ' The Tamaño entries read the panel named "Windows".
-            Lineas(38) = vbTab & vbTab & """X_Tamaño"": """ & Form1.XtraScrollableControl1.Controls("Windows").Location.X & "," & Form1.XtraScrollableControl1.Controls("Windows").Location.Y & ""","
-            Lineas(39) = vbTab & vbTab & """Y_Tamaño"": """ & Form1.XtraScrollableControl1.Controls("Windows").Location.X & "," & Form1.XtraScrollableControl1.Controls("Windows").Location.Y & ""","
-            Lineas(40) = vbTab & vbTab & """X_Interfaz"": """ & Form1.XtraScrollableControl1.Controls("Interfaz").Location.X & "," & Form1.XtraScrollableControl1.Controls("Interfaz").Location.Y & ""","
-            Lineas(41) = vbTab & vbTab & """Y_Interfaz"": """ & Form1.XtraScrollableControl1.Controls("Interfaz").Location.X & "," & Form1.XtraScrollableControl1.Controls("Interfaz").Location.Y & ""","
-            Lineas(42) = vbTab & vbTab & """X_Mensaje"": """ & Form1.XtraScrollableControl1.Controls("Mensaje").Location.X & "," & Form1.XtraScrollableControl1.Controls("Mensaje").Location.Y & ""","
-            Lineas(43) = vbTab & vbTab & """Y_Mensaje"": """ & Form1.XtraScrollableControl1.Controls("Mensaje").Location.X & "," & Form1.XtraScrollableControl1.Controls("Mensaje").Location.Y & ""","
-            Lineas(44) = vbTab & vbTab & """X_Icono"": """ & Form1.XtraScrollableControl1.Controls("Icono").Location.X & "," & Form1.XtraScrollableControl1.Controls("Icono").Location.Y & ""","
-            Lineas(45) = vbTab & vbTab & """Y_Icono"": """ & Form1.XtraScrollableControl1.Controls("Icono").Location.X & "," & Form1.XtraScrollableControl1.Controls("Icono").Location.Y & ""","
-            Lineas(46) = vbTab & vbTab & """X_Descripcion"": """ & Form1.XtraScrollableControl1.Controls("Descripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("Descripcion").Location.Y & ""","
-            Lineas(47) = vbTab & vbTab & """Y_Descripcion"": """ & Form1.XtraScrollableControl1.Controls("Descripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("Descripcion").Location.Y & ""","
-            Lineas(48) = vbTab & vbTab & """X_Seguridad"": """ & Form1.XtraScrollableControl1.Controls("Seguridad").Location.X & "," & Form1.XtraScrollableControl1.Controls("Seguridad").Location.Y & ""","
-            Lineas(49) = vbTab & vbTab & """Y_Seguridad"": """ & Form1.XtraScrollableControl1.Controls("Seguridad").Location.X & "," & Form1.XtraScrollableControl1.Controls("Seguridad").Location.Y & ""","
-            Lineas(50) = vbTab & vbTab & """X_SubDescripcion"": """ & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.Y & ""","
-            Lineas(51) = vbTab & vbTab & """Y_SubDescripcion"": """ & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.X & "," & Form1.XtraScrollableControl1.Controls("SubDescripcion").Location.Y & ""","
-            Lineas(52) = vbTab & vbTab & """X_Perfil1"": """ & Form1.XtraScrollableControl1.Controls("Perfil1").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil1").Location.Y & ""","
-            Lineas(53) = vbTab & vbTab & """Y_Perfil1"": """ & Form1.XtraScrollableControl1.Controls("Perfil1").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil1").Location.Y & ""","
-            Lineas(54) = vbTab & vbTab & """X_Perfil2"": """ & Form1.XtraScrollableControl1.Controls("Perfil2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil2").Location.Y & ""","
-            Lineas(55) = vbTab & vbTab & """Y_Perfil2"": """ & Form1.XtraScrollableControl1.Controls("Perfil2").Location.X & "," & Form1.XtraScrollableControl1.Controls("Perfil2").Location.Y & ""","
-            Lineas(56) = vbTab & vbTab & """X_ModoDeJuego"": """ & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.X & "," & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.Y & ""","
-            Lineas(57) = vbTab & vbTab & """Y_ModoDeJuego"": """ & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.X & "," & Form1.XtraScrollableControl1.Controls("ModoDeJuego").Location.Y & ""","
-            Lineas(58) = vbTab & vbTab & """X_GeneraciónDeCarpetasAutomáticas"": """ & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.X & "," & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.Y & ""","
-            Lineas(59) = vbTab & vbTab & """Y_GeneraciónDeCarpetasAutomáticas"": """ & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.X & "," & Form1.XtraScrollableControl1.Controls("GeneraciónDeCarpetasAutomáticas").Location.Y & ""","
-            Lineas(60) = vbTab & vbTab & """X_GarvazaBuildTools"": """ & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.X & "," & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.Y & ""","
-            Lineas(61) = vbTab & vbTab & """Y_GarvazaBuildTools"": """ & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.X & "," & Form1.XtraScrollableControl1.Controls("GarvazaBuildTools").Location.Y & ""","
-            Lineas(62) = vbTab & vbTab & """X_ReparacionJavaJDK"": """ & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.X & "," & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.Y & ""","
-            Lineas(63) = vbTab & vbTab & """Y_ReparacionJavaJDK"": """ & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.X & "," & Form1.XtraScrollableControl1.Controls("ReparacionJavaJDK").Location.Y & ""","
-            Lineas(64) = vbTab & vbTab & """X_Backups"": """ & Form1.XtraScrollableControl1.Controls("Backups").Location.X & "," & Form1.XtraScrollableControl1.Controls("Backups").Location.Y & ""","
-            ' The last position entry has no trailing comma.
-            Lineas(65) = vbTab & vbTab & """Y_Backups"": """ & Form1.XtraScrollableControl1.Controls("Backups").Location.X & "," & Form1.XtraScrollableControl1.Controls("Backups").Location.Y & """"
-            Lineas(66) = vbTab & "},"
-            Lineas(67) = "'}'"
+            ' Each value is the location of icon N as one "X_Y" string, the form BackgroundLoad reads
+            ' back. For example, an icon at (12, 340) is written as "12_340". The last entry has no
+            ' trailing comma.
+            For i = 1 To 40
+                Dim Icono As Control = Form1.XtraScrollableControl1.Controls("b_p" & i)
+                Lineas(25 + i) = vbTab & vbTab & """instancia" & i & """: """ & Icono.Location.X & "_" & Icono.Location.Y & """" & If(i < 40, ",", "")
+            Next i
+            Lineas(66) = vbTab & "}"
+            Lineas(67) = vbTab & "]"
             Lineas(68) = "}"
-            ' The file is only opened once every line has been built. A failure while reading a
-            ' panel therefore never leaves a half-written file.
+            ' The file is only opened once every line has been built. A failure while reading an
+            ' icon therefore never leaves a half-written file.
             Objeto = New System.IO.StreamWriter(ConFiguracion)
             For i = 0 To 68
                 Objeto.WriteLine(Lineas(i))
@@ -174,8 +135,9 @@ Module LauncherConfig
         ' The version stored is the running assembly's version, not the one from any previous
         ' file.
         Form1.VersionConf = My.Application.Info.Version.ToString
-        Form1.Ubicacion = "SinDefinir"
-        Form1.Launcher = "SinDefinir"
+        ' The install path the settings window always stores, and no launcher chosen yet.
+        Form1.Ubicacion = StringResolver.GetString(1216399785)
+        Form1.Launcher = Nothing
         Form1.RamMax = "8192"
         Form1.RamMin = "512"
         Form1.JavaArgum = "Ninguno"

@@ -97,7 +97,9 @@ Module MinecraftVersionLoader
                     ' If o has no selection, ToString throws and the message ends up in
                     ' ErrorMessage.
                     Dim tv As String = o.SelectedItem.ToString()
-                    If tv = StringResolver.GetString(1216358302) Then
+                    ' The channels are told apart by position (release, second channel, all), since
+                    ' each form words its items in its own way.
+                    If o.SelectedIndex = 0 Then
 
                         Dim vec() As ViewModelFactory.Version1 = obj.versions
 
@@ -110,7 +112,7 @@ Module MinecraftVersionLoader
                             End If
 
                         Next
-                    ElseIf tv = StringResolver.GetString(1216358321) Then
+                    ElseIf o.SelectedIndex = 1 Then
 
                         Dim vec() As ViewModelFactory.Version1 = obj.versions
 
@@ -121,7 +123,7 @@ Module MinecraftVersionLoader
                             End If
 
                         Next
-                    ElseIf tv = StringResolver.GetString(1216358350) Then
+                    ElseIf o.SelectedIndex = 2 Then
 
                         Dim vec() As ViewModelFactory.Version1 = obj.versions
 
@@ -174,11 +176,9 @@ Module MinecraftVersionLoader
     End Sub
     Public Sub LoadForgeVersions(ByVal e As ComboBoxEdit)
         ErrorMessage = Nothing
-        ' This download and parse sit outside the Try, so failures here reach the caller instead
-        ' of ErrorMessage.
-        Dim toke1 As Newtonsoft.Json.Linq.JToken = Newtonsoft.Json.Linq.JObject.Parse(AppHelpers.DownloadText(StringResolver.GetString(1216803092)))(StringResolver.GetString(1216803195))
         Dim bz2 As New List(Of String)
         Try
+            Dim toke1 As Newtonsoft.Json.Linq.JToken = Newtonsoft.Json.Linq.JObject.Parse(AppHelpers.DownloadText(StringResolver.GetString(1216803092)))(StringResolver.GetString(1216803195))
             For Each dat In CType(toke1, Newtonsoft.Json.Linq.JObject).Properties()
                 Dim dato As String = dat.Name
                 If (dato.EndsWith(StringResolver.GetString(1216803190))) Then

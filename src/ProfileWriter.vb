@@ -28,12 +28,12 @@ Module ProfileWriter
         contents(5) = " ""javaArgs"": """ & _ramMax & " " & Form1.JavaArgum & ""","
         contents(6) = "   ""lastPlayed"": """ & DateTime.UtcNow.ToString("yyyy-MM-ddTHH\:mm\:ss.fffZ") & ""","
         contents(7) = "   ""loaderVersion"": """ & asdd & ""","
-        contents(8) = "   ""game"": """ & asdd & ""","
+        contents(8) = "   ""game"": """ & asdd & """"
         contents(9) = " },"
         contents(10) = " ""schema"": 3"
         contents(11) = "}"
         contents(12) = ""
-        contents(13) = "}"
+        contents(13) = ""
         Dim installer As StreamWriter = New StreamWriter(qwer)
         Dim Index As Integer = 0
         Do
@@ -155,7 +155,7 @@ Module ProfileWriter
         Dim contents As String() = New String(8) {}
         contents(0) = "{"
         contents(1) = " ""profiles"": {"
-        contents(2) = "   ""(Default)"": { ""gameDir"": """ & AppState.LastFile & ""","
+        contents(2) = "   ""(Default)"": { ""gameDir"": " & JsonConvert.ToString(AppState.LastFile) & ","
         contents(3) = "   },"
         contents(4) = ""
         contents(5) = " },"

@@ -199,6 +199,24 @@ Namespace DevExpress.XtraEditors
         Public Property AllowMdiBar As Boolean
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public ReadOnly Property Appearance As New AppearanceObject()
+
+        ''' <summary>The designer's stored background image; shown as the BackgroundImage.</summary>
+        Public Property BackgroundImageStore As Image
+            Get
+                Return Me.BackgroundImage
+            End Get
+            Set(value As Image)
+                Me.BackgroundImage = value
+            End Set
+        End Property
+        Public Property BackgroundImageLayoutStore As ImageLayout
+            Get
+                Return Me.BackgroundImageLayout
+            End Get
+            Set(value As ImageLayout)
+                Me.BackgroundImageLayout = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>Shared members of the editors: EditValue, Properties hookup, StyleController, MenuManager.</summary>
@@ -228,24 +246,45 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A Button; ImageOptions.Image is shown on it.</summary>
     Public Class SimpleButton
         Inherits Button
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly _imageOptions As New ImageOptions()
         Private ReadOnly _appearance As New AppearanceObject()
         Private ReadOnly _lookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
 
         Public Sub New()
-            AddHandler _imageOptions.Changed, Sub(s, e)
-                                                  Me.Image = _imageOptions.Image
-                                                  If _imageOptions.Image IsNot Nothing AndAlso Not String.IsNullOrEmpty(Me.Text) Then
-                                                      Me.ImageAlign = ContentAlignment.MiddleLeft
-                                                      Me.TextImageRelation = TextImageRelation.ImageBeforeText
-                                                  End If
-                                              End Sub
+            AddHandler _imageOptions.Changed, Sub(s, e) LayoutImage()
             AddHandler _appearance.Changed, Sub(s, e)
                                                 _appearance.ApplyTo(Me)
                                                 If _appearance.Options.UseTextOptions OrElse _appearance.TextOptions.HAlignment <> HorzAlignment.Default Then
                                                     Me.TextAlign = _appearance.TextOptions.ToContentAlignment()
                                                 End If
                                             End Sub
+        End Sub
+
+        ''' <summary>Shows ImageOptions.Image: before the text when there is text, centred otherwise.</summary>
+        Private Sub LayoutImage()
+            Me.Image = _imageOptions.Image
+            If _imageOptions.Image IsNot Nothing AndAlso Not String.IsNullOrEmpty(Me.Text) Then
+                Dim after = TypeOf _imageOptions.ImageToTextAlignment Is ImageAlignToText AndAlso
+                    (CType(_imageOptions.ImageToTextAlignment, ImageAlignToText) = ImageAlignToText.RightCenter OrElse
+                     CType(_imageOptions.ImageToTextAlignment, ImageAlignToText) = ImageAlignToText.RightTop OrElse
+                     CType(_imageOptions.ImageToTextAlignment, ImageAlignToText) = ImageAlignToText.RightBottom)
+                Me.ImageAlign = If(after, ContentAlignment.MiddleRight, ContentAlignment.MiddleLeft)
+                Me.TextImageRelation = If(after, TextImageRelation.TextBeforeImage, TextImageRelation.ImageBeforeText)
+            Else
+                Me.ImageAlign = ContentAlignment.MiddleCenter
+                Me.TextImageRelation = TextImageRelation.Overlay
+            End If
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If _imageOptions.Image IsNot Nothing Then LayoutImage()
         End Sub
 
         Public ReadOnly Property ImageOptions As ImageOptions
@@ -273,7 +312,6 @@ Namespace DevExpress.XtraEditors
         Public Property AllowFocus As Boolean = True
         Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
         Public Property PaintStyle As Object
-        Public Property DialogResult2 As DialogResult
         Private _toolTip As String = ""
         Public Property ToolTip As String
             Get
@@ -289,6 +327,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A Label; Appearance font/colours/alignment and a limited HTML text are applied.</summary>
     Public Class LabelControl
         Inherits Label
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly _appearance As New AppearanceObject()
         Private ReadOnly _imageOptions As New ImageOptions()
         Private _autoSizeMode As LabelAutoSizeMode = LabelAutoSizeMode.Default
@@ -359,10 +403,12 @@ Namespace DevExpress.XtraEditors
         End Property
 
         ''' <summary>The text as the code set it (HTML tags kept); the label shows it without tags.</summary>
-        <AllowNull()>
-        Public Overrides Property Text As String
+        Public Shadows Property Text As String
             Get
-                Return _rawText
+                ' Text set through the Control type goes to the base only; then the base text is the truth.
+                Dim shown = MyBase.Text
+                If shown = If(_html, StripHtml(_rawText), _rawText) Then Return _rawText
+                Return shown
             End Get
             Set(value As String)
                 _rawText = If(value, "")
@@ -414,6 +460,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>Base of the text editors: a TextBox whose EditValue mirrors Text.</summary>
     Public Class TextEdit
         Inherits TextBox
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private _properties As RepositoryItemTextEdit
         Private _applying As Boolean
 
@@ -521,6 +573,9 @@ Namespace DevExpress.XtraEditors
                 btn.Dock = DockStyle.Right
                 btn.Width = If(eb.Width > 0, eb.Width, 20)
                 btn.FlatStyle = FlatStyle.Flat
+                btn.FlatAppearance.BorderSize = 0
+                btn.Padding = Padding.Empty
+                btn.Font = New Font(FontFamily.GenericSansSerif, 7.0!)
                 btn.Margin = Padding.Empty
                 btn.Cursor = Cursors.Default
                 btn.TabStop = False
@@ -565,6 +620,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A CheckBox; Properties.Caption is its Text, EditValue its Checked.</summary>
     Public Class CheckEdit
         Inherits CheckBox
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly _properties As New RepositoryItemCheckEdit()
 
         Public Event EditValueChanged As EventHandler
@@ -617,6 +678,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A ComboBox; Properties.Items are its items.</summary>
     Public Class ComboBoxEdit
         Inherits ComboBox
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly _properties As RepositoryItemComboBox
 
         Public Event EditValueChanged As EventHandler
@@ -650,7 +717,7 @@ Namespace DevExpress.XtraEditors
                 If Me.DropDownStyle <> ComboBoxStyle.DropDownList Then Me.DropDownStyle = ComboBoxStyle.DropDownList
             End If
             If p.DropDownRows > 0 Then Me.MaxDropDownItems = p.DropDownRows
-            If p.AppearanceDropDown.Font IsNot Nothing Then Me.Font = p.AppearanceDropDown.Font
+            If p.Appearance.Font Is Nothing AndAlso p.AppearanceDropDown.Font IsNot Nothing Then Me.Font = p.AppearanceDropDown.Font
         End Sub
 
         Public Property EditValue As Object
@@ -798,6 +865,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A ProgressBar; EditValue and Position set its Value (clamped).</summary>
     Public Class ProgressBarControl
         Inherits ProgressBar
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly _properties As New RepositoryItemProgressBar()
         Private _value As Object = 0
 
@@ -906,6 +979,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A GroupBox with its Text as caption; ContentImage is drawn in its client area.</summary>
     Public Class GroupControl
         Inherits GroupBox
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private _contentImage As Image
         Private _showCaption As Boolean = True
         Private _caption As String = ""
@@ -938,9 +1017,9 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        <AllowNull()>
-        Public Overrides Property Text As String
+        Public Shadows Property Text As String
             Get
+                If _showCaption Then Return MyBase.Text
                 Return _caption
             End Get
             Set(value As String)
@@ -966,6 +1045,7 @@ Namespace DevExpress.XtraEditors
         Public Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
         Public Property CaptionImageOptions As New ImageOptions()
         Public Property AllowHtmlText As Boolean
+        Public Property FireScrollEventOnMouseWheel As Boolean
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
@@ -997,6 +1077,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A Panel; BorderStyle takes the DevExpress border styles.</summary>
     Public Class PanelControl
         Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private _border As BorderStyles = BorderStyles.Default
         Private ReadOnly _appearance As New AppearanceObject()
 
@@ -1042,6 +1128,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A scrolling Panel; VerticalScroll is an XtraScrollProperties.</summary>
     Public Class XtraScrollableControl
         Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private _vscroll As XtraScrollProperties
         Private ReadOnly _appearance As New AppearanceObject()
 
@@ -1072,6 +1164,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A thin line: a Control that paints a horizontal line.</summary>
     Public Class SeparatorControl
         Inherits Control
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Sub New()
             Me.SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.SupportsTransparentBackColor, True)
             Me.TabStop = False

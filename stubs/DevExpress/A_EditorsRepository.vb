@@ -179,8 +179,8 @@ Namespace DevExpress.XtraEditors.Controls
             RaiseChanged()
         End Sub
         Protected Overrides Sub ClearItems()
-            For Each item In Me
-                If item IsNot Nothing Then RemoveHandler item.Changed, AddressOf OnButtonChanged
+            For Each eb As EditorButton In Me
+                If eb IsNot Nothing Then RemoveHandler eb.Changed, AddressOf OnButtonChanged
             Next
             MyBase.ClearItems()
             RaiseChanged()
@@ -458,8 +458,26 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemTextEdit
         Private ReadOnly _buttons As New Controls.EditorButtonCollection()
         Private _style As Controls.TextEditStyles = Controls.TextEditStyles.Standard
+        Private _defaultButton As Controls.EditorButton
         Public Sub New()
-            _buttons.Add(New Controls.EditorButton())
+            SetDefaultButton(New Controls.EditorButton())
+        End Sub
+
+        Protected Sub SetDefaultButton(b As Controls.EditorButton)
+            _buttons.Clear()
+            _defaultButton = b
+            _buttons.Add(b)
+        End Sub
+
+        ''' <summary>The designer writes every button (the default one too) between BeginInit and EndInit,
+        ''' so the automatic default button is dropped at BeginInit and put back at EndInit only if none was added.</summary>
+        Public Overrides Sub BeginInit()
+            If _buttons.Count = 1 AndAlso _buttons(0) Is _defaultButton Then _buttons.Clear()
+            MyBase.BeginInit()
+        End Sub
+        Public Overrides Sub EndInit()
+            If _buttons.Count = 0 AndAlso _defaultButton IsNot Nothing Then _buttons.Add(_defaultButton)
+            MyBase.EndInit()
         End Sub
         Public ReadOnly Property Buttons As Controls.EditorButtonCollection
             Get
@@ -482,8 +500,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemPopupBase
         Inherits RepositoryItemButtonEdit
         Public Sub New()
-            Buttons.Clear()
-            Buttons.Add(New Controls.EditorButton(Controls.ButtonPredefines.Combo))
+            SetDefaultButton(New Controls.EditorButton(Controls.ButtonPredefines.Combo))
         End Sub
         Public Property ShowDropDown As Controls.ShowDropDown
         Public Property PopupSizeable As Boolean

@@ -1,0 +1,364 @@
+' Stand-in for the DevExpress controls: the layout control (LayoutControl, its groups, items,
+' empty space items and separators) and the table layout definitions used by tile templates.
+' LayoutControl is a panel that keeps its child controls at their designer bounds and draws the
+' caption of each group that shows its borders; the layout items only keep their settings.
+Imports System.ComponentModel
+Imports DevExpress.Utils
+
+Namespace DevExpress.XtraLayout.Utils
+
+    ''' <summary>Item padding or spacing (left, right, top, bottom).</summary>
+    Public Structure Padding
+        Public Sub New(all As Integer)
+            Left = all : Right = all : Top = all : Bottom = all
+        End Sub
+        Public Sub New(left As Integer, right As Integer, top As Integer, bottom As Integer)
+            Me.Left = left : Me.Right = right : Me.Top = top : Me.Bottom = bottom
+        End Sub
+        Public Property Left As Integer
+        Public Property Right As Integer
+        Public Property Top As Integer
+        Public Property Bottom As Integer
+        Public Property All As Integer
+            Get
+                Return If(Left = Right AndAlso Left = Top AndAlso Left = Bottom, Left, -1)
+            End Get
+            Set(value As Integer)
+                Left = value : Right = value : Top = value : Bottom = value
+            End Set
+        End Property
+        Public Shared ReadOnly Property Empty As Padding
+            Get
+                Return New Padding(0)
+            End Get
+        End Property
+    End Structure
+
+    Public Enum LayoutType
+        Horizontal
+        Vertical
+    End Enum
+
+    Public Enum LayoutVisibility
+        Always
+        Never
+        OnlyInCustomization
+        OnlyInRuntime
+    End Enum
+End Namespace
+
+Namespace DevExpress.XtraLayout
+
+    Public Enum SizeConstraintsType
+        [Default]
+        SupportHorzAlignment
+        Custom
+    End Enum
+
+    Public Class LayoutOptionsCustomizationForm
+        Public Property DesignTimeCustomizationFormPositionAndSize As Rectangle
+        Public Property ShowPropertyGrid As Boolean
+    End Class
+
+    ''' <summary>A panel that keeps its child controls where the designer put them.</summary>
+    Public Class LayoutControl
+        Inherits Panel
+        Implements ISupportInitialize
+
+        Private _root As LayoutControlGroup
+
+        Public Sub New()
+            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
+        End Sub
+
+        Public Property Root As LayoutControlGroup
+            Get
+                Return _root
+            End Get
+            Set(value As LayoutControlGroup)
+                _root = value
+                If value IsNot Nothing Then value.Owner = Me
+                Invalidate()
+            End Set
+        End Property
+
+        Public ReadOnly Property OptionsCustomizationForm As New LayoutOptionsCustomizationForm()
+        Public Property AllowCustomizationMenu As Boolean = True
+        Public Property StyleController As Object
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            Invalidate()
+        End Sub
+
+        Public Sub BeginUpdate()
+            SuspendLayout()
+        End Sub
+
+        Public Sub EndUpdate()
+            ResumeLayout()
+            Invalidate()
+        End Sub
+
+        Public Function GetItemByControl(c As Control) As LayoutControlItem
+            If _root Is Nothing Then Return Nothing
+            Return _root.FindItem(c)
+        End Function
+
+        ''' <summary>Draws the caption and frame of each group that shows its borders.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If _root Is Nothing Then Return
+            Try
+                PaintGroup(e.Graphics, _root)
+            Catch
+            End Try
+        End Sub
+
+        Private Sub PaintGroup(g As Graphics, grp As LayoutControlGroup)
+            For Each it In grp.Items
+                Dim sub1 = TryCast(it, LayoutControlGroup)
+                If sub1 IsNot Nothing Then PaintGroup(g, sub1)
+            Next
+            If grp Is _root OrElse Not grp.GroupBordersVisible OrElse Not grp.TextVisible Then Return
+            Dim r = grp.ControlBounds()
+            If r.IsEmpty Then Return
+            Dim f = If(grp.AppearanceGroup.Font, Font)
+            Dim capH = TextRenderer.MeasureText("Ag", f).Height + 4
+            Dim frame = Rectangle.FromLTRB(r.Left - 6, r.Top - capH - 4, r.Right + 6, r.Bottom + 6)
+            Using p As New Pen(SystemColors.ControlDark)
+                g.DrawRectangle(p, frame)
+            End Using
+            Dim cap As New Rectangle(frame.Left + 1, frame.Top + 1, frame.Width - 1, capH)
+            Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis
+            If grp.AppearanceGroup.Options.UseTextOptions AndAlso grp.AppearanceGroup.TextOptions.HAlignment = HorzAlignment.Center Then
+                flags = flags Or TextFormatFlags.HorizontalCenter
+            End If
+            TextRenderer.DrawText(g, grp.Text, f, cap, ForeColor, flags)
+        End Sub
+    End Class
+
+    ''' <summary>Base of layout items: keeps the designer settings.</summary>
+    Public Class BaseLayoutItem
+        Inherits Component
+        Implements ISupportInitialize
+
+        Public Property Name As String = ""
+        Public Property Text As String = ""
+        Public Property TextVisible As Boolean = True
+        Public Property TextSize As Size
+        Public Property TextLocation As Object
+        Public Property Location As Point
+        Public Property Size As Size
+        Public Property Padding As Utils.Padding
+        Public Property Spacing As Utils.Padding
+        Public Property AllowHotTrack As Boolean = True
+        Public Property Tag As Object
+        Public Property CustomizationFormText As String = ""
+        Public Property ShowInCustomizationForm As Boolean = True
+        Public Property Visibility As Utils.LayoutVisibility
+        Public ReadOnly Property AppearanceItemCaption As New AppearanceObject()
+        Friend Parent As LayoutControlGroup
+
+        Public Property Width As Integer
+            Get
+                Return Size.Width
+            End Get
+            Set(value As Integer)
+                Size = New Size(value, Size.Height)
+            End Set
+        End Property
+
+        Public Property Height As Integer
+            Get
+                Return Size.Height
+            End Get
+            Set(value As Integer)
+                Size = New Size(Size.Width, value)
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class LayoutItemOptionsPrint
+        Public ReadOnly Property AppearanceItem As New AppearanceObject()
+        Public ReadOnly Property AppearanceItemControl As New AppearanceObject()
+        Public ReadOnly Property AppearanceItemText As New AppearanceObject()
+    End Class
+
+    ''' <summary>A layout item that holds one control.</summary>
+    Public Class LayoutControlItem
+        Inherits BaseLayoutItem
+
+        Public Property Control As Control
+        Public Property ContentHorzAlignment As HorzAlignment
+        Public Property ContentVertAlignment As VertAlignment
+        Public Property MaxSize As Size
+        Public Property MinSize As Size
+        Public Property SizeConstraintsType As SizeConstraintsType
+        Public ReadOnly Property OptionsPrint As New LayoutItemOptionsPrint()
+        Public Property ImageOptions As New ImageOptions()
+    End Class
+
+    Public Class EmptySpaceItem
+        Inherits BaseLayoutItem
+    End Class
+
+    Public Class SimpleSeparator
+        Inherits BaseLayoutItem
+    End Class
+
+    Public Class SimpleLabelItem
+        Inherits BaseLayoutItem
+    End Class
+
+    Public Class LayoutGroupItemCollection
+        Inherits System.Collections.ObjectModel.Collection(Of BaseLayoutItem)
+
+        Private ReadOnly _owner As LayoutControlGroup
+
+        Public Sub New(owner As LayoutControlGroup)
+            _owner = owner
+        End Sub
+
+        Public Sub AddRange(items As BaseLayoutItem())
+            If items Is Nothing Then Return
+            For Each i In items
+                If i IsNot Nothing Then Add(i)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As BaseLayoutItem)
+            MyBase.InsertItem(index, item)
+            If item IsNot Nothing Then item.Parent = _owner
+        End Sub
+    End Class
+
+    ''' <summary>A group of layout items.</summary>
+    Public Class LayoutControlGroup
+        Inherits BaseLayoutItem
+
+        Private ReadOnly _items As LayoutGroupItemCollection
+        Friend Owner As LayoutControl
+
+        Public Sub New()
+            _items = New LayoutGroupItemCollection(Me)
+        End Sub
+
+        Public ReadOnly Property Items As LayoutGroupItemCollection
+            Get
+                Return _items
+            End Get
+        End Property
+
+        Public ReadOnly Property AppearanceGroup As New AppearanceObject()
+        Public ReadOnly Property AppearanceTabPage As New AppearanceObject()
+        Public Property DefaultLayoutType As Utils.LayoutType
+        Public Property EnableIndentsWithoutBorders As DefaultBoolean = DefaultBoolean.Default
+        Public Property ExpandButtonVisible As Boolean
+        Public Property Expanded As Boolean = True
+        Public Property GroupBordersVisible As Boolean = True
+        Public Property ShowTabPageCloseButton As Boolean
+        Public Property LayoutMode As Object
+        Public Property ImageOptions As New ImageOptions()
+
+        Public Function AddItem() As LayoutControlItem
+            Dim it As New LayoutControlItem()
+            _items.Add(it)
+            Return it
+        End Function
+
+        Public Function AddItem(text As String, control As Control) As LayoutControlItem
+            Dim it As New LayoutControlItem()
+            it.Text = text
+            it.Control = control
+            _items.Add(it)
+            Return it
+        End Function
+
+        Friend Function FindItem(c As Control) As LayoutControlItem
+            For Each it In _items
+                Dim li = TryCast(it, LayoutControlItem)
+                If li IsNot Nothing AndAlso li.Control Is c Then Return li
+                Dim g = TryCast(it, LayoutControlGroup)
+                If g IsNot Nothing Then
+                    Dim found = g.FindItem(c)
+                    If found IsNot Nothing Then Return found
+                End If
+            Next
+            Return Nothing
+        End Function
+
+        ''' <summary>The union of the bounds of the visible controls in the group.</summary>
+        Friend Function ControlBounds() As Rectangle
+            Dim r = Rectangle.Empty
+            For Each it In _items
+                Dim b = Rectangle.Empty
+                Dim li = TryCast(it, LayoutControlItem)
+                If li IsNot Nothing AndAlso li.Control IsNot Nothing AndAlso li.Control.Visible Then b = li.Control.Bounds
+                Dim g = TryCast(it, LayoutControlGroup)
+                If g IsNot Nothing Then b = g.ControlBounds()
+                If Not b.IsEmpty Then r = If(r.IsEmpty, b, Rectangle.Union(r, b))
+            Next
+            Return r
+        End Function
+    End Class
+
+    Public Class TabbedControlGroup
+        Inherits LayoutControlGroup
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraEditors.TableLayout
+
+    Public Enum TableDefinitionLengthType
+        [Default]
+        Pixel
+        Star
+        AutoSize
+    End Enum
+
+    ''' <summary>The length of a table row or column.</summary>
+    Public Class TableDefinitionLength
+        Public Property Value As Double
+        Public Property Type As TableDefinitionLengthType
+    End Class
+
+    Public Class TableColumnDefinition
+        Public ReadOnly Property Length As New TableDefinitionLength()
+        Public Property PaddingLeft As Integer
+        Public Property PaddingRight As Integer
+    End Class
+
+    Public Class TableRowDefinition
+        Public ReadOnly Property Length As New TableDefinitionLength()
+        Public Property PaddingTop As Integer
+        Public Property PaddingBottom As Integer
+    End Class
+
+    Public Class TableSpan
+        Public Property ColumnIndex As Integer
+        Public Property ColumnSpan As Integer = 1
+        Public Property RowIndex As Integer
+        Public Property RowSpan As Integer = 1
+    End Class
+
+    Public Class TableColumnDefinitionCollection
+        Inherits List(Of TableColumnDefinition)
+    End Class
+
+    Public Class TableRowDefinitionCollection
+        Inherits List(Of TableRowDefinition)
+    End Class
+
+    Public Class TableSpanCollection
+        Inherits List(Of TableSpan)
+    End Class
+End Namespace
