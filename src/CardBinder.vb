@@ -11,11 +11,11 @@ Public Class CardBinder
     Public Owner As FormVanilla
     Public CardImage As PictureEdit
     Public CardLabel As LabelControl
-    ''' <summary>Path of the icon file shown on the card.</summary>
+    ''' <summary>Path of the icon file shown on the card; Nothing shows the main window's default image.</summary>
     Public CardImagePath As String
 
     Public Sub LoadCardImage()
-        CardImage.Image = AppHelpers.LoadImageFile(CardImagePath)
+        CardImage.Image = If(CardImagePath Is Nothing, My.Resources.Imagenn0, AppHelpers.LoadImageFile(CardImagePath))
     End Sub
 
     ''' <summary>Keeps the icon's path in the Tag, from which the main window reloads a selected card's picture.</summary>

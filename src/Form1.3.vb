@@ -451,6 +451,10 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub BarButtonItem2_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem2.ItemClick
+        FormPatreonModpacks.ShowDialog()
+    End Sub
+
     Private Sub BotonAddCrear_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BotonAddCrear.ItemClick, ContextAddCarpeta.ItemClick
 
         FormVanilla.ShowDialog()

@@ -47,6 +47,12 @@ Public Class FormForgeWebModificar
         AppHelpers.InvokeOnControl(LabelTamaño, Sub() LabelTamaño.Text = String.Format("0/{0}", FileDownloaderPRO.FormatSizeBinary(Downloader.CurrentFileSize, 2)))
     End Sub
     Private Sub Downloader_Completed(sender As Object, e As EventArgs) Handles Downloader.Completed
+        ' Raised on the downloader's thread; the steps below open dialogs, hide and close forms and
+        ' start the final workers, so they run on the form's thread.
+        If Me.InvokeRequired Then
+            Me.Invoke(New EventHandler(AddressOf Downloader_Completed), sender, e)
+            Exit Sub
+        End If
         AppHelpers.InvokeOnControl(LabelEstado, Sub() LabelEstado.Text = String.Format("Descarga Completa.✅" & vbLf & "Se Obtuvieron {0} Archivos.", Downloader.Files.Count.ToString))
         AppHelpers.InvokeOnControl(LabelTamaño, Sub() LabelTamaño.Text = Nothing)
         AppHelpers.InvokeOnControl(LabelVel, Sub() LabelVel.Text = "0  KB/seg")
@@ -64,7 +70,8 @@ Public Class FormForgeWebModificar
             Case CheckForge.Text
                 Dim directorioinstancia As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion
                 AppHelpers.InvokeOnControl(ProgressBarControl1, Sub() ProgressBarControl1.EditValue = 20)
-                If My.Computer.FileSystem.GetFileInfo(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl).Length <= CLng(StringResolver.GetString(1216357890)) Then
+                ' The same size limit as the new-instance installer; a missing installer goes on to the notice below.
+                If File.Exists(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl) AndAlso My.Computer.FileSystem.GetFileInfo(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl).Length <= CLng(Language.key1) Then
                     File.Delete(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl)
                     MinecraftVersionLoader.DownloadUrls.Clear()
                     MinecraftVersionLoader.DownloadUrls.Add(MinecraftVersionLoader.OptifineLabel)
@@ -82,14 +89,14 @@ Public Class FormForgeWebModificar
                     AppHelpers.InvokeOnControl(LabelTamaño, Sub() LabelTamaño.Text = Nothing)
                     AppHelpers.InvokeOnControl(LabelVel, Sub() LabelVel.Text = Nothing)
 
-                    If Not File.Exists(MinecraftVersionLoader.ForgeVersionUrl & "Forge_fail.txt") Then
-                        AppHelpers.WriteTextFile(MinecraftVersionLoader.ForgeVersionUrl & "Forge_fail.txt", "0")
+                    If Not File.Exists(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216357905)) Then
+                        AppHelpers.WriteTextFile(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216357905), StringResolver.GetString(1216357960))
                     End If
 
                     Dim Carpetainstancia As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216357955)
                     Dim Movercarpeta As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216357973)
 
-                    My.Computer.FileSystem.MoveFile(Carpetainstancia, Movercarpeta, True)
+                    If File.Exists(Carpetainstancia) Then My.Computer.FileSystem.MoveFile(Carpetainstancia, Movercarpeta, True)
 
                     Try
                         If My.Computer.FileSystem.FileExists(directorioinstancia & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl) Then
@@ -153,9 +160,9 @@ Public Class FormForgeWebModificar
         AppHelpers.UpdatePresence("Abriendo instalador de versiones.")
 
         MinecraftVersionLoader.Progress = Form1.NumeroBotonSeleccionado
-        MinecraftVersionLoader.ForgeVersionUrl = Form1.UbicacionActualApp & "\Loads\application_apps\" & MinecraftVersionLoader.Progress
+        MinecraftVersionLoader.ForgeVersionUrl = Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & MinecraftVersionLoader.Progress
         MinecraftVersionLoader.OptifineVersionUrl = Form1.UbicacionActualApp & StringResolver.GetString(1216400024) & MinecraftVersionLoader.Progress
-        MinecraftVersionLoader.InstallDirectory = MinecraftVersionLoader.ForgeVersionUrl & "\instances\"
+        MinecraftVersionLoader.InstallDirectory = MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216357859)
         MinecraftVersionLoader.ErrorMessage = Nothing
 
         AppHelpers.InvokeOnControl(ComboRelease, Sub() ComboRelease.SelectedItem = "Release")
@@ -351,13 +358,12 @@ Public Class FormForgeWebModificar
 
     Private Sub BgFinalVanilla_DoWork(sender As Object, e As DoWorkEventArgs) Handles BgFinalVanilla.DoWork
         Try
-            ProfileWriter.CreateProfile(MinecraftVersionLoader.ForgeVersionUrl & "Forge_fail.txt")
+            ProfileWriter.CreateProfile(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216357905))
             Dim Carpetainstancia As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216357955)
             Dim Movercarpeta As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216357973)
-            My.Computer.FileSystem.MoveFile(Carpetainstancia, Movercarpeta, True)
+            If File.Exists(Carpetainstancia) Then My.Computer.FileSystem.MoveFile(Carpetainstancia, Movercarpeta, True)
         Catch ex As Exception
             MinecraftVersionLoader.ErrorMessage = ex.Message
-            Me.Close()
             Exit Sub
         End Try
         AppHelpers.InvokeOnControl(ProgressBarControl1, Sub() ProgressBarControl1.EditValue = 75)
@@ -455,7 +461,7 @@ Public Class FormForgeWebModificar
 
     Private Sub BgFinalForge_DoWork(sender As Object, e As DoWorkEventArgs) Handles BgFinalForge.DoWork
         Try
-            ProfileWriter.UpdateProfileEntry(MinecraftVersionLoader.ForgeVersionUrl & "Forge_fail.txt")
+            ProfileWriter.UpdateProfileEntry(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216357905))
 
             If MinecraftVersionLoader.ErrorMessage = Nothing Then
                 AppHelpers.InvokeOnControl(GifColores, Sub() GifColores.Visible = False)
@@ -643,8 +649,8 @@ Public Class FormForgeWebModificar
                     If GridView1.RowCount = 0 Then
                         Exit Sub
                     Else
-                        MinecraftVersionLoader.SelectedVersion = GridView1.GetRowCellValue(e.RowHandle, "name").ToString
-                        MinecraftVersionLoader.VersionJsonUrl = GridView1.GetRowCellValue(e.RowHandle, "releaseTime").ToString
+                        MinecraftVersionLoader.SelectedVersion = GridView1.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359673)).ToString
+                        MinecraftVersionLoader.VersionJsonUrl = GridView1.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359429)).ToString
                     End If
                 Case CheckFabric.Text
 
@@ -653,8 +659,8 @@ Public Class FormForgeWebModificar
                     If GridView1.RowCount = 0 Then
                         Exit Sub
                     Else
-                        MinecraftVersionLoader.ForgeLabel = GridView1.GetRowCellValue(e.RowHandle, "name").ToString
-                        MinecraftVersionLoader.OptifineLabel = GridView1.GetRowCellValue(e.RowHandle, "releaseTime").ToString
+                        MinecraftVersionLoader.ForgeLabel = GridView1.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359673)).ToString
+                        MinecraftVersionLoader.OptifineLabel = GridView1.GetRowCellValue(e.RowHandle, StringResolver.GetString(1216359429)).ToString
                         MinecraftVersionLoader.ServerUrl = MinecraftVersionLoader.OptifineLabel.Split(StringResolver.GetString(1216404071).ToCharArray()).Reverse.ElementAtOrDefault(0).ToString
                     End If
                 Case CheckNeo.Text

@@ -321,9 +321,9 @@ Partial Public Class FormModManager
             LinkDeImg = TileView1.GetRowCellValue(InformeCosto.RowHandle, Column8).ToString
             AppHelpers.InvokeOnControl(LabelWebMod, Sub() LabelWebMod.Tag = "https://www.curseforge.com" & PaginaDelMod)
             AppHelpers.InvokeOnControl(ComboBoxEdit1, Sub() ComboBoxEdit1.SelectedItem = VersionDeMineInstancia)
+            Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
             AppHelpers.InvokeOnControl(GridControl2, Sub() GridControl2.DataSource = GetData2())
             If BackgroundWorker2.IsBusy Then BackgroundWorker2.CancelAsync()
-            Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
             BackgroundWorker2.RunWorkerAsync()
             ' Page 1 is the detail view; page 2 is used when the cache marker blocks loading.
             AppHelpers.InvokeOnControl(NavigationFrame1, Sub() NavigationFrame1.SelectedPageIndex = 1)

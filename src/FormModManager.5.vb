@@ -38,7 +38,7 @@ Partial Public Class FormModManager
 
         ' The instance number is the text before the first separator character. This runs before
         ' the Try, so a failing CInt is not captured in MsgGb5.
-        AplicarEnIntancia = CInt(ComboBox3.SelectedItem.ToString().Split(StringResolver.GetString(1216477925).ToCharArray())(0))
+        AplicarEnIntancia = CInt(ComboBox3.SelectedItem.ToString().Split(" - ".ToCharArray())(0))
         ' Starts from the default version, which is kept when no profile or version file is found.
         VersionDeMineInstancia = StringResolver.GetString(1216358350)
         MsgGb5 = Nothing
@@ -100,7 +100,7 @@ Partial Public Class FormModManager
 
                 Else
                     SelecInstaImagen = BC.Icono
-                    Dim ArchiveIMG As String() = Directory.GetFiles(Form1.UbicacionActualApp + StringResolver.GetString(1216399398), BC.Icono + StringResolver.GetString(1216399149))
+                    Dim ArchiveIMG As String() = Directory.GetFiles(Form1.UbicacionActualApp + "\images\icon", BC.Icono + ".*")
                     ' Image.FromFile keeps the file open until the image is disposed. If no file
                     ' matches the pattern, ArchiveIMG(0) throws.
                     AppHelpers.InvokeOnControl(PictureInstancia, TryCast(Sub() PictureInstancia.Image = Image.FromFile(ArchiveIMG(0)), MethodInvoker))
@@ -128,6 +128,7 @@ Partial Public Class FormModManager
     End Sub
 
     Private Sub TextEdit1_ButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles TextEdit1.ButtonPressed
+        If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Clear Then TextEdit1.Text = String.Empty : Exit Sub
         Busqueda()
     End Sub
 
@@ -141,6 +142,7 @@ Partial Public Class FormModManager
     End Sub
 
     Private Sub Busqueda()
+        Do While BackgroundWorker6.IsBusy : Application.DoEvents() : Loop
         AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() GridControl1.Enabled = False, MethodInvoker))
         AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() GridControl1.DataSource = ViewModelFactory.CreateDefaultRows(), MethodInvoker))
 
@@ -280,25 +282,25 @@ Partial Public Class FormModManager
                 AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column1, linke), MethodInvoker))
 
                 'Seccion de Autor de los Mods
-                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column3, listaModsAutor(contador).ToString), MethodInvoker))
+                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column2, listaModsAutor(contador).ToString), MethodInvoker))
 
                 'Seccion de descripcion de los mods
-                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column7, listaModsDescripcion(contador).ToString), MethodInvoker))
+                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column3, listaModsDescripcion(contador).ToString), MethodInvoker))
 
                 'Seccion de descarga de los mods
                 AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column5, listaModsDescargas(contador).ToString), MethodInvoker))
 
                 'Seccion de fecha de los mods
-                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column8, listaModsFecha(contador).ToString), MethodInvoker))
+                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column4, listaModsFecha(contador).ToString), MethodInvoker))
 
                 'seccion de efecto de carga
                 AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column6, ImageResources.LoadingTileImage), MethodInvoker))
 
                 'Seccion de vinculacion de los mods "NO VISIBLE"
-                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column4, listaModsPagina(contador).ToString), MethodInvoker))
+                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column7, listaModsPagina(contador).ToString), MethodInvoker))
 
                 'Seccion de Imagen del Mod
-                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column2, listaModsImgLink(contador).ToString), MethodInvoker))
+                AppHelpers.InvokeOnControl(GridControl1, TryCast(Sub() TileView1.SetRowCellValue(TileView1.RowCount - 1, Column8, listaModsImgLink(contador).ToString), MethodInvoker))
 
                 contador = contador + 1
 
@@ -327,6 +329,7 @@ Partial Public Class FormModManager
         If BackgroundWorker7.IsBusy Then
             BackgroundWorker7.CancelAsync()
         End If
+        Do While BackgroundWorker7.IsBusy : Application.DoEvents() : Loop
 
         BackgroundWorker7.RunWorkerAsync()
 
@@ -337,6 +340,7 @@ Partial Public Class FormModManager
 
         Try
 
+            Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
             ' Shows a single loading row until BackgroundWorker2 fills the grid.
             AppHelpers.InvokeOnControl(GridControl2, TryCast(Sub() GridControl2.DataSource = GetData2(), MethodInvoker))
 
@@ -556,15 +560,16 @@ Partial Public Class FormModManager
 
 
     ''' <summary>
-    ''' Blocks in a DoEvents loop until PageWaiter sets Pageready. There is no other way out of the
-    ''' loop.
+    ''' Blocks in a DoEvents loop until PageWaiter sets Pageready. It also ends after 15 seconds, when no
+    ''' page came (the callers then read the cache file as it is).
     ''' </summary>
     Private Sub WaitForPageLoad()
         ' Creo un controlador de eventos temporal para capturar los eventos DocumentCompleted del WebBrowser1
         AddHandler WebBrowser1.DocumentCompleted, AddressOf PageWaiter
 
+        Dim limite As Date = Now.AddSeconds(15)
         ' Esto será True cuando se active el evento DocumentComplated, así que espero
-        Do While Not Pageready = True
+        Do While Not Pageready = True AndAlso Now < limite
             Application.DoEvents() ' Permite que otros eventos se puedan completar mientras se está esperando
         Loop
 
@@ -587,6 +592,7 @@ Partial Public Class FormModManager
         ' Reads a three-step property chain from the sender by name through late binding, and
         ' stores the result as the cache file.
         Dim mi_string As String = CStr(CallByName(CallByName(CallByName(sender, StringResolver.GetString(1216477371), CallType.Get), StringResolver.GetString(1216477384), CallType.Get), StringResolver.GetString(1216477381), CallType.Get))
+        If My.Computer.FileSystem.DirectoryExists(SystemManagerCache) = False Then Directory.CreateDirectory(SystemManagerCache)
         AppHelpers.WriteTextFile(SystemManagerCache + StringResolver.GetString(1216464900), mi_string)
     End Sub
 

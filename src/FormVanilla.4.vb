@@ -78,23 +78,21 @@ Partial Public Class FormVanilla
             End If
 
             ''personalizar lanzador
+            ' The instance folder and its data folder (name and icon) are what the main window lists.
+            Directory.CreateDirectory(MinecraftVersionLoader.ForgeVersionUrl)
+            Directory.CreateDirectory(MinecraftVersionLoader.OptifineVersionUrl)
             If Form1.nombreicono = Nothing Then Form1.nombreicono = StringResolver.GetString(1216451372)
             ProfileWriter.UpdateProfileEntry(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216357905))
 
 
             ' The name and icon file go under OptifineVersionUrl, a different base folder from
             ' the one used for the info file below. Both folders end in the same slot number.
-            Dim ConfLauncherJson As JObject = New JObject(
-        New JProperty(StringResolver.GetString(1216399243), TextEditNombre.Text),
-        New JProperty(StringResolver.GetString(1216399238), Form1.nombreicono))
-            AppHelpers.WriteTextFile(MinecraftVersionLoader.OptifineVersionUrl & StringResolver.GetString(1216399603), ConfLauncherJson.ToString())
+            Dim ConfLauncherJson As New ViewModelFactory.ClassInfoInsta With {.Nombre = TextEditNombre.Text, .Icono = Form1.nombreicono}
+            AppHelpers.WriteTextFile(MinecraftVersionLoader.OptifineVersionUrl & StringResolver.GetString(1216399603), Newtonsoft.Json.JsonConvert.SerializeObject(ConfLauncherJson))
 
 
-            Dim InfoJson As JObject = New JObject(
-        New JProperty(StringResolver.GetString(1216399347), date1),
-        New JProperty(StringResolver.GetString(1216399118), StringResolver.GetString(1216399336)),
-         New JProperty(StringResolver.GetString(1216399133), False))
-            AppHelpers.WriteTextFile(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216413031), InfoJson.ToString)
+            Dim InfoJson As New ViewModelFactory.DatosInstancia With {.creado = date1, .jugado = StringResolver.GetString(1216399336), .developer = False}
+            AppHelpers.WriteTextFile(MinecraftVersionLoader.ForgeVersionUrl & StringResolver.GetString(1216413031), Newtonsoft.Json.JsonConvert.SerializeObject(InfoJson))
 
 
             ' The single entry holds the Forge row label chosen in the grid.
@@ -140,11 +138,13 @@ Partial Public Class FormVanilla
                 Exit Sub
             End If
 
-            ' The icon file is found by name pattern. With no match, filePaths is empty,
-            ' filePaths(0) throws, and the Catch below shows the message without closing the
-            ' form. When several files match, the first one returned is used.
-            Dim filePaths As String() = Directory.GetFiles(Form1.UbicacionActualApp + StringResolver.GetString(1216399398), Form1.nombreicono & StringResolver.GetString(1216399149))
-            binder.CardImagePath = filePaths(0)
+            ' The icon file is found by name in the icon library. When several files match, the
+            ' first one returned is used; with none (or no library) the path stays Nothing and the
+            ' card shows the main window's default image.
+            Try
+                binder.CardImagePath = Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon", Form1.nombreicono & ".*")(0)
+            Catch
+            End Try
 
             ' These calls are queued on the card image control in this order: load, tag, show,
             ' then select.
@@ -351,6 +351,9 @@ Partial Public Class FormVanilla
                     AppHelpers.InvokeOnControl(GridControl1, New MethodInvoker(Sub()
                                                                                   GridControl1.DataSource = Nothing
                                                                               End Sub))
+                    ' Nothing reloads here, so Install and Cancel are given back at once.
+                    AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub() CrearNueva.Enabled = True))
+                    AppHelpers.InvokeOnControl(OkCancelar, New MethodInvoker(Sub() OkCancelar.Enabled = True))
 
                 End If
 
@@ -391,6 +394,9 @@ Partial Public Class FormVanilla
                     AppHelpers.InvokeOnControl(GridControl1, New MethodInvoker(Sub()
                                                                                   GridControl1.DataSource = Nothing
                                                                               End Sub))
+                    ' Nothing reloads here, so Install and Cancel are given back at once.
+                    AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub() CrearNueva.Enabled = True))
+                    AppHelpers.InvokeOnControl(OkCancelar, New MethodInvoker(Sub() OkCancelar.Enabled = True))
 
                 End If
 
@@ -679,7 +685,7 @@ Partial Public Class FormVanilla
     ''' </summary>
     Private Sub C_TextEditNombre_Click(sender As Object, e As EventArgs) Handles C_TextEditNombre.Click
         Try
-            If C_TextEditNombre.Text = StringResolver.GetString(1216476838) Then
+            If C_TextEditNombre.Text = "Escribe el nombre" Then
                 AppHelpers.InvokeOnControl(C_TextEditNombre, New MethodInvoker(Sub()
                                                                                   C_TextEditNombre.Text = Nothing
                                                                               End Sub))

@@ -87,7 +87,7 @@ Partial Public Class FormVanilla
         AppHelpers.InvokeOnControl(C_CrearNueva, Sub() C_CrearNueva.Enabled = False)
 
         ' The placeholder text counts as an empty name.
-        If C_TextEditNombre.Text = "Nombre de la instancia" OrElse C_TextEditRuta.Text = Nothing Then
+        If C_TextEditNombre.Text = "Escribe el nombre" OrElse C_TextEditRuta.Text = Nothing Then
             AppHelpers.ShowMessageBox("No hay ninguna instancia seleccionada !", "Atención", MessageBoxButtons.OK, MessageBoxIcon.Information)
             AppHelpers.InvokeOnControl(C_CrearNueva, Sub() C_CrearNueva.Enabled = True)
             Exit Sub
@@ -125,16 +125,17 @@ Partial Public Class FormVanilla
     Private Sub BgCopiarCarpeta_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BgCopiarCarpeta.DoWork
         ' Cleared so a message from an earlier run is not shown as this run's failure.
         MsgErrorBotonCrear = Nothing
-        Dim RutaInstancia As String = Form1.UbicacionActualApp & "\CustomInstances\" & MinecraftVersionLoader.Progress & "Instance"
-        Dim RutaCarpetaInstancia As String = Form1.UbicacionActualApp & "\CustomInstances\" & MinecraftVersionLoader.Progress
-        Dim BuscaIconoEstado As String = Form1.UbicacionActualApp & "\Settings\" & MinecraftVersionLoader.Progress
+        ' The paths are built from the free slot, so the slot is looked up first: the instance
+        ' folder the main window launches and its data folder with the name and icon.
+        Dim BuscarEspacioVacío = AppHelpers.FindFreeFolderIndex()
+        Dim RutaInstancia As String = Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & BuscarEspacioVacío
+        Dim RutaCarpetaInstancia As String = RutaInstancia
+        Dim BuscaIconoEstado As String = Form1.UbicacionActualApp & StringResolver.GetString(1216400024) & BuscarEspacioVacío
 
         ' Format uses the culture's date separator, and hh is a 12-hour clock. 14:07 becomes
         ' "02:07".
         Dim FechaDeLaInstancia As String = Format(Now(), "dd/MM/yyyy") & " " & Format(Now(), "hh:mm").Replace("a.m.", "").Replace("p.m.", "")
         Try
-            Dim BuscarEspacioVacío = AppHelpers.FindFreeFolderIndex()
-
             ' A result of 0 means no free slot.
             If BuscarEspacioVacío = 0 Then
                 MsgErrorBotonCrear = "Maximo de instancias alcanzadas"
@@ -142,38 +143,33 @@ Partial Public Class FormVanilla
                 Exit Sub
             Else
                 ' The slot number becomes the shared Progress. The completion handler reads it to
-                ' find the controls named IconoInstancia and NombreInstancia with that number.
+                ' find the main window's controls b_p and l_p with that number.
                 MinecraftVersionLoader.Progress = BuscarEspacioVacío
                 Form1.NumeroBotonSeleccionado = BuscarEspacioVacío
                 ' Whatever occupied the slot folder is sent to the recycle bin before copying.
-                AppHelpers.DeleteDirectoryToRecycleBin(Form1.UbicacionActualApp & "\CustomInstances\" & MinecraftVersionLoader.Progress)
+                AppHelpers.DeleteDirectoryToRecycleBin(RutaInstancia)
                 BgCopiarCarpeta.ReportProgress(50)
                 ' Copies the whole tree. Without overwrite, an existing destination file throws
                 ' and lands in the Catch.
                 My.Computer.FileSystem.CopyDirectory(C_TextEditRuta.Text, RutaInstancia)
                 BgCopiarCarpeta.ReportProgress(55)
 
-                ' The completion handler looks up Settings\<name>.png, so this default must match
-                ' an existing image.
+                ' The completion handler looks the name up in the icon library.
                 If Form1.nombreicono = Nothing Then
                     Form1.nombreicono = "Grass"
                 End If
 
                 ' A previous info file for this slot is removed before the new one is written.
-                If My.Computer.FileSystem.FileExists(BuscaIconoEstado + "\instanceinfo.json") Then
-                    File.Delete(BuscaIconoEstado + "\instanceinfo.json")
+                If My.Computer.FileSystem.FileExists(BuscaIconoEstado + StringResolver.GetString(1216399603)) Then
+                    File.Delete(BuscaIconoEstado + StringResolver.GetString(1216399603))
                 End If
 
-                Dim InfoIcono = New JObject()
-                InfoIcono("IconName") = CType(C_TextEditNombre.Text, JToken)
-                InfoIcono("IconImage") = CType(Form1.nombreicono, JToken)
-                AppHelpers.WriteTextFile(BuscaIconoEstado & "\instanceinfo.json", CType(InfoIcono, JToken).ToString())
+                Directory.CreateDirectory(BuscaIconoEstado)
+                Dim InfoIcono As New ViewModelFactory.ClassInfoInsta With {.Nombre = C_TextEditNombre.Text, .Icono = Form1.nombreicono}
+                AppHelpers.WriteTextFile(BuscaIconoEstado & StringResolver.GetString(1216399603), Newtonsoft.Json.JsonConvert.SerializeObject(InfoIcono))
 
-                Dim InfoInstancia = New JObject()
-                InfoInstancia("DateCustomInstance") = CType(FechaDeLaInstancia, JToken)
-                InfoInstancia("VersionCustomInstance") = CType("Vanilla", JToken)
-                InfoInstancia("ApoderarInstancia") = CType(False, JToken)
-                AppHelpers.WriteTextFile(RutaInstancia & "\InstanciaDActual.json", CType(InfoInstancia, JToken).ToString())
+                Dim InfoInstancia As New ViewModelFactory.DatosInstancia With {.creado = FechaDeLaInstancia, .jugado = StringResolver.GetString(1216399336), .developer = False}
+                AppHelpers.WriteTextFile(RutaInstancia & StringResolver.GetString(1216413031), Newtonsoft.Json.JsonConvert.SerializeObject(InfoInstancia))
 
                 Dim Logs As New Dictionary(Of String, String) From {
                 {"Group", "NewCustomInstance"}
@@ -207,12 +203,15 @@ Partial Public Class FormVanilla
                 Me.Close()
                 Exit Sub
             End If
-            Dim RutaImagenBuscar As String() = System.IO.Directory.GetFiles(Form1.UbicacionActualApp & "\Settings", Form1.nombreicono & ".png")
-            ' If the icon image is missing, GetFiles returns an empty array and index 0 throws
-            ' into the Catch.
-            Dim nuevarutaimp = RutaImagenBuscar(0)
+            ' The icon comes from the icon library; with no file of that name (or no library) the
+            ' card shows the main window's default image.
+            Dim nuevarutaimp As String = Nothing
+            Try
+                nuevarutaimp = System.IO.Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon", Form1.nombreicono & ".*")(0)
+            Catch
+            End Try
 
-            AppHelpers.InvokeOnControl(ObtenerIconoforms, Sub() ObtenerIconoforms.Image = AppHelpers.LoadImageFile(nuevarutaimp))
+            AppHelpers.InvokeOnControl(ObtenerIconoforms, Sub() ObtenerIconoforms.Image = If(nuevarutaimp Is Nothing, My.Resources.Imagenn0, AppHelpers.LoadImageFile(nuevarutaimp)))
             AppHelpers.InvokeOnControl(ObtenerIconoforms, Sub() ObtenerIconoforms.Tag = nuevarutaimp)
             AppHelpers.InvokeOnControl(ObtenerIconoforms, Sub() ObtenerIconoforms.Visible = True)
             AppHelpers.InvokeOnControl(ObtenerIconoforms, Sub() ObtenerIconoforms.Select())
@@ -236,8 +235,8 @@ Partial Public Class FormVanilla
         ' Tab pages are matched by control name. "Ins" prefills the default .minecraft folder
         ' under the roaming path.
         Select Case CType(TabPane1.SelectedPage, Control).Name
-            Case "Var"
-            Case "Ins"
+            Case "TabNavigationPage1"
+            Case "TabNavigationPage2"
                 AppHelpers.InvokeOnControl(C_TextEditRuta, Sub() C_TextEditRuta.Text = Form1.RutaRoaming & "\.minecraft")
         End Select
     End Sub

@@ -400,6 +400,7 @@ Namespace DevExpress.XtraBars.Ribbon
             Size = New Size(300, 200)
         End Sub
 
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Gallery As GalleryControlGallery
             Get
                 Return _gallery

@@ -1155,7 +1155,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
-        Public Function CalcHitInfo(pt As Point) As ViewInfo.GridHitInfo
+        Public Overloads Function CalcHitInfo(pt As Point) As ViewInfo.GridHitInfo
             Return CType(CalcHitInfoCore(pt), ViewInfo.GridHitInfo)
         End Function
 
@@ -1328,7 +1328,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
             d.DefaultCellStyle.WrapMode = DataGridViewTriState.True
         End Sub
 
-        Public Function CalcHitInfo(pt As Point) As ViewInfo.TileViewHitInfo
+        Public Overloads Function CalcHitInfo(pt As Point) As ViewInfo.TileViewHitInfo
             Return CType(CalcHitInfoCore(pt), ViewInfo.TileViewHitInfo)
         End Function
 
