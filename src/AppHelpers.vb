@@ -37,8 +37,11 @@ Module AppHelpers
     ''' </summary>
     <Extension()>
     Public Sub InvokeOnControl(control As Control, action As MethodInvoker)
-        If control IsNot Nothing AndAlso control.InvokeRequired Then
-            control.Invoke(action)
+        ' The call goes through the control's form when it has one: a control built on a worker
+        ' thread (the main window's icons) still belongs to its form's UI thread.
+        Dim destino As Control = If(control Is Nothing, Nothing, If(CType(control.FindForm(), Control), control))
+        If destino IsNot Nothing AndAlso destino.InvokeRequired Then
+            destino.Invoke(action)
         Else
             action()
         End If
@@ -60,7 +63,11 @@ Module AppHelpers
         Return File.ReadAllText(path)
     End Function
 
+    ''' <summary>
+    ''' Writes the whole file, creating its folder when it is missing.
+    ''' </summary>
     Public Sub WriteTextFile(path As String, text As String)
+        Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(path)))
         File.WriteAllText(path, text)
     End Sub
 

@@ -301,14 +301,14 @@ Partial Public Class Form1
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Try
             Control.CheckForIllegalCrossThreadCalls = False
-            Dim URLinsta As String = InstanciaSelec & StringResolver.GetString(1216397915)
+            Dim URLinsta As String = InstanciaSelec & StringResolver.GetString(1216413031)
             BarManager1.Form.BeginInvoke(New MethodInvoker(Sub() ContextTitulo.Caption = ControlEtiquetaSelec.Text))
             AppHelpers.InvokeOnControl(SeleccionImagen, Sub() SeleccionImagen.Image = AppHelpers.LoadImageFile(CStr(ControlImagenSelec.Tag)))
             AppHelpers.InvokeOnControl(SeleccionImagen, Sub() SeleccionImagen.Visible = True)
             AppHelpers.InvokeOnControl(SeleccionNombre, Sub() SeleccionNombre.Text = ControlEtiquetaSelec.Text)
             AppHelpers.InvokeOnControl(PictureDeluxe, Sub() PictureDeluxe.Visible = False)
             BarManager1.Form.BeginInvoke(New MethodInvoker(Sub() BarStaticFecha.Caption = Nothing))
-            Dim deserializeListaInstancia As ViewModelFactory.DatosInstancia = JsonConvert.DeserializeObject(Of ViewModelFactory.DatosInstancia)(AppHelpers.ReadFileText(URLinsta & StringResolver.GetString(1216397932)))
+            Dim deserializeListaInstancia As ViewModelFactory.DatosInstancia = JsonConvert.DeserializeObject(Of ViewModelFactory.DatosInstancia)(AppHelpers.ReadFileText(URLinsta))
             InstaCreado = deserializeListaInstancia.creado
             InstaJugado = deserializeListaInstancia.jugado
             InstaDev = deserializeListaInstancia.developer

@@ -242,15 +242,12 @@ Partial Public Class Form1
 
 
         Try
-            ' The instance file is rewritten with only these three keys, so any other keys it held
-            ' are dropped. Creation date and developer are carried over and the last-played time
-            ' is replaced. Any failure is ignored.
+            ' The instance file is rewritten with only the three DatosInstancia keys, so any other
+            ' keys it held are dropped. Creation date and developer are carried over and the
+            ' last-played time is replaced. Any failure is ignored.
             Dim JsonDataLoad As ViewModelFactory.DatosInstancia = JsonConvert.DeserializeObject(Of ViewModelFactory.DatosInstancia)(AppHelpers.ReadFileText(carpetapack & StringResolver.GetString(1216413031)))
-            Dim SaveData = New Newtonsoft.Json.Linq.JObject()
-            SaveData(StringResolver.GetString(1216399347)) = JsonDataLoad.creado
-            SaveData(StringResolver.GetString(1216399118)) = DateTimeNow
-            SaveData(StringResolver.GetString(1216399133)) = JsonDataLoad.developer
-            AppHelpers.WriteTextFile(carpetapack & StringResolver.GetString(1216413031), SaveData.ToString)
+            JsonDataLoad.jugado = DateTimeNow
+            AppHelpers.WriteTextFile(carpetapack & StringResolver.GetString(1216413031), JsonConvert.SerializeObject(JsonDataLoad))
         Catch ex As Exception
 
         End Try

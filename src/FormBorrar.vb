@@ -37,17 +37,16 @@ Public Class FormBorrar
             Return
         End If
 
-        ' With selection 3, these become "<app>\Archivos\3" (holds InfoInsta.json) and
-        ' "<app>\Archivos_Instancias\3".
-        InstanciaSelecSystem = Form1.UbicacionActualApp & "\Archivos\" & Form1.NumeroBotonSeleccionado
-        InstanciaSelec = Form1.UbicacionActualApp & "\Archivos_Instancias\" & Form1.NumeroBotonSeleccionado
+        ' The data folder (holds the name file) and the game folder the main window selected.
+        InstanciaSelecSystem = Form1.InstanciaSelecSystem
+        InstanciaSelec = Form1.InstanciaSelec
 
         NumeroInstancia = Form1.NumeroBotonSeleccionado
         Try
-            ' If the JSON cannot be read or no matching .ico exists (index 0 throws), the fallback
+            ' If the JSON cannot be read or no matching icon exists (index 0 throws), the fallback
             ' icon is used and the label keeps "Instancia".
-            Dim InstanceInfo = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(InstanciaSelecSystem & "\InfoInsta.json"))
-            Dim IconPath As String = Directory.GetFiles(Form1.UbicacionActualApp & "\DataSystem", InstanceInfo.Icono & ".ico")(0)
+            Dim InstanceInfo = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(InstanciaSelecSystem & StringResolver.GetString(1216399603)))
+            Dim IconPath As String = Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon", InstanceInfo.Icono & ".*")(0)
 
             AppHelpers.InvokeOnControl(LabelControl1, Sub() LabelControl1.Text = InstanceInfo.Nombre)
             AppHelpers.InvokeOnControl(Button18, Sub() Button18.Image = AppHelpers.LoadImageFile(IconPath))
@@ -104,12 +103,12 @@ Public Class FormBorrar
         End If
 
         Hide()
-        If Form1.Comportamiento(8) = "Aceptar" Then
-            AppHelpers.ShowMessageBox("Instancia borrada con éxito", "Error - 2200", MessageBoxButtons.OK, MessageBoxIcon.None)
+        If Form1.Comportamiento(8) = StringResolver.GetString(1216399843) Then
+            AppHelpers.ShowMessageBox("Instancia borrada con éxito", "Borrar Instancia", MessageBoxButtons.OK, MessageBoxIcon.None)
         End If
 
         ' End stops the whole application, not just this dialog.
-        If Form1.Comportamiento(6) = "Aceptar" Then
+        If Form1.Comportamiento(6) = StringResolver.GetString(1216399843) Then
             Me.Close()
             End
         End If

@@ -17,12 +17,12 @@ Public Class FormChangelog
         CheckForIllegalCrossThreadCalls = False
         Try
             AppHelpers.InvokeOnControl(ComboBox3, Sub()
-                                                      ' The built string has to equal one of the designer
-                                                      ' item strings exactly before the drop-down shows a
-                                                      ' selection. The empty Catch discards any exception
+                                                      ' The item whose version (the text before any " (")
+                                                      ' is the running one, "7.2.8.0" selects "7.2.8 (last
+                                                      ' version)". The empty Catch discards any exception
                                                       ' raised while doing this, so the dialog still
                                                       ' opens.
-                                                      ComboBox3.SelectedItem = "7.2" + My.Application.Info.Version.ToString
+                                                      ComboBox3.SelectedItem = ComboBox3.Properties.Items.Cast(Of Object).FirstOrDefault(Function(v) {New Version(Form1.VersionActual).ToString(3), New Version(Form1.VersionActual).ToString(2)}.Contains(v.ToString.Split(" "c)(0)))
                                                   End Sub)
         Catch
         End Try
@@ -53,12 +53,10 @@ Public Class FormChangelog
         ' and notes stay on screen.
         If versionName = "7.2.8 (last version)" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         ' Image.FromStream keeps reading from its stream for
-                                                         ' the lifetime of the image, so the response stream
-                                                         ' has to stay open while the picture is shown. The
-                                                         ' download finishes before the label text below is
-                                                         ' set.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/vp0jK1w.png").GetResponse.GetResponseStream)
+                                                         ' A picture that can't be downloaded leaves the box
+                                                         ' empty (Nothing). The download finishes before the
+                                                         ' label text below is set.
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/vp0jK1w.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' LabelControl9 has AllowHtmlString on, so the
@@ -170,7 +168,7 @@ Finally MMCP HTTPS is updated.
                                                          ' This branch sets the picture and the notes in the
                                                          ' same order as every other branch: picture first,
                                                          ' then text.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/TJuXKuS.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/TJuXKuS.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -240,7 +238,7 @@ Finally MMCP HTTPS is updated.
                                                          ' 7.2.6 uses the same picture address as 7.2.5,
                                                          ' 7.2.4 and 7.2.3. Changing it here does not change
                                                          ' those branches.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/X1caAcP.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/X1caAcP.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -294,7 +292,7 @@ Finally MMCP HTTPS is updated.
                                                          ' 7.2.5 shares its picture address with 7.2.6, 7.2.4
                                                          ' and 7.2.3, and each branch holds its own copy of
                                                          ' that address.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/X1caAcP.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/X1caAcP.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -343,7 +341,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
                                                          ' 7.2.4 uses the same picture address as 7.2.6,
                                                          ' 7.2.5 and 7.2.3.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/X1caAcP.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/X1caAcP.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -377,7 +375,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
                                                          ' 7.2.3 uses the same picture address as 7.2.6,
                                                          ' 7.2.5 and 7.2.4.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/X1caAcP.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/X1caAcP.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "   *MMC LOCAL CONTROL LEGACY Niggatick*
@@ -410,7 +408,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
                                                          ' 7.2.2 uses the picture address that most of the
                                                          ' older releases also use. Each branch carries its
                                                          ' own copy of it.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "    *Foundation special blocks Special Sky*
@@ -424,7 +422,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
                                                       End Sub)
         ElseIf versionName = "7.2.1" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' Inside a VB string literal a doubled quote ("")
@@ -447,7 +445,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
 
     Don't create premium clean of folder resourcepacks or folder resources version but detected not use 5 day or more ( can return file open resourcepacks ).
 
-    Minecraft Pakcs are has is some resource missing, he is build for Part <a href=""www.curseforge.net/minecraft/modpacks""> CurseForge ModPacks <a>, You create mode cleaner save space instal Configs files associated this resources at forece, is purge CurseForge.
+    Minecraft Pakcs are has is some resource missing, he is build for Part <a href=""https://www.curseforge.net/minecraft/modpacks""> CurseForge ModPacks </a>, You create mode cleaner save space instal Configs files associated this resources at forece, is purge CurseForge.
 
 SoftForge detected patch bug only in \Mods , you add create build if capacity Folder is lost lower 90%.
 
@@ -456,7 +454,7 @@ Other version is deprecated, Use version 7.2 for Latest Connection Server HTTPS.
                                                       End Sub)
         ElseIf versionName = "7.2.0" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -478,7 +476,7 @@ You cant live Id is delete for Language Files Offlien mode in preference.
                                                          ' 7.1.6 and 7.1.5 share one picture address, which
                                                          ' differs from the one used by 7.1.4 and the older
                                                          ' releases.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/FF3VW9S.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/FF3VW9S.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' The notes for 7.1.6 are a single heading followed
@@ -492,7 +490,7 @@ You cant live Id is delete for Language Files Offlien mode in preference.
         ElseIf versionName = "7.1.5" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
                                                          ' 7.1.5 uses the same picture address as 7.1.6.
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/FF3VW9S.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/FF3VW9S.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' The <size=14> tag makes that one line larger than
@@ -529,7 +527,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
                                                       End Sub)
         ElseIf versionName = "7.1.4" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "   *Edit ser*
@@ -552,7 +550,7 @@ The length of hash is help MMCP download bug file.
                                                       End Sub)
         ElseIf versionName = "7.1.3" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "   *Origin Preference*
@@ -601,7 +599,7 @@ Finally MMCP HTTPS reported bug or any propery for MMC.
                                                       End Sub)
         ElseIf versionName = "7.1.0" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "   *Edit ser*
@@ -641,7 +639,7 @@ Finally MMCP HTTPS reported bug          or any propery for MMC.
                                                       End Sub)
         ElseIf versionName = "7.0.5" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' This whole block opens with <size=13>, so the text
@@ -663,7 +661,7 @@ Finally MMCP HTTPS reported bug          or any propery for MMC.
                                                       End Sub)
         ElseIf versionName = "7.0.4" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "     *Develop Option Optfine*
@@ -679,7 +677,7 @@ First good Client Message MMC 2021 say Help, Config new Version for MMC.
                                                       End Sub)
         ElseIf versionName = "7.0.3" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' The 7.0.3 notes are the same wording as the 7.0.4
@@ -697,7 +695,7 @@ First good Client Message MMC 2021 say Help, Config new Version for MMC.
                                                       End Sub)
         ElseIf versionName = "7.0.2" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -707,7 +705,7 @@ First good Client Message MMC 2021 say Help, Config new Version for MMC.
                                                       End Sub)
         ElseIf versionName = "7.0" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -720,7 +718,7 @@ First good Client Message MMC 2021 say Help, Config new Version for MMC.
                                                       End Sub)
         ElseIf versionName = "6.1" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           LabelControl9.Text = "
@@ -734,7 +732,7 @@ First good Client Message MMC 2021 say Help, Config new Version for MMC.
                                                       End Sub)
         ElseIf versionName = "6.0" Then
             AppHelpers.InvokeOnControl(PictureEdit1, Sub()
-                                                         PictureEdit1.Image = Image.FromStream(Net.WebRequest.Create("https://i.imgur.com/HUXLupU.png").GetResponse.GetResponseStream)
+                                                         PictureEdit1.Image = AppHelpers.LoadImageFromUrl("https://i.imgur.com/HUXLupU.png")
                                                      End Sub)
             AppHelpers.InvokeOnControl(LabelControl9, Sub()
                                                           ' The 6.0 notes start directly with a <b> tag. No

@@ -70,9 +70,11 @@ Public Class FormForgeWebModificar
             Case CheckForge.Text
                 Dim directorioinstancia As String = MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion
                 AppHelpers.InvokeOnControl(ProgressBarControl1, Sub() ProgressBarControl1.EditValue = 20)
+                ' The downloader saved the installer in its folder under the file's own name.
+                Dim instalador As String = Path.Combine(directorioinstancia & StringResolver.GetString(1216403910), MinecraftVersionLoader.ServerUrl)
                 ' The same size limit as the new-instance installer; a missing installer goes on to the notice below.
-                If File.Exists(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl) AndAlso My.Computer.FileSystem.GetFileInfo(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl).Length <= CLng(Language.key1) Then
-                    File.Delete(MinecraftVersionLoader.InstallDirectory & MinecraftVersionLoader.SelectedVersion & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl)
+                If File.Exists(instalador) AndAlso My.Computer.FileSystem.GetFileInfo(instalador).Length <= CLng(Language.key1) Then
+                    File.Delete(instalador)
                     MinecraftVersionLoader.DownloadUrls.Clear()
                     MinecraftVersionLoader.DownloadUrls.Add(MinecraftVersionLoader.OptifineLabel)
                     With Downloader
@@ -99,8 +101,8 @@ Public Class FormForgeWebModificar
                     If File.Exists(Carpetainstancia) Then My.Computer.FileSystem.MoveFile(Carpetainstancia, Movercarpeta, True)
 
                     Try
-                        If My.Computer.FileSystem.FileExists(directorioinstancia & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl) Then
-                            Process.Start(directorioinstancia & StringResolver.GetString(1216403910) & MinecraftVersionLoader.ServerUrl)
+                        If My.Computer.FileSystem.FileExists(instalador) Then
+                            Process.Start(instalador)
                         Else
                             AppHelpers.ShowMessageBox("El instalador no se instalo correctamente.", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Me.Close()

@@ -47,8 +47,7 @@ Public Class FormIconUniversal
             Rutas = Nothing
 
 
-            ' Without the folder the gallery stays empty and the thumbnail and draw handlers are
-            ' not attached.
+            ' Without the folder the gallery stays empty and no thumbnail is requested.
             If My.Computer.FileSystem.DirectoryExists(Form1.UbicacionActualApp & "\images\icon") Then
 
                 Dim group = GalleryControl1.Gallery.Groups(0)
@@ -66,8 +65,6 @@ Public Class FormIconUniversal
                 ' GetThumbnailImage passes this handler to ImageAnimator.Animate, so it has to be
                 ' assigned before the gallery requests thumbnails.
                 handler = New EventHandler(AddressOf OnFrameChanged)
-                AddHandler GalleryControl1.Gallery.GetThumbnailImage, AddressOf GalleryControl1_Gallery_GetThumbnailImage
-                AddHandler GalleryControl1.Gallery.CustomDrawItemImage, AddressOf Gallery_CustomDrawItemImage
             End If
 
         Catch ex As Exception
@@ -83,7 +80,7 @@ Public Class FormIconUniversal
     Private Sub OnFrameChanged(ByVal o As Object, ByVal e As EventArgs)
         AppHelpers.InvokeOnControl(GalleryControl1, Sub() GalleryControl1.Invalidate())
     End Sub
-    Private Sub Gallery_CustomDrawItemImage(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Ribbon.GalleryItemCustomDrawEventArgs)
+    Private Sub Gallery_CustomDrawItemImage(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Ribbon.GalleryItemCustomDrawEventArgs) Handles GalleryControl1.Gallery.CustomDrawItemImage
         If (TryCast(e.ItemInfo, DevExpress.XtraBars.Ribbon.ViewInfo.GalleryItemViewInfo).ImageInfo.IsLoaded) Then
             ' Moves every animated bitmap to its current frame before one of them is drawn.
             ImageAnimator.UpdateFrames()
@@ -119,13 +116,13 @@ Public Class FormIconUniversal
         ' The check is case-sensitive, so "cat.GIF" gets a static thumbnail only; ContainsKey
         ' stops a second Animate when the thumbnail is requested again.
         If (path.Contains(".gif") AndAlso Not images.ContainsKey(e.Item)) Then
-            Dim bt As New Bitmap(path)
+            Dim bt As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(path)))
             images.Add(e.Item, bt)
             ImageAnimator.Animate(bt, handler)
         End If
 
         ' 58x58 matches Gallery.ImageSize in the designer.
-        e.ThumbnailImage = e.CreateThumbnailImage(Image.FromFile(Convert.ToString(e.Item.Tag)), New Size(58, 58))
+        e.ThumbnailImage = e.CreateThumbnailImage(AppHelpers.LoadImageFile(Convert.ToString(e.Item.Tag)), New Size(58, 58))
     End Sub
 
     Private Sub Ok_Click(sender As Object, e As EventArgs) Handles Ok.Click
@@ -173,7 +170,9 @@ Public Class FormIconUniversal
                     AppHelpers.InvokeOnControl(Ok, Sub() Ok.Enabled = True)
 
                     Form1.nombreicono = NombreSalt
-                    Form1.rutaicono = Rutas
+                    Form1.rutaicono = salvos
+                    SelectNombreIcono = NombreSalt
+                    SelectRutaicono = salvos
 
                     AppHelpers.InvokeOnControl(ImageDemo, Sub() ImageDemo.Image = AppHelpers.LoadImageFile(Form1.rutaicono))
                     ' Reloads the gallery so the new copy is listed.
@@ -193,16 +192,15 @@ Public Class FormIconUniversal
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
-        ' Deletes Form1.rutaicono, set only by Accept or import; clicking a gallery item does not
-        ' change which file is removed.
-        If Form1.rutaicono = Nothing Then
+        ' Deletes the icon clicked in the gallery or the one just imported.
+        If SelectRutaicono = Nothing Then
 
             AppHelpers.ShowMessageBox("No Icon Selected for Be Deleted.", "Notice", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Exit Sub
         End If
         Try
 
-            Dim deleteicon As String = Form1.rutaicono
+            Dim deleteicon As String = SelectRutaicono
 
             If AppHelpers.ShowMessageBox("Are u SURE to DELETE the Current Icon? This action Can NOT Be fully Undone. ", "Notice", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
                 ' A missing file is skipped, but the selection is still cleared.

@@ -106,7 +106,12 @@ Public Class FormInstantanea
                     ' "Copia_de_seguridad_3" plus LastNote in the icon library, where the tile
                     ' lookup searches for LastName & ".*".
                     IO.Directory.CreateDirectory(Form1.UbicacionActualApp & "\images\icon")
-                    AppState.LastImage.Save(Form1.UbicacionActualApp & "\images\icon\" & AppState.LastSettingValue.Replace(" "c, "_"c) & AppState.LastNote)
+                    ' Written through a file stream: Image.Save(path) of Mono's GDI+ takes the
+                    ' backslashes of the path literally.
+                    Using imagen As New IO.MemoryStream()
+                        AppState.LastImage.Save(imagen, Drawing.Imaging.ImageFormat.Png)
+                        IO.File.WriteAllBytes(Form1.UbicacionActualApp & "\images\icon\" & AppState.LastSettingValue.Replace(" "c, "_"c) & AppState.LastNote, imagen.ToArray())
+                    End Using
                     AppState.LastName = AppState.LastSettingValue.Replace(" "c, "_"c)
                     ' Done after LastName is set, so the folder name never carries the suffix. For
                     ' example, "Mi copia" with LastUrl "X" is shown as "Mi copia de X".

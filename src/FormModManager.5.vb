@@ -560,8 +560,8 @@ Partial Public Class FormModManager
 
 
     ''' <summary>
-    ''' Blocks in a DoEvents loop until PageWaiter sets Pageready. It also ends after 15 seconds, when no
-    ''' page came (the callers then read the cache file as it is).
+    ''' Blocks in a DoEvents loop until PageWaiter sets Pageready, or for at most 15 seconds when no
+    ''' page comes (the callers then read the cache file as it is).
     ''' </summary>
     Private Sub WaitForPageLoad()
         ' Creo un controlador de eventos temporal para capturar los eventos DocumentCompleted del WebBrowser1

@@ -91,7 +91,7 @@ Partial Public Class FormOpInsta
                                                     End Sub)
 
             ' Cleared so that values left from an earlier opening of this form are not taken for
-            ' this instance. nombreicono is refilled from Info.json by BackgroundWorker1. A
+            ' this instance. nombreicono is refilled from the name file by BackgroundWorker1. A
             ' non-empty rutaicono in ImageDemo_Click_1 therefore means it was set after this form
             ' opened.
             Form1.rutaicono = Nothing
@@ -174,7 +174,7 @@ Partial Public Class FormOpInsta
 
             For Each dra In diar1
                 AppHelpers.InvokeOnControl(ComboModsCarpeta, Sub()
-                                                                 ComboModsCarpeta.Properties.Items.Add(dra)
+                                                                 ComboModsCarpeta.Properties.Items.Add(dra.Name)
                                                              End Sub)
             Next
 

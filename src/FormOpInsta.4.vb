@@ -47,7 +47,7 @@ Partial Public Class FormOpInsta
                     ' updates, and the label and name are still set below.
                     Dim DirectorioImg() As String = System.IO.Directory.GetFiles(Form1.UbicacionActualApp & "\images\icon\", Form1.nombreicono & ".*")
                     InvokeOnControl(Nombre, Sub()
-                                                Nombre.Image = Bitmap.FromFile(DirectorioImg(0))
+                                                Nombre.Image = LoadImageFile(DirectorioImg(0))
                                             End Sub)
                     InvokeOnControl(Nombre, Sub()
                                                 Nombre.Tag = DirectorioImg(0)

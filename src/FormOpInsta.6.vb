@@ -232,38 +232,38 @@ Partial Public Class FormOpInsta
         Const TB_AS_BYTES As Long = 1099511627776
         Const PB_AS_BYTES As Long = 1125899906842624
 
-        ' Each band divides by its unit and tests the formatted value against 1000. For example,
+        ' Each band divides by its unit and tests the value against 1000. For example,
         ' 1536 bytes gives 1.5 in the KB band. 1,024,000 bytes gives exactly 1000 KB, so it takes
         ' the fixed text instead. Sizes of 1 PB or more, and negatives, match no Case and come
         ' back as the raw byte text.
         Dim CurrentSize As Long = ObjectSize
         Select Case CurrentSize
             Case 0 To (KB_AS_BYTES - 1)
-                If checkIfValueIsDecimal(CStr(CDec(ObjectSize) / BYTE_AS_KB)) < 1000 Then
+                If CDec(ObjectSize) / BYTE_AS_KB < 1000 Then
                     ObjectSize = CStr(CInt(ObjectSize) / 1) & StringResolver.GetString(1216477512)
                 Else
                     ObjectSize = StringResolver.GetString(1216477511)
                 End If
             Case KB_AS_BYTES To (MB_AS_BYTES - 1)
-                If checkIfValueIsDecimal(CStr(CDec(ObjectSize) / KB_AS_BYTES)) < 1000 Then
+                If CDec(ObjectSize) / KB_AS_BYTES < 1000 Then
                     ObjectSize = checkIfValueIsDecimal(CStr(CDec(ObjectSize) / KB_AS_BYTES)) & StringResolver.GetString(1216477525)
                 Else
                     ObjectSize = StringResolver.GetString(1216477551)
                 End If
             Case MB_AS_BYTES To (GB_AS_BYTES - 1)
-                If checkIfValueIsDecimal(CStr(CDec(ObjectSize) / MB_AS_BYTES)) < 1000 Then
+                If CDec(ObjectSize) / MB_AS_BYTES < 1000 Then
                     ObjectSize = checkIfValueIsDecimal(CStr(CDec(ObjectSize) / MB_AS_BYTES)) & StringResolver.GetString(1216477565)
                 Else
                     ObjectSize = StringResolver.GetString(1216477559)
                 End If
             Case GB_AS_BYTES To (TB_AS_BYTES - 1)
-                If checkIfValueIsDecimal(CStr(CDec(ObjectSize) / GB_AS_BYTES)) < 1000 Then
+                If CDec(ObjectSize) / GB_AS_BYTES < 1000 Then
                     ObjectSize = checkIfValueIsDecimal(CStr(CDec(ObjectSize) / GB_AS_BYTES)) & StringResolver.GetString(1216410039)
                 Else
                     ObjectSize = StringResolver.GetString(1216477317)
                 End If
             Case TB_AS_BYTES To (PB_AS_BYTES - 1)
-                If checkIfValueIsDecimal(CStr(CDec(ObjectSize) / TB_AS_BYTES)) < 1000 Then
+                If CDec(ObjectSize) / TB_AS_BYTES < 1000 Then
                     ObjectSize = checkIfValueIsDecimal(CStr(CDec(ObjectSize) / TB_AS_BYTES)) & StringResolver.GetString(1216477331)
                 Else
                     ObjectSize = StringResolver.GetString(1216477357)

@@ -35,7 +35,7 @@ Public Class FormProjectInstall
     ''' </summary>
     Private NombreIcono2 As String = Form1.nombreicono
 
-    Private WithEvents Downloader As New FileDownloaderPRO(False)
+    Private WithEvents Downloader As New FileDownloaderPRO(True)
     Private Sub BtnPause_Click(sender As Object, e As EventArgs) Handles btnPause.Click
         Downloader.Pause()
     End Sub

@@ -2,7 +2,7 @@ Public Class FormUpdater
 
     Private ErrorUpdater As String
     Private DownloadList As New List(Of String)
-    Private RutaUpdater As String = Form1.UbicacionActualApp & "Updater.exe"
+    Private RutaUpdater As String = Form1.UbicacionActualApp & "\Updater\"
 
     Private intentoUpdater As Integer
     Private intentoActualizacion As Integer
@@ -97,7 +97,7 @@ Public Class FormUpdater
             If DownloadList.Count <> 0 Then
                 With Downloader
                     .Files.Clear()
-                    .LocalDirectory = RutaUpdater & "\"
+                    .LocalDirectory = RutaUpdater
                     For Each file In DownloadList
                         .Files.Add(New Downloads.Classes.FileDownloaderPRO.DownloadFile(file))
                     Next
@@ -108,7 +108,7 @@ Public Class FormUpdater
                 ' The file name comes from the running assembly's CodeBase, so it follows the
                 ' launcher's executable name as it is installed.
                 Dim MmName As String = IO.Path.GetFileName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
-                AppHelpers.WriteTextFile(RutaUpdater & "\Updater.exe", "_updating=true _ubicación=" & Form1.UbicacionActualApp & " _exeName=" & MmName & " _autoStart=false")
+                AppHelpers.WriteTextFile(RutaUpdater & "Updater.txt", "_updating=true _ubicación=" & Form1.UbicacionActualApp & " _exeName=" & MmName & " _autoStart=false")
             End If
 
         Catch ex As Exception
@@ -222,7 +222,7 @@ Public Class FormUpdater
 
             With Downloader
                 .Files.Clear()
-                .LocalDirectory = RutaUpdater & "\"
+                .LocalDirectory = RutaUpdater
                 For Each file In DownloadList
                     .Files.Add(New Downloads.Classes.FileDownloaderPRO.DownloadFile(file))
                 Next
@@ -244,7 +244,7 @@ Public Class FormUpdater
             ' later run succeeds.
             ErrorUpdater = Nothing
 
-            AppHelpers.ExtractZipArchive(RutaUpdater & "Updater.exe", RutaUpdater & "\")
+            AppHelpers.ExtractZipArchive(RutaUpdater & "Updater.exe", RutaUpdater)
 
         Catch ex As Exception
             ErrorUpdater = ex.Message

@@ -12,7 +12,7 @@ Public Class FormUpdaterModpack
     Dim TextoError As String = Nothing
     Dim IntentoDescarga As Integer = 1
 
-    Private WithEvents Downloader As New FileDownloaderPRO(False)
+    Private WithEvents Downloader As New FileDownloaderPRO(True)
 
     Private Sub BtnPause_Click(sender As Object, e As EventArgs) Handles btnPause.Click
         Downloader.Pause()
@@ -213,10 +213,10 @@ Public Class FormUpdaterModpack
                 AppHelpers.AuthorizedEmail = "Error al descargar actualizador."
                 FormPassword.ShowDialog()
                 If Not AppHelpers.ResponseType = Nothing Then
-                    ' This call blocks the UI thread until activation finishes. Restarting the
-                    ' worker is allowed here because it is no longer busy once RunWorkerCompleted
-                    ' runs.
-                    AppHelpers.ActivateLicenseAsync(AppHelpers.AuthorizedUser, AppHelpers.ResponseType, FolderInstancia & "\updater.jar").GetAwaiter.GetResult()
+                    ' This call blocks the UI thread until activation finishes, so it runs off the UI
+                    ' context (its awaits would wait for the blocked thread). Restarting the worker is
+                    ' allowed here because it is no longer busy once RunWorkerCompleted runs.
+                    Task.Run(Function() AppHelpers.ActivateLicenseAsync(AppHelpers.AuthorizedUser, AppHelpers.ResponseType, FolderInstancia & "\updater.jar")).GetAwaiter.GetResult()
                     If AppHelpers.StatusMessage = Nothing Then
                         BackgroundWorker1.RunWorkerAsync()
                     Else

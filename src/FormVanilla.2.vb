@@ -181,7 +181,8 @@ Partial Public Class FormVanilla
 
                 Dim Informacion As FileInfo
 
-                ArchivoJar = MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl
+                ' The downloader saved the installer in its folder under the file's own name.
+                ArchivoJar = Path.Combine(MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216403910), MinecraftVersionLoader.ServerUrl)
 
                 Informacion = My.Computer.FileSystem.GetFileInfo(ArchivoJar)
                 If Not Informacion.Exists OrElse Informacion.Length > CLng(Language.key1) Then
@@ -189,7 +190,7 @@ Partial Public Class FormVanilla
                 Else
 
                     ' Elimina el archivo falso.
-                    File.Delete(MinecraftVersionLoader.InstallDirectory + MinecraftVersionLoader.SelectedVersion + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl)
+                    File.Delete(ArchivoJar)
 
                     ' Limpia la lista de archivos para descargar
                     MinecraftVersionLoader.DownloadUrls.Clear()
@@ -237,8 +238,8 @@ Partial Public Class FormVanilla
 
                     ' Ejecutando el archivo la primera vez
 
-                    If My.Computer.FileSystem.FileExists(CarpetaInstaladora + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl) Then
-                        System.Diagnostics.Process.Start(CarpetaInstaladora + StringResolver.GetString(1216403910) + MinecraftVersionLoader.ServerUrl)
+                    If My.Computer.FileSystem.FileExists(ArchivoJar) Then
+                        System.Diagnostics.Process.Start(ArchivoJar)
                     Else
                         AppHelpers.ShowMessageBox(Language.Label_1622312309_Archivo_inexistente__no_se_creó_la_primera_vez__Borrando_el_directorio,
                                                   Language.Label_1622303255_ERROR_CRÍTICO,

@@ -8,12 +8,7 @@ Friend NotInheritable Class Language
 
     ' Platforms, compared with FormVanilla.Plataforma.
     Public Const Label_1622311590_Servidor_Vanilla As String = "Servidor Vanilla"
-    Public Const Label_1622311861_Bukkit_Vanilla As String = "Bukkit Vanilla"
     Public Const Label_1622311970_Cliente_Vanilla As String = "Cliente Vanilla"
-    Public Const Label_1622312001_Cliente_Forge As String = "Cliente Forge"
-
-    ' Folder name between the version folder and the installer's file name.
-    Public Const Label_1622311964_Vanilla As String = "Vanilla"
 
     ''' <summary>
     ''' Smallest size in bytes, as text, that a downloaded Forge installer must exceed to be kept.

@@ -493,10 +493,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Invalidate()
         End Sub
 
-        Protected Overrides Sub OnInvalidated(e As InvalidateEventArgs)
-            MyBase.OnInvalidated(e)
-        End Sub
-
         ''' <summary>The image shown for an item: its Image, or the thumbnail asked for once.</summary>
         Private Function ShownImage(item As GalleryItem) As Image
             If item.Image IsNot Nothing Then Return item.Image
@@ -560,6 +556,11 @@ Namespace DevExpress.XtraBars.Ribbon
                         g.DrawImage(im, New Rectangle(imgRect.X + (imgRect.Width - w) \ 2, imgRect.Y + (imgRect.Height - h) \ 2, w, h))
                     Catch
                     End Try
+                End If
+                If Not custom.Handled AndAlso im Is Nothing Then
+                    ' No image yet: a frame with the caption, so the item can still be seen and clicked.
+                    g.DrawRectangle(SystemPens.ControlDark, imgRect)
+                    If th = 0 Then TextRenderer.DrawText(g, item.Caption, textFont, imgRect, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.WordBreak Or TextFormatFlags.EndEllipsis)
                 End If
                 If th > 0 Then
                     Dim tr As New Rectangle(cell.X + 2, imgRect.Bottom + 2, cell.Width - 4, th)

@@ -97,7 +97,7 @@ Namespace DevExpress.XtraGrid
 
         Private Sub OnListChanged(sender As Object, e As ListChangedEventArgs)
             If SelfChange > 0 Then Return
-            RequestRebuild()
+            RequestRebuild(True)
         End Sub
 
         ''' <summary>Runs the action on the control's thread (queued if called from another thread).</summary>
@@ -113,9 +113,9 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         ''' <summary>Rebuilds the shown columns and rows (once, on the control's thread).</summary>
-        Friend Sub RequestRebuild()
+        Friend Sub RequestRebuild(Optional deferred As Boolean = False)
             If _init > 0 Then Return
-            If Display.IsHandleCreated AndAlso Display.InvokeRequired Then
+            If Display.IsHandleCreated AndAlso (deferred OrElse Display.InvokeRequired) Then
                 If _rebuildPending Then Return
                 _rebuildPending = True
                 Try

@@ -1,16 +1,16 @@
 Imports System.Threading
 Imports Xunit.Abstractions
 
-' Every test drives the one program: the forms are default instances, so the tests run one after
-' another.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+' Every test drives the one program: the forms are default instances (one set per thread), so the
+' tests run one after another on one thread.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True, MaxParallelThreads:=1)>
 
 ''' <summary>
 ''' Starts the program as Sub Main does, once, in a folder of the test's own, and pumps its
 ''' messages while a test waits; dialogs the program opens are answered and their text kept.
 ''' </summary>
 Public Module Programa
-    Public ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "valmelio_" & Guid.NewGuid().ToString("N")) & "\"
+    Public ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "valmelio_" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
     ' Texts of the message boxes and dialogs that were closed, and what the next message is answered.
     Public ReadOnly Mensajes As New List(Of String)
     Public Respuesta As DialogResult = DialogResult.OK
@@ -33,8 +33,16 @@ Public Module Programa
             Cerrador = New System.Windows.Forms.Timer() With {.Interval = 200}
             AddHandler Cerrador.Tick, AddressOf CerrarDialogos
             Cerrador.Start()
+            ' An exception the program leaves unhandled on its window thread is kept as a message
+            ' instead of stopping the run with a dialog.
+            Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+            AddHandler Application.ThreadException, Sub(s, e) Mensajes.Add("Excepción: " & e.Exception.Message)
             ValmeLio.My.MyProject.Forms.Form1.Show()
-            Esperar(Function() Not ValmeLio.My.MyProject.Forms.Form1.BackgroundPreInicio.IsBusy)
+            Dim ventana = ValmeLio.My.MyProject.Forms.Form1
+            Esperar(Function() Not ventana.BackgroundPreInicio.IsBusy)
+            ' The workers its completion starts (licence, update check, settings, refresh).
+            Esperar(Function() False, 2)
+            Esperar(Function() Not (ventana.BackgroundWorker3.IsBusy OrElse ventana.BackgroundWorker4.IsBusy OrElse ventana.BackgroundLoad.IsBusy OrElse ventana.BackgroundVista.IsBusy OrElse ventana.BackgroundWorker1.IsBusy))
         End If
         Return ValmeLio.My.MyProject.Forms.Form1
     End Function
@@ -52,6 +60,31 @@ Public Module Programa
         Return False
     End Function
 
+    ''' <summary>
+    ''' Clicks the bar or menu item with this caption on the form, as a user does.
+    ''' </summary>
+    Public Sub Pulsar(ventana As Form, texto As String)
+        Dim elemento = Elementos(ventana.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)())).First(Function(i) i.Text = texto)
+        elemento.PerformClick()
+    End Sub
+
+    Private Function Elementos(lista As IEnumerable(Of ToolStripItem)) As IEnumerable(Of ToolStripItem)
+        Return lista.Concat(lista.OfType(Of ToolStripDropDownItem)().SelectMany(Function(d) Elementos(d.DropDownItems.Cast(Of ToolStripItem)())))
+    End Function
+
+    ''' <summary>
+    ''' Presses and clicks the control with the left button, as a user does.
+    ''' </summary>
+    Public Sub Clic(control As Control, Optional dobles As Integer = 1)
+        Dim tipo = GetType(Control)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim e As New MouseEventArgs(MouseButtons.Left, dobles, 5, 5, 0)
+        tipo.GetMethod("OnMouseDown", flags).Invoke(control, {e})
+        tipo.GetMethod("OnClick", flags).Invoke(control, {EventArgs.Empty})
+        If dobles = 2 Then tipo.GetMethod("OnMouseDoubleClick", flags).Invoke(control, {e})
+        tipo.GetMethod("OnMouseUp", flags).Invoke(control, {e})
+    End Sub
+
     Private Sub CerrarDialogos(sender As Object, e As EventArgs)
         For Each ventana As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 Then Continue For
@@ -61,7 +94,9 @@ Public Module Programa
                 accion(ventana)
                 Continue For
             End If
-            Mensajes.Add(ventana.Text & ": " & String.Join(" ", ventana.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+            ' A message box draws its text itself: it is read from the box's own fields.
+            Dim textos = ventana.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(ventana)))
+            Mensajes.Add(ventana.Text & ": " & String.Join(" ", ventana.Controls.Cast(Of Control)().Select(Function(c) c.Text).Concat(textos)))
             ventana.DialogResult = Respuesta
             ventana.Close()
         Next
