@@ -468,8 +468,7 @@ Partial Public Class Form1
                 .Visible = False
             End With
             ' Click and MouseDown share the same handler, so selection happens on press. A full
-            ' click runs it twice, and each run restarts BackgroundWorker2 through
-            ' InstanciasBotones.
+            ' click runs it twice; InstanciasBotones starts BackgroundWorker2 once.
             AddHandler ControlImagen.Click, AddressOf HandleDynamicButtonClick
             AddHandler ControlImagen.MouseDown, AddressOf HandleDynamicButtonClick
             AddHandler ControlImagen.MouseDown, AddressOf BotonesMouseDown
@@ -534,8 +533,9 @@ Partial Public Class Form1
     ''' Otherwise every action is disabled.
     ''' </summary>
     Private Sub InstanciasBotones()
-        If BackgroundWorker2.IsBusy = True Then BackgroundWorker2.CancelAsync()
-        BackgroundWorker2.RunWorkerAsync()
+        ' A still busy side panel worker is asked to stop and not started a second time (that
+        ' throws and would leave the actions below as they were).
+        If BackgroundWorker2.IsBusy = True Then BackgroundWorker2.CancelAsync() Else BackgroundWorker2.RunWorkerAsync()
 
         If My.Computer.FileSystem.DirectoryExists(InstanciaSelec) = True Then
             AppHelpers.InvokeOnControl(iniciar11, Sub()

@@ -19,7 +19,7 @@ Partial Public Class Form1
                 Launcher = ConfiguracionMulti.launch
                 RamMax = ConfiguracionMulti.ramMax
                 RamMin = ConfiguracionMulti.ramMin
-                JavaRuta = ConfiguracionMulti.javaR
+                JavaRuta = Replace(ConfiguracionMulti.javaR, "/", "\")
                 JavaArgum = ConfiguracionMulti.javaA
                 Vista = ConfiguracionMulti.vista
 

@@ -292,6 +292,11 @@ Partial Public Class Form1
                     Next
                     .Start()
                 End With
+            Else
+                ' Nothing to download (or no list could be had): the update buttons come back.
+                ForceLaunchers = False
+                BarManager1.Form.BeginInvoke(New MethodInvoker(Sub() ToolStripButton4.Enabled = True))
+                AppHelpers.InvokeOnControl(FormAjustes.BotonActualizarLauncher, Sub() FormAjustes.BotonActualizarLauncher.Enabled = True)
             End If
         Catch ex As Exception
             AppHelpers.ShowMessageBox(ex.Message, StringResolver.GetString(1216397881), MessageBoxButtons.OK, MessageBoxIcon.Error)

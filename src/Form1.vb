@@ -96,7 +96,7 @@ Partial Public Class Form1
     Dim MMjson1 As String = "eJzLKC0pKLbS18_Izc9Ld0pMKtbPTC0uzcvMc8xJzNVPyajUT6-sxKX8cgMAHsIL0w=="
     Dim MMjson2 As String = "eJzLKC0pKLbS18_Izc9LTc7PyU9Py0xO5VI-sRqn8tMba4dP-eUGAEusC-I="
     'updater scripts#
-    Private WithEvents Downloader As New FileDownloaderPRO(False)
+    Private WithEvents Downloader As New FileDownloaderPRO(True)
     Public Shared PremiumNuevo_exe_version As String
     Public Shared PremiumNuevo_exe_link1 As String
     Public Shared PremiumNuevo_exe_link2 As String

@@ -71,16 +71,16 @@ Module LauncherConfig
             ReDim Lineas(68)
 
             Lineas(0) = "{"
-            ' Backslashes in the files folder path become forward slashes, so the value contains
-            ' no JSON escape sequences. For example, C:\Juegos is written as C:/Juegos. The other
-            ' values are written exactly as held.
+            ' Backslashes in the files folder and Java paths become forward slashes, so the values
+            ' contain no JSON escape sequences. For example, C:\Juegos is written as C:/Juegos. The
+            ' other values are written exactly as held.
             Lineas(1) = vbTab & """rutaUni""" & " : " & """" & Form1.RutaUniversal.Replace("\"c, "/"c) & ""","
             Lineas(2) = vbTab & """verCfg""" & " : " & """" & Form1.VersionConf & ""","
             Lineas(3) = vbTab & """ubica""" & " : " & """" & Form1.Ubicacion & ""","
             Lineas(4) = vbTab & """launch""" & " : " & """" & Form1.Launcher & ""","
             Lineas(5) = vbTab & """ramMax""" & " : " & """" & Form1.RamMax & ""","
             Lineas(6) = vbTab & """ramMin""" & " : " & """" & Form1.RamMin & ""","
-            Lineas(7) = vbTab & """javaR""" & " : " & """" & Form1.JavaRuta & ""","
+            Lineas(7) = vbTab & """javaR""" & " : " & """" & Replace(Form1.JavaRuta, "\", "/") & ""","
             Lineas(8) = vbTab & """javaA""" & " : " & """" & Form1.JavaArgum & ""","
             Lineas(9) = vbTab & """vista""" & " : " & """" & Form1.Vista & ""","
             Lineas(10) = vbTab & """comportamiento"" : ["

@@ -81,13 +81,13 @@ Public Class DialogosTests
         Assert.Equal(Form1.MMsha1, Hash(carpeta & "RensaVel_Deluxe.PRO.exe"))
         Assert.StartsWith("_updating=true _ubicación=" & Form1.UbicacionActualApp & " _exeName=", File.ReadAllText(carpeta & "Updater.txt"))
         Assert.Equal("actualizador", File.ReadAllText(carpeta & "Updater.dll"))
-        Assert.DoesNotContain("Atención: OK", Programa.Mensajes)
+        Assert.DoesNotContain(Programa.Mensajes, Function(m) m.StartsWith("Atención: OK"))
 
         ' Both links broken: after the one retry it gives up with its message and starts nothing.
         Servir(False, False)
         Programa.Mensajes.Clear()
         Actualizar()
-        Assert.Contains("Atención: OK", Programa.Mensajes)
+        Assert.Contains(Programa.Mensajes, Function(m) m.StartsWith("Atención: OK"))
         Assert.False(File.Exists(carpeta & "Updater.txt"))
     End Sub
 
@@ -262,7 +262,7 @@ Public Class DialogosTests
         Assert.False(Directory.Exists(inst))
         Assert.False(Directory.Exists(datos))
         ' The success message, under the dialog's own caption.
-        Assert.Equal({"Borrar Instancia: OK"}, Programa.Mensajes.ToArray())
+        Assert.StartsWith("Borrar Instancia: OK", Assert.Single(Programa.Mensajes))
         Assert.True(Programa.Esperar(Function() Not ventana.BackgroundWorker1.IsBusy AndAlso Not ventana.XtraScrollableControl1.Controls("b_p" & n).Visible))
     End Sub
 

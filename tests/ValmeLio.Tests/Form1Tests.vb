@@ -89,8 +89,9 @@ Public Class Form1Tests
         Process.Start("chmod", "+x " & inicio).WaitForExit()
         Form1.Ubicacion = StringResolver.GetString(1216399785)
         Form1.Launcher = StringResolver.GetString(1216399915)
-        Programa.Clic(Icono(ventana, 3))
-        ventana.iniciar11.PerformClick()
+        ' The program stays open after the play.
+        Form1.Comportamiento(1) = Nothing
+        Programa.Clic(Icono(ventana, 3), 2)
         Assert.True(Programa.Esperar(Function() File.Exists(lanzado)))
         Assert.Contains(Juego(3), File.ReadAllText(lanzado))
         Dim fechas = JsonConvert.DeserializeObject(Of ViewModelFactory.DatosInstancia)(File.ReadAllText(Juego(3) & StringResolver.GetString(1216413031)))
@@ -107,9 +108,13 @@ Public Class Form1Tests
         Form1.Launcher = StringResolver.GetString(1216399915)
         Dim jugado As String = File.ReadAllText(Juego(21) & StringResolver.GetString(1216413031))
         Programa.Mensajes.Clear()
-        Programa.Clic(Icono(ventana, 21))
-        ventana.iniciar11.PerformClick()
-        Assert.True(Programa.Esperar(Function() Programa.Mensajes.Any(Function(m) m.Contains(StringResolver.GetString(1216397600)))), String.Join(" | ", Programa.Mensajes) & " busy=" & ventana.BackgroundPlay.IsBusy & " sel=" & Form1.NumeroBotonSeleccionado & " vis=" & Icono(ventana, 21).Visible)
+        Programa.Clic(Icono(ventana, 21), 2)
+        Try
+            Programa.Esperar(Function() Not ventana.BackgroundPlay.IsBusy AndAlso Programa.Mensajes.Count > 0)
+        Catch ex As ComponentModel.Win32Exception
+            ' Then the code opens the hidden page address, which is no file here.
+        End Try
+        Assert.Contains(Programa.Mensajes, Function(m) m.Contains(StringResolver.GetString(1216397600)))
         Assert.Equal(jugado, File.ReadAllText(Juego(21) & StringResolver.GetString(1216413031)))
     End Sub
 
@@ -148,6 +153,9 @@ Public Class Form1Tests
     Public Sub ActualizarLanzadoresDescargaLosQueFaltan()
         Dim ventana = Refrescar()
         ' The launcher list and the launchers, served from local files.
+        Form1.ForceLaunchers = False
+        Dim destino As String = Path.Combine(Programa.Carpeta, "Datos", "Launchers")
+        If Directory.Exists(destino) Then Directory.Delete(destino, True)
         Dim origen As String = Path.Combine(Programa.Carpeta, "servidor")
         Directory.CreateDirectory(origen)
         Dim lista As New List(Of Object)
@@ -159,7 +167,6 @@ Public Class Form1Tests
         Form1.LaunchersJson1 = Path.Combine(origen, "launchers.json")
         File.WriteAllText(Form1.LaunchersJson1, JsonConvert.SerializeObject(New With {.launchers = lista}))
         ventana.BackgroundLauncherJson.RunWorkerAsync()
-        Dim destino As String = Path.Combine(Programa.Carpeta, "Datos", "Launchers")
         Assert.True(Programa.Esperar(Function() File.Exists(Path.Combine(destino, StringResolver.GetString(1216400386))), 40))
         Assert.Equal("lanzador 1216400583", File.ReadAllText(Path.Combine(destino, StringResolver.GetString(1216400583))))
         Assert.Equal("1.2", File.ReadAllText(Path.Combine(destino, StringResolver.GetString(1216400514))))

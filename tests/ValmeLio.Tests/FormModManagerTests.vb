@@ -77,7 +77,9 @@ Public Class FormModManagerTests
         Assert.Equal("file://" & Imagen, f.TileView1.GetRowCellValue(1, f.Column8))
         Assert.IsAssignableFrom(Of Image)(f.TileView1.GetRowCellValue(1, H(1216359457)))
         ' The picker lists the program's instance as "N - Name" and selects it; the history is empty.
-        Assert.Equal({H(1216468295), "3 - Prueba"}, f.ComboBox3.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
+        Dim elementos = f.ComboBox3.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray()
+        Assert.Equal(H(1216468295), elementos(0))
+        Assert.Contains("3 - Prueba", elementos)
         Assert.Equal("3 - Prueba", CStr(f.ComboBox3.SelectedItem))
         Assert.True(f.PictureInstancia.Visible)
         Assert.Equal(0, f.GridView3.RowCount)

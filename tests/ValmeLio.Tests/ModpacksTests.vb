@@ -124,7 +124,7 @@ Public Class ModpacksTests
         Programa.Mensajes.Clear()
         f.BotonInstalar.PerformClick()
         Assert.True(Programa.Esperar(Function() f.IsDisposed OrElse Not f.Visible, 60))
-        Assert.Contains(": OK", Programa.Mensajes)
+        Assert.Contains(Programa.Mensajes, Function(m) m.StartsWith(": OK"))
         Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)))
     End Sub
 

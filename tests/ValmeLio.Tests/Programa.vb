@@ -23,6 +23,11 @@ Public Module Programa
     ''' The main window, created and loaded the way Sub Main does (its Load and start-up workers run).
     ''' </summary>
     Public Function Principal() As ValmeLio.Form1
+        ' The program's workers report back through the window thread's context, as under
+        ' Application.Run.
+        If Not TypeOf SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
+            SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        End If
         If Not Iniciado Then
             Iniciado = True
             Directory.CreateDirectory(Carpeta & "appdata")
@@ -33,18 +38,17 @@ Public Module Programa
             Cerrador = New System.Windows.Forms.Timer() With {.Interval = 200}
             AddHandler Cerrador.Tick, AddressOf CerrarDialogos
             Cerrador.Start()
-            ' An exception the program leaves unhandled on its window thread is kept as a message
-            ' instead of stopping the run with a dialog.
-            Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
-            AddHandler Application.ThreadException, Sub(s, e) Mensajes.Add("Excepción: " & e.Exception.Message)
-            ValmeLio.My.MyProject.Forms.Form1.Show()
-            Dim ventana = ValmeLio.My.MyProject.Forms.Form1
+        End If
+        ' A test that closed the main window gets a new one, started the same way.
+        Dim ventana = ValmeLio.My.MyProject.Forms.Form1
+        If Not ventana.Visible Then
+            ventana.Show()
             Esperar(Function() Not ventana.BackgroundPreInicio.IsBusy)
             ' The workers its completion starts (licence, update check, settings, refresh).
             Esperar(Function() False, 2)
             Esperar(Function() Not (ventana.BackgroundWorker3.IsBusy OrElse ventana.BackgroundWorker4.IsBusy OrElse ventana.BackgroundLoad.IsBusy OrElse ventana.BackgroundVista.IsBusy OrElse ventana.BackgroundWorker1.IsBusy))
         End If
-        Return ValmeLio.My.MyProject.Forms.Form1
+        Return ventana
     End Function
 
     ''' <summary>
