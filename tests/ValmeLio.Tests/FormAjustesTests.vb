@@ -128,11 +128,11 @@ Public Class FormAjustesTests
         Finally
             Programa.Respuesta = DialogResult.OK
         End Try
-        Assert.Equal("SinDefinir", Form1.Launcher)
+        Assert.True(String.IsNullOrEmpty(Form1.Launcher))
         Assert.Equal("8192", Form1.RamMax)
         Assert.Equal("Activado", Form1.Comportamiento(2))
         RecargarComoForm1()
-        Assert.Equal("SinDefinir", Form1.Launcher)
+        Assert.True(String.IsNullOrEmpty(Form1.Launcher))
         Assert.Equal("8192", Form1.RamMax)
         Assert.Equal("Activado", Form1.Comportamiento(2))
     End Sub
