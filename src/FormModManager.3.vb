@@ -75,9 +75,9 @@ Partial Public Class FormModManager
                 If My.Computer.FileSystem.DirectoryExists(ConNumInt) = True Then
                     If My.Computer.FileSystem.FileExists(ConNumInt + StringResolver.GetString(1216399603)) = True Then
                         Dim readTextInfo As ViewModelFactory.ClassInfoInsta = JsonConvert.DeserializeObject(Of ViewModelFactory.ClassInfoInsta)(AppHelpers.ReadFileText(ConNumInt + StringResolver.GetString(1216399603)))
-                        AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Add(CStr(i0) & " - " & readTextInfo.Nombre))
+                        AppHelpers.InvokeOnControl(ComboBox3, Sub() ComboBox3.Properties.Items.Add(CStr(i0) & StringResolver.GetString(1216477925) & readTextInfo.Nombre))
                         If i0 = Form1.NumeroBotonSeleccionado Then
-                            MsgOhNo = CStr(i0) & " - " & readTextInfo.Nombre
+                            MsgOhNo = CStr(i0) & StringResolver.GetString(1216477925) & readTextInfo.Nombre
                             SelecInstaNumero = readTextInfo.Nombre
                             ' Nothing or an empty Icono both fall back to the bundled image path.
                             If readTextInfo.Icono = Nothing Then

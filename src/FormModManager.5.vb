@@ -36,9 +36,9 @@ Partial Public Class FormModManager
 
     Private Sub BackgroundWorker5_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker5.DoWork
 
-        ' The instance number is the text before the first separator character. This runs before
-        ' the Try, so a failing CInt is not captured in MsgGb5.
-        AplicarEnIntancia = CInt(ComboBox3.SelectedItem.ToString().Split(" - ".ToCharArray())(0))
+        ' The instance number is the leading number of the item ("N", the separator, the name). This
+        ' runs before the Try, so a failing CInt is not captured in MsgGb5.
+        AplicarEnIntancia = CInt(Val(ComboBox3.SelectedItem.ToString()))
         ' Starts from the default version, which is kept when no profile or version file is found.
         VersionDeMineInstancia = StringResolver.GetString(1216358350)
         MsgGb5 = Nothing

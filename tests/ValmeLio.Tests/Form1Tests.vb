@@ -58,7 +58,7 @@ Public Class Form1Tests
         Dim ventana = Refrescar()
         Assert.True(Icono(ventana, 3).Visible)
         Assert.Equal("Mi mundo", ventana.XtraScrollableControl1.Controls("l_p3").Text)
-        Assert.False(Icono(ventana, 4).Visible)
+        Assert.False(Icono(ventana, 39).Visible)
     End Sub
 
     <Fact>
@@ -69,7 +69,7 @@ Public Class Form1Tests
         Assert.Equal(Juego(3), Form1.InstanciaSelec)
         Assert.True(ventana.iniciar11.Enabled)
         Assert.True(Programa.Esperar(Function() ventana.SeleccionNombre.Text = "Mi mundo"))
-        Programa.Clic(Icono(ventana, 5))
+        Programa.Clic(Icono(ventana, 39))
         Assert.False(ventana.iniciar11.Enabled)
         Assert.False(ventana.borrar11.Enabled)
     End Sub

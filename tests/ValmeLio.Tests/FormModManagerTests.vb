@@ -79,8 +79,8 @@ Public Class FormModManagerTests
         ' The picker lists the program's instance as "N - Name" and selects it; the history is empty.
         Dim elementos = f.ComboBox3.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray()
         Assert.Equal(H(1216468295), elementos(0))
-        Assert.Contains("3 - Prueba", elementos)
-        Assert.Equal("3 - Prueba", CStr(f.ComboBox3.SelectedItem))
+        Assert.Contains("3" & H(1216477925) & "Prueba", elementos)
+        Assert.Equal("3" & H(1216477925) & "Prueba", CStr(f.ComboBox3.SelectedItem))
         Assert.True(f.PictureInstancia.Visible)
         Assert.Equal(0, f.GridView3.RowCount)
     End Sub
