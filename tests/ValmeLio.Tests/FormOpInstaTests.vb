@@ -285,7 +285,7 @@ Public Class FormOpInstaTests
                                    d.Close()
                                End Sub
             f.BotonManager.PerformClick()
-            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker2.IsBusy AndAlso Fila(f.GridView1, nombre, "d.jar") >= 0))
+            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker2.IsBusy AndAlso Fila(f.GridView1, nombre, "d.jar") >= 0, 40))
         Finally
             Programa.AlAbrir = Nothing
             Cerrar(f)
