@@ -284,6 +284,8 @@ Public Class FormOpInstaTests
                                    File.WriteAllText(mods & "d.jar", "d")
                                    d.Close()
                                End Sub
+            ' The mod browser opens as a dialog: one another test left open is closed first.
+            If ValmeLio.My.MyProject.Forms.FormModManager.Visible Then ValmeLio.My.MyProject.Forms.FormModManager.Close()
             f.BotonManager.PerformClick()
             Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker2.IsBusy AndAlso Fila(f.GridView1, nombre, "d.jar") >= 0, 40))
         Finally
