@@ -50,7 +50,7 @@ Partial Public Class FormAjustes
                         DatosUsuario.SelectToken("code3").Replace(AppHelpers.EncryptText(Form1.code3))
                         DatosUsuario.SelectToken("code4").Replace(AppHelpers.EncryptText(Form1.code4))
                         DatosUsuario.SelectToken("code5").Replace(AppHelpers.EncryptText(Form1.code5))
-                        DatosUsuario.SelectToken("code6").Replace(AppHelpers.EncryptText(Ahora.ToString))
+                        DatosUsuario.SelectToken("code7").Replace(AppHelpers.EncryptText(Ahora.ToString))
                         AppHelpers.WriteTextFile(Form1.DatosInfo, DatosUsuario.ToString)
                         AppHelpers.WriteTextFile(Form1.DatosCookie, "Session1")
                         MsgCodeActivar = "Activada"
@@ -171,7 +171,7 @@ Partial Public Class FormAjustes
                         DatosUsuario.SelectToken("code3").Replace(AppHelpers.EncryptText(Form1.code3))
                         DatosUsuario.SelectToken("code4").Replace(AppHelpers.EncryptText(Form1.code4))
                         DatosUsuario.SelectToken("code5").Replace(AppHelpers.EncryptText(Form1.code5))
-                        DatosUsuario.SelectToken("code6").Replace(AppHelpers.EncryptText(Ahora.ToString))
+                        DatosUsuario.SelectToken("code7").Replace(AppHelpers.EncryptText(Ahora.ToString))
                         AppHelpers.WriteTextFile(Form1.DatosInfo, DatosUsuario.ToString)
                         If My.Computer.FileSystem.FileExists(Form1.DatosCookie) = True Then
                             System.IO.File.Delete(Form1.DatosCookie)
@@ -196,7 +196,7 @@ Partial Public Class FormAjustes
                         DatosUsuario.SelectToken("code3").Replace(AppHelpers.EncryptText(Form1.code3))
                         DatosUsuario.SelectToken("code4").Replace(AppHelpers.EncryptText(Form1.code4))
                         DatosUsuario.SelectToken("code5").Replace(AppHelpers.EncryptText(Form1.code5))
-                        DatosUsuario.SelectToken("code6").Replace(AppHelpers.EncryptText(Ahora.ToString))
+                        DatosUsuario.SelectToken("code7").Replace(AppHelpers.EncryptText(Ahora.ToString))
                         AppHelpers.WriteTextFile(Form1.DatosInfo, DatosUsuario.ToString)
                         If My.Computer.FileSystem.FileExists(Form1.DatosCookie) = True Then
                             System.IO.File.Delete(Form1.DatosCookie)
