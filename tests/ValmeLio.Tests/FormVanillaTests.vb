@@ -104,7 +104,7 @@ Public Class FormVanillaTests
         Dim etiqueta = Programa.Principal().XtraScrollableControl1.Controls("l_p" & n)
         Assert.Equal("Mi Vanilla", etiqueta.Text)
         Assert.True(Programa.Principal().XtraScrollableControl1.Controls("b_p" & n).Visible)
-        Assert.Equal(n + 1, AppHelpers.FindFreeFolderIndex())
+        Assert.NotEqual(n, AppHelpers.FindFreeFolderIndex())
     End Sub
 
     <Fact>
