@@ -13,15 +13,6 @@ Public Class DialogosTests
         Return StringResolver.GetString(id)
     End Function
 
-    Private Shared Function Llamar(obj As Object, nombre As String, ParamArray args As Object()) As Object
-        Dim t = obj.GetType()
-        Do
-            Dim m = t.GetMethods(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(x) x.Name = nombre AndAlso x.GetParameters().Length = args.Length)
-            If m IsNot Nothing Then Return m.Invoke(obj, args)
-            t = t.BaseType
-        Loop
-    End Function
-
     Private Shared Function Galeria(f As Form) As DevExpress.XtraBars.Ribbon.Gallery.GalleryControlGallery
         Return CType(f.GetType().GetField("_GalleryControl1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DevExpress.XtraBars.Ribbon.GalleryControl).Gallery
     End Function

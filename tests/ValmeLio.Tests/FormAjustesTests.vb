@@ -142,6 +142,8 @@ Public Class FormAjustesTests
     Public Sub CerrarConCambiosPregunta()
         For Each opcion In {DialogResult.No, DialogResult.Yes}
             Dim f = Abrir()
+            ' Messages the opening may still show come first.
+            Programa.Esperar(Function() False, 2)
             Dim antes = Leidos()
             f.CheckEdit1.CheckState = CheckState.Unchecked
             Programa.Respuesta = opcion

@@ -60,15 +60,6 @@ Public Class FormOpInstaTests
         Return CType(f.GetType().GetField("_GalleryControl1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DevExpress.XtraBars.Ribbon.GalleryControl)
     End Function
 
-    Private Shared Function Llamar(obj As Object, nombre As String, ParamArray args As Object()) As Object
-        Dim t = obj.GetType()
-        Do
-            Dim m = t.GetMethods(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly).FirstOrDefault(Function(x) x.Name = nombre AndAlso x.GetParameters().Length = args.Length)
-            If m IsNot Nothing Then Return m.Invoke(obj, args)
-            t = t.BaseType
-        Loop
-    End Function
-
     ' A mouse click on row fila of a grid, where the user sees it.
     Private Shared Sub ClicFila(grid As Control, fila As Integer)
         Dim tabla = grid.Controls.OfType(Of DataGridView)().First()

@@ -49,10 +49,6 @@ Public Class FormVanillaTests
         File.Copy(Path.Combine(Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory(), "al.exe"), "forge-installer.exe", True)
     End Sub
 
-    Private Shared Sub Llamar(objeto As Object, metodo As String, ParamArray args As Object())
-        objeto.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(objeto, args)
-    End Sub
-
     Private Shared Function Fila(n As Integer) As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs
         Return New DevExpress.XtraGrid.Views.Grid.RowClickEventArgs(New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0), n)
     End Function

@@ -89,6 +89,19 @@ Public Module Programa
         tipo.GetMethod("OnMouseUp", flags).Invoke(control, {e})
     End Sub
 
+    ''' <summary>
+    ''' Calls the program's own method of that name (a private handler, an On... of a control) as
+    ''' its event would.
+    ''' </summary>
+    Public Function Llamar(obj As Object, nombre As String, ParamArray args As Object()) As Object
+        Dim t = obj.GetType()
+        Do
+            Dim m = t.GetMethods(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly).FirstOrDefault(Function(x) x.Name = nombre AndAlso x.GetParameters().Length = args.Length)
+            If m IsNot Nothing Then Return m.Invoke(obj, args)
+            t = t.BaseType
+        Loop
+    End Function
+
     Private Sub CerrarDialogos(sender As Object, e As EventArgs)
         For Each ventana As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 Then Continue For
