@@ -342,7 +342,6 @@ Namespace DevExpress.XtraEditors
         Public Event HyperlinkClick As HyperlinkClickEventHandler
 
         Public Sub New()
-            MyBase.AutoSize = True
             AddHandler _appearance.Changed, Sub(s, e) ApplyAppearance()
             AddHandler _imageOptions.Changed, Sub(s, e)
                                                   Me.Image = _imageOptions.Image
@@ -397,10 +396,21 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As LabelAutoSizeMode)
                 _autoSizeMode = value
-                MyBase.AutoSize = (value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal)
+                ApplyAutoSize()
                 FitHeight()
             End Set
         End Property
+
+        ' The label sizes itself to its text only once it is placed: one built on a worker thread
+        ' measures nothing there (Mono's text measuring is not safe across threads).
+        Private Sub ApplyAutoSize()
+            MyBase.AutoSize = Parent IsNot Nothing AndAlso (_autoSizeMode = LabelAutoSizeMode.Default OrElse _autoSizeMode = LabelAutoSizeMode.Horizontal)
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            ApplyAutoSize()
+            MyBase.OnParentChanged(e)
+        End Sub
 
         ''' <summary>The text as the code set it (HTML tags kept); the label shows it without tags.</summary>
         Public Shadows Property Text As String

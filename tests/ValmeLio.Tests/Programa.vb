@@ -17,6 +17,8 @@ Public Module Programa
     ' A dialog the test wants to use itself while it is shown (it is not closed).
     Public AlAbrir As Action(Of Form)
     Private Cerrador As System.Windows.Forms.Timer
+    ' Boxes shown on a worker thread of the program, closed through that thread.
+    Private ReadOnly Cerrando As New HashSet(Of Form)
     Private Iniciado As Boolean
 
     ''' <summary>
@@ -43,10 +45,14 @@ Public Module Programa
         Dim ventana = ValmeLio.My.MyProject.Forms.Form1
         If Not ventana.Visible Then
             ventana.Show()
-            Esperar(Function() Not ventana.BackgroundPreInicio.IsBusy)
-            ' The workers its completion starts (licence, update check, settings, refresh).
-            Esperar(Function() False, 2)
-            Esperar(Function() Not (ventana.BackgroundWorker3.IsBusy OrElse ventana.BackgroundWorker4.IsBusy OrElse ventana.BackgroundLoad.IsBusy OrElse ventana.BackgroundVista.IsBusy OrElse ventana.BackgroundWorker1.IsBusy))
+            ' Its start runs workers one after another (icons, licence, update check, launcher list,
+            ' settings, refresh): it has started when none has run for two seconds.
+            Dim trabajadores = ventana.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(System.ComponentModel.BackgroundWorker)).Select(Function(f) CType(f.GetValue(ventana), System.ComponentModel.BackgroundWorker)).ToList()
+            Dim quieto As Date = Now
+            Esperar(Function()
+                        If trabajadores.Any(Function(t) t.IsBusy) Then quieto = Now
+                        Return Now > quieto.AddSeconds(2)
+                    End Function, 60)
         End If
         Return ventana
     End Function
@@ -68,7 +74,16 @@ Public Module Programa
     ''' Clicks the bar or menu item with this caption on the form, as a user does.
     ''' </summary>
     Public Sub Pulsar(ventana As Form, texto As String)
-        Dim elemento = Elementos(ventana.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)())).First(Function(i) i.Text = texto)
+        Dim elemento As ToolStripItem = Nothing
+        Esperar(Function()
+                    Try
+                        elemento = Elementos(ventana.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)())).First(Function(i) i.Text = texto)
+                        Return True
+                    Catch ex As InvalidOperationException When ex.Message.Contains("modified")
+                        ' A worker of the program changed the bars while they were read.
+                        Return False
+                    End Try
+                End Function)
         elemento.PerformClick()
     End Sub
 
@@ -103,8 +118,15 @@ Public Module Programa
     End Function
 
     Private Sub CerrarDialogos(sender As Object, e As EventArgs)
-        For Each ventana As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 Then Continue For
+        Dim abiertas As List(Of Form)
+        Try
+            abiertas = Application.OpenForms.Cast(Of Form)().ToList()
+        Catch ex As InvalidOperationException
+            ' A worker thread of the program opened or closed a window meanwhile: next time.
+            Return
+        End Try
+        For Each ventana As Form In abiertas
+            If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 OrElse Cerrando.Contains(ventana) Then Continue For
             If AlAbrir IsNot Nothing AndAlso Not ventana.GetType().FullName.StartsWith("System.Windows.Forms") Then
                 Dim accion = AlAbrir
                 AlAbrir = Nothing
@@ -114,8 +136,18 @@ Public Module Programa
             ' A message box draws its text itself: it is read from the box's own fields.
             Dim textos = ventana.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(ventana)))
             Mensajes.Add(ventana.Text & ": " & String.Join(" ", ventana.Controls.Cast(Of Control)().Select(Function(c) c.Text).Concat(textos)))
-            ventana.DialogResult = Respuesta
-            ventana.Close()
+            Dim respuestaDada = Respuesta
+            Dim cerrar As MethodInvoker = Sub()
+                                              ventana.DialogResult = respuestaDada
+                                              ventana.Close()
+                                          End Sub
+            If ventana.InvokeRequired Then
+                Cerrando.Add(ventana)
+                ventana.BeginInvoke(cerrar)
+            Else
+                cerrar()
+            End If
         Next
+        Cerrando.RemoveWhere(Function(v) v.IsDisposed OrElse Not v.Visible)
     End Sub
 End Module
