@@ -40,12 +40,30 @@ Module AppHelpers
         ' The call goes through the control's form when it has one: a control built on a worker
         ' thread (the main window's icons) still belongs to its form's UI thread.
         Dim destino As Control = If(control Is Nothing, Nothing, If(CType(control.FindForm(), Control), control))
+        ' A window still being made (a worker its Load started) or not shown yet cannot tell a
+        ' worker that it is on another thread: the call then goes through the first window shown.
+        If destino IsNot Nothing AndAlso Not destino.InvokeRequired Then
+            Dim principal = FirstShownWindow()
+            If principal IsNot Nothing AndAlso principal.InvokeRequired Then destino = principal
+        End If
         If destino IsNot Nothing AndAlso destino.InvokeRequired Then
             destino.Invoke(action)
         Else
             action()
         End If
     End Sub
+
+    Private Function FirstShownWindow() As Form
+        Try
+            For i As Integer = 0 To Application.OpenForms.Count - 1
+                Dim ventana = Application.OpenForms(i)
+                If ventana.IsHandleCreated AndAlso ventana.Visible Then Return ventana
+            Next
+        Catch ex As ArgumentOutOfRangeException
+            ' A window closed meanwhile.
+        End Try
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' The unqualified two-argument form used inside the forms (Me is the extended control).

@@ -77,5 +77,11 @@ Public Class DescargasTests
         Assert.Equal({"uno", "dos"}, AppHelpers.SplitBetween("<b>uno</b> y <b>dos</b>", "<b>", "</b>").ToArray())
         ' A download that can't be had is Nothing, the value its callers test.
         Assert.Null(AppHelpers.DownloadText(Path.Combine(CarpetaNueva(), "no-existe.json")))
+        ' A worker's call for a window that can't tell its thread yet runs on the UI thread.
+        Dim hilo As Thread = Nothing
+        Dim caja = New FormPassword().TextEdit1
+        Dim trabajo = Tasks.Task.Run(Sub() AppHelpers.InvokeOnControl(caja, Sub() hilo = Thread.CurrentThread))
+        Assert.True(Programa.Esperar(Function() trabajo.IsCompleted))
+        Assert.Same(Thread.CurrentThread, hilo)
     End Sub
 End Class

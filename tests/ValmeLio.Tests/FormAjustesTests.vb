@@ -26,15 +26,29 @@ Public Class FormAjustesTests
         Form1.Total = 20
         Form1.iconoInstancia = False
         Programa.Respuesta = DialogResult.OK
+        ' A settings window that other steps opened (a closed dialog is only hidden) ends its
+        ' loading and goes: its late end would reset and close the window a test opens.
+        Dim anterior = ValmeLio.My.MyProject.Forms.FormAjustes
+        Programa.Esperar(Function() Not anterior.BackgroundWorker3.IsBusy AndAlso Not anterior.BackgroundSelectLauncher.IsBusy)
+        ValmeLio.My.MyProject.Forms.FormAjustes = Nothing
+        ' The work other steps left running ends first: Mono's text boxes are not safe to fill
+        ' beside it.
+        Programa.EsperarQuietud(0.5)
     End Sub
 
     ''' <summary>Opens the window without blocking the test and waits until it is filled.</summary>
     Private Shared Function Abrir() As FormAjustes
-        Ajustar()
-        Dim f = ValmeLio.My.MyProject.Forms.FormAjustes
-        f.Show()
-        Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker3.IsBusy AndAlso Not f.BackgroundSelectLauncher.IsBusy))
-        Return f
+        For intento As Integer = 1 To 3
+            Ajustar()
+            Dim f = ValmeLio.My.MyProject.Forms.FormAjustes
+            f.Show()
+            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker3.IsBusy AndAlso Not f.BackgroundSelectLauncher.IsBusy))
+            ' Under Mono a text box filled beside other work may throw; the window then resets the
+            ' settings and closes, and it is opened again.
+            If Not f.IsDisposed Then Return f
+        Next
+        Assert.True(False, "The settings window closed itself three times while loading.")
+        Return Nothing
     End Function
 
     ''' <summary>Clicks an item of the window's left column as the user does.</summary>

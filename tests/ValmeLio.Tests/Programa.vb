@@ -19,6 +19,9 @@ Public Module Programa
     Private Cerrador As System.Windows.Forms.Timer
     ' Boxes shown on a worker thread of the program, closed through that thread.
     Private ReadOnly Cerrando As New HashSet(Of Form)
+    ' Dialogs already seen open once: one is handled from the second time, as the first may
+    ' fall while it is still being shown.
+    Private ReadOnly Vistas As New HashSet(Of Form)
     Private Iniciado As Boolean
 
     ''' <summary>
@@ -47,14 +50,33 @@ Public Module Programa
             ventana.Show()
             ' Its start runs workers one after another (icons, licence, update check, launcher list,
             ' settings, refresh): it has started when none has run for two seconds.
-            Dim trabajadores = ventana.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(System.ComponentModel.BackgroundWorker)).Select(Function(f) CType(f.GetValue(ventana), System.ComponentModel.BackgroundWorker)).ToList()
-            Dim quieto As Date = Now
-            Esperar(Function()
-                        If trabajadores.Any(Function(t) t.IsBusy) Then quieto = Now
-                        Return Now > quieto.AddSeconds(2)
-                    End Function, 60)
+            EsperarQuietud(2)
         End If
         Return ventana
+    End Function
+
+    ''' <summary>
+    ''' Pumps the program's messages until no worker of an open window has run for that long.
+    ''' </summary>
+    Public Sub EsperarQuietud(segundos As Double)
+        Dim quieto As Date = Now
+        Esperar(Function()
+                    If Trabajando() Then quieto = Now
+                    Return Now > quieto.AddSeconds(segundos)
+                End Function, 60)
+    End Sub
+
+    Private Function Trabajando() As Boolean
+        Dim ventanas As Form()
+        Try
+            ventanas = Application.OpenForms.Cast(Of Form)().ToArray()
+        Catch ex As InvalidOperationException
+            Return True
+        End Try
+        Return ventanas.Any(Function(v) v.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(f)
+                                                                                                                                     Dim t = TryCast(f.GetValue(v), System.ComponentModel.BackgroundWorker)
+                                                                                                                                     Return t IsNot Nothing AndAlso t.IsBusy
+                                                                                                                                 End Function))
     End Function
 
     ''' <summary>
@@ -126,7 +148,7 @@ Public Module Programa
             Return
         End Try
         For Each ventana As Form In abiertas
-            If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 OrElse Cerrando.Contains(ventana) Then Continue For
+            If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 OrElse Cerrando.Contains(ventana) OrElse Vistas.Add(ventana) Then Continue For
             If AlAbrir IsNot Nothing AndAlso Not ventana.GetType().FullName.StartsWith("System.Windows.Forms") Then
                 Dim accion = AlAbrir
                 AlAbrir = Nothing
@@ -149,5 +171,6 @@ Public Module Programa
             End If
         Next
         Cerrando.RemoveWhere(Function(v) v.IsDisposed OrElse Not v.Visible)
+        Vistas.IntersectWith(abiertas.Where(Function(v) v.Visible))
     End Sub
 End Module
