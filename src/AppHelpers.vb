@@ -42,10 +42,7 @@ Module AppHelpers
         Dim destino As Control = If(control Is Nothing, Nothing, If(CType(control.FindForm(), Control), control))
         ' A window still being made (a worker its Load started) or not shown yet cannot tell a
         ' worker that it is on another thread: the call then goes through the first window shown.
-        If destino IsNot Nothing AndAlso Not destino.InvokeRequired Then
-            Dim principal = FirstShownWindow()
-            If principal IsNot Nothing AndAlso principal.InvokeRequired Then destino = principal
-        End If
+        If destino IsNot Nothing AndAlso Not destino.InvokeRequired Then destino = If(FirstShownWindow(), destino)
         If destino IsNot Nothing AndAlso destino.InvokeRequired Then
             destino.Invoke(action)
         Else

@@ -66,14 +66,21 @@ Public Module Programa
                 End Function, 60)
     End Sub
 
-    Private Function Trabajando() As Boolean
-        Dim ventanas As Form()
+    ''' <summary>
+    ''' The open windows; Nothing when a worker thread of the program opened or closed one while
+    ''' they were read.
+    ''' </summary>
+    Private Function Abiertas() As List(Of Form)
         Try
-            ventanas = Application.OpenForms.Cast(Of Form)().ToArray()
+            Return Application.OpenForms.Cast(Of Form)().ToList()
         Catch ex As InvalidOperationException
-            Return True
+            Return Nothing
         End Try
-        Return ventanas.Any(Function(v) v.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(f)
+    End Function
+
+    Private Function Trabajando() As Boolean
+        Dim ventanas = Abiertas()
+        Return ventanas Is Nothing OrElse ventanas.Any(Function(v) v.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(f)
                                                                                                                                      Dim t = TryCast(f.GetValue(v), System.ComponentModel.BackgroundWorker)
                                                                                                                                      Return t IsNot Nothing AndAlso t.IsBusy
                                                                                                                                  End Function))
@@ -140,14 +147,9 @@ Public Module Programa
     End Function
 
     Private Sub CerrarDialogos(sender As Object, e As EventArgs)
-        Dim abiertas As List(Of Form)
-        Try
-            abiertas = Application.OpenForms.Cast(Of Form)().ToList()
-        Catch ex As InvalidOperationException
-            ' A worker thread of the program opened or closed a window meanwhile: next time.
-            Return
-        End Try
-        For Each ventana As Form In abiertas
+        Dim ventanas = Abiertas()
+        If ventanas Is Nothing Then Return
+        For Each ventana As Form In ventanas
             If Not ventana.Modal OrElse ventana Is ValmeLio.My.MyProject.Forms.Form1 OrElse Cerrando.Contains(ventana) OrElse Vistas.Add(ventana) Then Continue For
             If AlAbrir IsNot Nothing AndAlso Not ventana.GetType().FullName.StartsWith("System.Windows.Forms") Then
                 Dim accion = AlAbrir
@@ -171,6 +173,6 @@ Public Module Programa
             End If
         Next
         Cerrando.RemoveWhere(Function(v) v.IsDisposed OrElse Not v.Visible)
-        Vistas.IntersectWith(abiertas.Where(Function(v) v.Visible))
+        Vistas.IntersectWith(ventanas.Where(Function(v) v.Visible))
     End Sub
 End Module
