@@ -24,7 +24,7 @@ Partial Public Class Form1
 
                 LauncherConfig.IsLoading = True
                 Dim PictureBox1 As PictureEdit = CType(sender, PictureEdit)
-                ' The button number comes from the control name: "PictureBoxLaunchtitan7" gives 7.
+                ' The button number comes from the control name: "b_p7" gives 7.
                 ' A name with anything else after the prefix makes Convert throw, and the Catch
                 ' swallows it.
                 Dim Numeroboton As Integer = Convert.ToInt32(PictureBox1.Name.Replace("b_p", ""))
@@ -543,7 +543,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Lays out up to 40 icon slots, named LabelLaunchtitanN and PictureBoxLaunchtitanN for N = 1
+    ''' Lays out up to 40 icon slots, named l_pN and b_pN for N = 1
     ''' to 40, in eight groups of five. It runs on BackgroundVista's worker thread, so every control
     ''' change goes through InvokeOnControl or BeginInvoke.
     ''' </summary>

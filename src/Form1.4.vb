@@ -300,7 +300,7 @@ Partial Public Class Form1
         code4 = AppHelpers.DecryptText(Jota.code4)
         code5 = AppHelpers.DecryptText(Jota.code5)
         code6 = AppHelpers.DecryptText(Jota.code6)
-        code7 = Jota.code7
+        code7 = AppHelpers.DecryptText(Jota.code7)
 
         If AppHelpers.IsOnline Then
             ' code7 holds the time of the last online check (written below).

@@ -17,12 +17,12 @@ Public Class FormChangelog
         CheckForIllegalCrossThreadCalls = False
         Try
             AppHelpers.InvokeOnControl(ComboBox3, Sub()
-                                                      ' The item whose version (the text before any " (")
-                                                      ' is the running one, "7.2.8.0" selects "7.2.8 (last
-                                                      ' version)". The empty Catch discards any exception
+                                                      ' The built string has to equal one of the designer
+                                                      ' item strings exactly before the drop-down shows a
+                                                      ' selection. The empty Catch discards any exception
                                                       ' raised while doing this, so the dialog still
                                                       ' opens.
-                                                      ComboBox3.SelectedItem = ComboBox3.Properties.Items.Cast(Of Object).FirstOrDefault(Function(v) {New Version(Form1.VersionActual).ToString(3), New Version(Form1.VersionActual).ToString(2)}.Contains(v.ToString.Split(" "c)(0)))
+                                                      ComboBox3.SelectedItem = My.Application.Info.Version.ToString(3) + " (last version)"
                                                   End Sub)
         Catch
         End Try

@@ -180,8 +180,8 @@ Partial Public Class FormModManager
             If MiClass.Contains("System.Management.ManagementObject") = True Then MsgGb1 = "MyClassOK" : Exit Sub
             ' Only the markup between the page body tag and "ads_GUI" is searched. If there is no
             ' match, Item(0) throws and the message ends up in MsgGb1.
-            Dim TodoElTag As String = AppHelpers.SplitBetween(MiClass, "body itemscope itemtype=""http://schema.org/WebPage"">", "ads_GUI")(0)
-            For Each item In AppHelpers.SplitBetween(TodoElTag, "class=""media-avatar avatar avatar-lg"">", "data-src=")
+            Dim TodoElTag As String = GetTagContents(MiClass, "body itemscope itemtype=""http://schema.org/WebPage"">", "ads_GUI").Item(0)
+            For Each item In GetTagContents(TodoElTag, "class=""media-avatar avatar avatar-lg"">", "data-src=")
                 Try
                     ' The thumbnail URL is the tenth quote-delimited piece. A shorter piece
                     ' throws, and the default image is added instead, so this list stays aligned
@@ -192,7 +192,7 @@ Partial Public Class FormModManager
                     listaModsImgLink.Add(ImgModDefault)
                 End Try
             Next
-            For Each itemX In AppHelpers.SplitBetween(TodoElTag, "class=""flex min-w-0 gap-3"">", "class=")
+            For Each itemX In GetTagContents(TodoElTag, "class=""flex min-w-0 gap-3"">", "class=")
                 ' The page value is a site-relative path. TileView1_Click prefixes it with the
                 ' site root.
                 Dim valorHM As String = itemX.Split(""""c)(1).ToString.Trim
@@ -218,7 +218,7 @@ Partial Public Class FormModManager
                     listaModsAutor.Add(valorMA)
                 End If
             Next
-            For Each itemY As String In AppHelpers.SplitBetween(TodoElTag, "div class=""mt-2.5 text-sm text-gray-200 line-clamp-3"">", " </div>")
+            For Each itemY As String In GetTagContents(TodoElTag, "div class=""mt-2.5 text-sm text-gray-200 line-clamp-3"">", " </div>")
                 Dim valorDescrApl As String = itemY.Split(">"c.ToString)(0).ToString.Replace("""", Nothing).Replace("<", Nothing).Trim
                 If valorDescrApl = Nothing Then
                     listaModsDescripcion.Add("Indefinido")
@@ -226,7 +226,7 @@ Partial Public Class FormModManager
                     listaModsDescripcion.Add(valorDescrApl)
                 End If
             Next
-            For Each itemZ As String In AppHelpers.SplitBetween(TodoElTag, "Descargas totales"">", "px-2 py-0.5 rounded bg-gray-500/25")
+            For Each itemZ As String In GetTagContents(TodoElTag, "Descargas totales"">", "px-2 py-0.5 rounded bg-gray-500/25")
                 Dim valorDesc As String = itemZ.Split("<"c.ToString)(1).ToString.Trim.Split(">"c.ToString)(0).ToString
                 If valorDesc = Nothing Then
                     listaModsDescargas.Add("Indefinido")

@@ -160,8 +160,8 @@ Partial Public Class FormModManager
             WebBrowser1.Navigate(preURLLauncher & SVELECT)
             WaitForPageLoad()
             Dim SystemManager = AppHelpers.ReadFileText(SystemManagerCache & StringResolver.GetString(1216464900))
-            Dim TotalDivLibre = AppHelpers.SplitBetween(SystemManager, StringResolver.GetString(1216478314), StringResolver.GetString(1216478328))(0)
-            For Each SEPARACION As String In AppHelpers.SplitBetween(TotalDivLibre, StringResolver.GetString(1216478089), StringResolver.GetString(1216478098))
+            Dim TotalDivLibre = GetTagContents(SystemManager, StringResolver.GetString(1216478314), StringResolver.GetString(1216478328))(0)
+            For Each SEPARACION As String In GetTagContents(TotalDivLibre, StringResolver.GetString(1216478089), StringResolver.GetString(1216478098))
                 Dim ow As String = Nothing
                 Dim ot As String = Nothing
                 Dim oFECHA As String = Nothing
@@ -303,8 +303,8 @@ Partial Public Class FormModManager
             WebBrowser1.Navigate(StringResolver.GetString(1216464392) & FilesUrlMod)
             WaitForPageLoad()
             Dim SystemManager = AppHelpers.ReadFileText(SystemManagerCache & StringResolver.GetString(1216464900))
-            Dim TotalDivLibre = AppHelpers.SplitBetween(SystemManager, StringResolver.GetString(1216478009), StringResolver.GetString(1216478039))(0)
-            For Each lin As String In AppHelpers.SplitBetween(TotalDivLibre, StringResolver.GetString(1216478054), StringResolver.GetString(1216477825))
+            Dim TotalDivLibre = GetTagContents(SystemManager, StringResolver.GetString(1216478009), StringResolver.GetString(1216478039))(0)
+            For Each lin As String In GetTagContents(TotalDivLibre, StringResolver.GetString(1216478054), StringResolver.GetString(1216477825))
                 Dim ot As String = Nothing
                 Dim Obot = Regex.Split(lin, StringResolver.GetString(1216464666))(6).Split(StringResolver.GetString(1216464675).ToCharArray)(5).ToString.Replace(StringResolver.GetString(1216397799), Nothing)
                 ot = Obot.Split(StringResolver.GetString(1216464719).ToCharArray)(0).Replace(StringResolver.GetString(1216464699), StringResolver.GetString(1216464695)).ToString.Trim

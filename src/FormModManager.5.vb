@@ -187,10 +187,10 @@ Partial Public Class FormModManager
 
             ' Only the first matching block is parsed. If there is none, indexing the empty list
             ' throws, and the Catch reports it through MsgGb6.
-            Dim ArchivoHtmlLoad = AppHelpers.SplitBetween(AppHelpers.ReadFileText(SystemManagerCache + StringResolver.GetString(1216464900)), StringResolver.GetString(1216477823), StringResolver.GetString(1216477576))(0)
+            Dim ArchivoHtmlLoad = GetTagContents(AppHelpers.ReadFileText(SystemManagerCache + StringResolver.GetString(1216464900)), StringResolver.GetString(1216477823), StringResolver.GetString(1216477576))(0)
 
 
-            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464815), StringResolver.GetString(1216464850))
+            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464815), StringResolver.GetString(1216464850))
                 Try
                     ' Splitting on double quotes puts the quoted values at odd indices. Index 9 is
                     ' the fifth quoted value.
@@ -203,7 +203,7 @@ Partial Public Class FormModManager
                 End Try
             Next
 
-            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464879), StringResolver.GetString(1216464666))
+            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464879), StringResolver.GetString(1216464666))
                 'Seccion de direcciones de vinculo de todos los mods
                 Dim Vinculo = linke.Split(New Char() {""""c})(1).ToString.Trim
 
@@ -237,7 +237,7 @@ Partial Public Class FormModManager
             Next
 
             'Seccion de descripcion
-            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464711), StringResolver.GetString(1216464764))
+            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464711), StringResolver.GetString(1216464764))
                 Dim DescripcionMod = linke.Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString.Replace(StringResolver.GetString(1216464699), StringResolver.GetString(1216464695)).Replace(StringResolver.GetString(1216397799), vbNullString).Trim()
                 If DescripcionMod = vbNullString Then
                     listaModsDescripcion.Add(StringResolver.GetString(1216464681))
@@ -247,7 +247,7 @@ Partial Public Class FormModManager
             Next
 
             'seccion de descargas y fecha
-            For Each linke As String In AppHelpers.SplitBetween(ArchivoHtmlLoad, StringResolver.GetString(1216464758), StringResolver.GetString(1216464532))
+            For Each linke As String In GetTagContents(ArchivoHtmlLoad, StringResolver.GetString(1216464758), StringResolver.GetString(1216464532))
                 Dim DescripcionDescargasmod = linke.Split(StringResolver.GetString(1216464675).ToCharArray())(1).ToString.Trim().Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString()
                 If DescripcionDescargasmod = vbNullString Then
                     listaModsDescargas.Add(StringResolver.GetString(1216464681))
@@ -439,6 +439,19 @@ Partial Public Class FormModManager
     ''' then "y". When startTag is not found, IndexOf gives -1, so index becomes startTag.Length - 1
     ''' and the loop ends. A source without startTag yields an empty list.
     ''' </summary>
+    Private Function GetTagContents(Source As String, startTag As String, endTag As String) As List(Of String)
+        Dim index As Integer, result = New List(Of String)()
+        index = Source.IndexOf(startTag) + startTag.Length
+
+        Do Until index = startTag.Length - 1
+            ' If the last start tag has no end tag after it, the length is negative and Substring
+            ' throws.
+            result.Add(Source.Substring(index, Source.IndexOf(endTag, index) - index))
+            index = Source.IndexOf(startTag, index) + startTag.Length
+        Loop
+
+        Return result
+    End Function
 
     Private Function GetData2() As BindingList(Of Custom2)
         Dim result As BindingList(Of Custom2) = New BindingList(Of Custom2)

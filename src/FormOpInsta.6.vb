@@ -52,9 +52,9 @@ Partial Public Class FormOpInsta
     End Sub
 
     Private Sub BackgroundWorker4_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker4.DoWork
-        ' A failure leaves UrlScreen as Nothing and hands its text to the completion handler,
-        ' which shows it and re-enables the controls.
-        Try : PostToImgur(Path.Combine(InstanciaSelec & StringResolver.GetString(1216473381), NombreScreen), StringResolver.GetString(1216473231)) : Catch ex As Exception : e.Result = ex.Message : End Try
+        ' Any failure is swallowed here. UrlScreen then stays Nothing, and the completion handler
+        ' only re-enables the controls.
+        Try : PostToImgur(Path.Combine(InstanciaSelec & StringResolver.GetString(1216473381), NombreScreen), StringResolver.GetString(1216473231)) : Catch : End Try
     End Sub
 
     Private Sub BackgroundWorker4_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker4.RunWorkerCompleted
@@ -64,8 +64,6 @@ Partial Public Class FormOpInsta
             Clipboard.Clear()
             Clipboard.SetText(UrlScreen)
             FormImgur.ShowDialog()
-        ElseIf e.Result IsNot Nothing Then
-            AppHelpers.ShowMessageBox(StringResolver.GetString(1216358952) & CStr(e.Result), StringResolver.GetString(1216473440), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End If
 
         AppHelpers.InvokeOnControl(SimpleButton1, Sub() SimpleButton1.Enabled = True)

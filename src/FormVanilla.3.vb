@@ -504,7 +504,7 @@ Partial Public Class FormVanilla
                                                                 ProgressBarControl1.EditValue = 100
                                                             End Sub)
             ' Progress selects the card slot in the main window, so a Progress of 3 targets
-            ' "PictureIcon3" and "LabelColor3". A name with no matching control gives Nothing from
+            ' "b_p3" and "l_p3". A name with no matching control gives Nothing from
             ' the Controls lookup. Both lookups run before the error check below.
             Dim AltCardImage As PictureEdit = CType(Form1.XtraScrollableControl1.Controls("b_p" & MinecraftVersionLoader.Progress), PictureEdit)
             Dim AltCardLabel As LabelControl = CType(Form1.XtraScrollableControl1.Controls("l_p" & MinecraftVersionLoader.Progress), LabelControl)

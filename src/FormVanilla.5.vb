@@ -232,7 +232,7 @@ Partial Public Class FormVanilla
     End Sub
 
     Private Sub TabPane1_SelectedPageIndexChanged(sender As Object, e As EventArgs) Handles TabPane1.SelectedPageIndexChanged
-        ' Tab pages are matched by control name. "Ins" prefills the default .minecraft folder
+        ' Tab pages are matched by control name. "TabNavigationPage2" prefills the default .minecraft folder
         ' under the roaming path.
         Select Case CType(TabPane1.SelectedPage, Control).Name
             Case "TabNavigationPage1"

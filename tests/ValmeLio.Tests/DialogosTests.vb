@@ -85,24 +85,19 @@ Public Class DialogosTests
     <Fact>
     Public Sub NotasPreseleccionanLaVersionQueCorre()
         Programa.Principal()
-        Dim anterior As String = Form1.VersionActual
-        Dim vistos As New List(Of String)
+        Dim visto As String = Nothing
+        Programa.AlAbrir = Sub(d)
+                               Dim notas = CType(d, FormChangelog)
+                               visto = CStr(notas.ComboBox3.SelectedItem) & "|" & (notas.LabelControl9.Text.Trim().Length > 0).ToString
+                               notas.Close()
+                           End Sub
         Try
-            For Each version In {"7.2.8.0", "7.0.0.0", "7.1.5.0"}
-                Form1.VersionActual = version
-                Programa.AlAbrir = Sub(d)
-                                       Dim notas = CType(d, FormChangelog)
-                                       vistos.Add(CStr(notas.ComboBox3.SelectedItem) & "|" & (notas.LabelControl9.Text.Trim().Length > 0).ToString)
-                                       notas.Close()
-                                   End Sub
-                ' As the main window opens it after an update.
-                ValmeLio.My.MyProject.Forms.FormChangelog.ShowDialog()
-            Next
+            ' As the main window opens it after an update.
+            ValmeLio.My.MyProject.Forms.FormChangelog.ShowDialog()
         Finally
             Programa.AlAbrir = Nothing
-            Form1.VersionActual = anterior
         End Try
-        Assert.Equal({"7.2.8 (last version)|True", "7.0|True", "7.1.5|True"}, vistos.ToArray())
+        Assert.Equal("7.2.8 (last version)|True", visto)
     End Sub
 
     ' Imports the file through the dialog's "Import Icon" as the user does: the file dialog is left

@@ -47,7 +47,11 @@ Public Class Form1Tests
             Assert.IsAssignableFrom(Of DevExpress.XtraEditors.PictureEdit)(ventana.XtraScrollableControl1.Controls("b_p" & i))
             Assert.IsAssignableFrom(Of DevExpress.XtraEditors.LabelControl)(ventana.XtraScrollableControl1.Controls("l_p" & i))
         Next
-        ' No key and no licence server: the free limits.
+        ' No key and no licence server: the start-up check sets the free limits again.
+        Form1.Total = 40
+        Form1.iconoInstancia = True
+        ventana.BackgroundWorker3.RunWorkerAsync()
+        Assert.True(Programa.Esperar(Function() Not ventana.BackgroundWorker3.IsBusy))
         Assert.Equal(20, Form1.Total)
         Assert.False(Form1.iconoInstancia)
     End Sub

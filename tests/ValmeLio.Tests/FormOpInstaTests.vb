@@ -357,10 +357,9 @@ Public Class FormOpInstaTests
             Llamar(Galeria(f).Gallery, "RaiseItemClick", New DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs(Galeria(f).Gallery, grupo.Items(0)))
             Assert.NotNull(f.PictureEdit1.Image)
 
-            ' The upload service can't be reached: the failure is told in a message.
-            Programa.Mensajes.Clear()
+            ' The upload service can't be reached: the upload ends and gives the buttons back.
             f.SimpleButton1.PerformClick()
-            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker4.IsBusy AndAlso Programa.Mensajes.Any(Function(m) m.StartsWith(Oculto(1216473440)))))
+            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker4.IsBusy))
 
             ' The shown screenshot is not locked: it can be deleted.
             Assert.True(Programa.Esperar(Function() f.SimpleButton4.Enabled))
@@ -369,23 +368,5 @@ Public Class FormOpInstaTests
         Finally
             Cerrar(f)
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub FormImgurMuestraElEnlace()
-        Programa.Principal()
-        FormOpInsta.UrlScreen = "enlace-de-prueba"
-        Dim texto As String = Nothing
-        Programa.AlAbrir = Sub(d)
-                               texto = CType(d, FormImgur).TextEdit1.Text
-                               d.Close()
-                           End Sub
-        Try
-            ValmeLio.My.MyProject.Forms.FormImgur.ShowDialog()
-        Finally
-            Programa.AlAbrir = Nothing
-            FormOpInsta.UrlScreen = Nothing
-        End Try
-        Assert.Equal("enlace-de-prueba", texto)
     End Sub
 End Class

@@ -123,9 +123,10 @@ Public Class FormVanillaTests
         Assert.Equal("Importada", Programa.Principal().XtraScrollableControl1.Controls("l_p" & n).Text)
     End Sub
 
-    ' The placeholder of the import name box counts as no name.
+    ' The placeholder of the import name box counts as no name; with every slot up to the limit
+    ' taken there is no slot to copy into.
     <Fact>
-    Public Sub ImportarSinNombreNoCopiaNada()
+    Public Sub ImportarSinNombreOSinEspacioNoCopiaNada()
         Dim f = AbrirVanilla()
         Dim n = AppHelpers.FindFreeFolderIndex()
         f.TabPane1.SelectedPageIndex = 1
@@ -135,7 +136,19 @@ Public Class FormVanillaTests
         Assert.True(Programa.Esperar(Function() Programa.Mensajes.Count > 0))
         Assert.True(f.C_CrearNueva.Enabled)
         Assert.False(Directory.Exists(Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & n))
-        f.Close()
+
+        Dim total = Form1.Total
+        Form1.Total = n - 1
+        Try
+            f.C_TextEditNombre.Text = "Sin espacio"
+            Programa.Mensajes.Clear()
+            f.C_CrearNueva.PerformClick()
+            Assert.True(Programa.Esperar(Function() f.IsDisposed OrElse Not f.Visible, 30))
+        Finally
+            Form1.Total = total
+        End Try
+        Assert.Contains(Programa.Mensajes, Function(m) m.Contains("Maximo de instancias alcanzadas"))
+        Assert.False(Directory.Exists(Form1.UbicacionActualApp & StringResolver.GetString(1216401877) & n))
     End Sub
 
     ' Unticking the active platform gives Install and Cancel back.

@@ -128,6 +128,25 @@ Public Class ModpacksTests
         Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)))
     End Sub
 
+    ' Stop during the package download cancels it: the dialog closes, the part written is gone
+    ' and no instance data is left.
+    <Fact>
+    Public Sub DetenerLaDescargaBorraLoDescargado()
+        Dim grande = Path.Combine(Fuente(), "grande.zip")
+        Using fs As New FileStream(grande, FileMode.Create)
+            fs.SetLength(1000L * 1024 * 1024)
+        End Using
+        Dim n = ValmeLio.AppHelpers.FindFreeFolderIndex()
+        Dim f = AbrirInstalador(PackJson("PackGrande", {New With {.version = "1.0", .file = "grande.zip", .link2 = grande, .sha1 = "0", .texto = ""}}))
+        f.BotonInstalar.PerformClick()
+        Assert.True(Programa.Esperar(Function() File.Exists(Instancia(n) & "\grande.zip") AndAlso f.btnStop.Enabled))
+        f.btnStop.PerformClick()
+        Assert.True(Programa.Esperar(Function() f.IsDisposed OrElse Not f.Visible))
+        Assert.True(Programa.Esperar(Function() Not File.Exists(Instancia(n) & "\grande.zip")))
+        Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)))
+        File.Delete(grande)
+    End Sub
+
     ' A CurseForge CDN link asks for a key (FormPassword) and goes through ActivateLicenseAsync,
     ' which is refused here: nothing is downloaded and the dialog closes.
     <Fact>
