@@ -485,7 +485,7 @@ Partial Public Class Form1
             ' scrollable control's thread.
             AppHelpers.InvokeOnControl(XtraScrollableControl1, Sub()
                                                                    XtraScrollableControl1.Controls.Add(ControlImagen)
-
+                                                                   BarManager1.SetPopupContextMenu(ControlImagen, PopupMenu3)
 
                                                                End Sub)
 

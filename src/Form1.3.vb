@@ -311,7 +311,10 @@ Partial Public Class Form1
 
     Private Sub Manager_Click(sender As Object, e As EventArgs) Handles icono11.Click, ContextAgregar.ItemClick
 
+        rutaicono = Nothing
         FormIconUniversal.ShowDialog()
+        ' A picked icon goes to the selected instance through the instance window's OK.
+        If Not rutaicono = Nothing Then FormOpInsta.AplicarIcono()
 
     End Sub
 
@@ -449,10 +452,6 @@ Partial Public Class Form1
         Catch
 
         End Try
-    End Sub
-
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem2.ItemClick
-        FormPatreonModpacks.ShowDialog()
     End Sub
 
     Private Sub BotonAddCrear_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BotonAddCrear.ItemClick, ContextAddCarpeta.ItemClick

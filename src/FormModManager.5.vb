@@ -101,9 +101,8 @@ Partial Public Class FormModManager
                 Else
                     SelecInstaImagen = BC.Icono
                     Dim ArchiveIMG As String() = Directory.GetFiles(Form1.UbicacionActualApp + "\images\icon", BC.Icono + ".*")
-                    ' Image.FromFile keeps the file open until the image is disposed. If no file
-                    ' matches the pattern, ArchiveIMG(0) throws.
-                    AppHelpers.InvokeOnControl(PictureInstancia, TryCast(Sub() PictureInstancia.Image = Image.FromFile(ArchiveIMG(0)), MethodInvoker))
+                    ' If no file matches the pattern, ArchiveIMG(0) throws.
+                    AppHelpers.InvokeOnControl(PictureInstancia, TryCast(Sub() PictureInstancia.Image = AppHelpers.LoadImageFile(ArchiveIMG(0)), MethodInvoker))
 
                 End If
             End If

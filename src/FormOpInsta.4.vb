@@ -88,6 +88,17 @@ Partial Public Class FormOpInsta
 
     End Sub
     ''' <summary>
+    ''' Applies the icon picked from the main window (Form1.nombreicono) to the selected instance
+    ''' through OK, keeping the instance's name.
+    ''' </summary>
+    Public Sub AplicarIcono()
+        NumeroInstancia = Form1.NumeroBotonSeleccionado
+        InstanciaSelecSystem = Form1.UbicacionActualApp & StringResolver.GetString(1216400024)
+        TextBox1.Text = Form1.XtraScrollableControl1.Controls("l_p" & CStr(NumeroInstancia)).Text
+        GuardarCambios = True
+        BackstageViewButtonItem2_ItemClick(BackstageViewOk, Nothing)
+    End Sub
+    ''' <summary>
     ''' Only a click in the name box arms the save in the OK handler.
     ''' </summary>
     Private Sub TextBox1_Click(sender As Object, e As EventArgs) Handles TextBox1.Click

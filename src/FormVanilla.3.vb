@@ -539,6 +539,7 @@ Partial Public Class FormVanilla
                                                      End Sub)
             AppHelpers.InvokeOnControl(AltCardLabel, Sub()
                                                          AltCardLabel.Enabled = True
+                                                         AltCardLabel.Visible = True
                                                      End Sub)
             ' Hidden first so the success message appears without this form behind it.
             Me.Hide()

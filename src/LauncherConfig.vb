@@ -141,7 +141,7 @@ Module LauncherConfig
         Form1.RamMax = "8192"
         Form1.RamMin = "512"
         Form1.JavaArgum = "Ninguno"
-        Form1.Vista = "SinDefinir"
+        Form1.Vista = "Cuadricula"
         Form1.Comportamiento(1) = "SinDefinir"
         Form1.Comportamiento(2) = "Activado"
         Form1.Comportamiento(3) = "Activado"

@@ -1100,6 +1100,8 @@ Namespace DevExpress.XtraBars
                 ts.Name = "BarStrip_" & b.BarName
                 ts.Dock = If(b.DockStyle = BarDockStyle.Left, DockStyle.Left, If(b.DockStyle = BarDockStyle.Right, DockStyle.Right, DockStyle.Top))
                 ts.GripStyle = ToolStripGripStyle.Hidden
+                ' A multi-line bar wraps its items onto more rows instead of hiding them.
+                If b.OptionsBar.MultiLine Then ts.LayoutStyle = ToolStripLayoutStyle.Flow
                 ts.ImageScalingSize = New Size(16, 16)
                 If Controller IsNot Nothing AndAlso Controller.PropertiesBar.DefaultGlyphSize.Width > 0 Then ts.ImageScalingSize = Controller.PropertiesBar.DefaultGlyphSize
                 b.Strip = ts

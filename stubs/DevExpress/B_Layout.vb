@@ -1,7 +1,8 @@
 ' Stand-in for the DevExpress controls: the layout control (LayoutControl, its groups, items,
 ' empty space items and separators) and the table layout definitions used by tile templates.
-' LayoutControl is a panel that keeps its child controls at their designer bounds and draws the
-' caption of each group that shows its borders; the layout items only keep their settings.
+' LayoutControl is a panel that stretches its child controls from their designer bounds to its
+' size (an item with a maximum size keeps that side) and draws the caption of each group that shows
+' its borders; the layout items keep their settings.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 
@@ -60,12 +61,15 @@ Namespace DevExpress.XtraLayout
         Public Property ShowPropertyGrid As Boolean
     End Class
 
-    ''' <summary>A panel that keeps its child controls where the designer put them.</summary>
+    ''' <summary>A panel that lays its child controls out over its whole size.</summary>
     Public Class LayoutControl
         Inherits Panel
         Implements ISupportInitialize
 
         Private _root As LayoutControlGroup
+        ' The size and the child controls' bounds the designer gave, scaled with the control.
+        Private _designSize As Size
+        Private ReadOnly _designBounds As New Dictionary(Of Control, Rectangle)
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
@@ -90,8 +94,67 @@ Namespace DevExpress.XtraLayout
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _designSize = ClientSize
+            _designBounds.Clear()
+            For Each c As Control In Controls
+                If GetItemByControl(c) IsNot Nothing Then _designBounds(c) = c.Bounds
+            Next
             Invalidate()
         End Sub
+
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            _designSize = New Size(CInt(_designSize.Width * factor.Width), CInt(_designSize.Height * factor.Height))
+            For Each c In _designBounds.Keys.ToList()
+                Dim r = _designBounds(c)
+                _designBounds(c) = Rectangle.FromLTRB(CInt(r.Left * factor.Width), CInt(r.Top * factor.Height), CInt(r.Right * factor.Width), CInt(r.Bottom * factor.Height))
+            Next
+        End Sub
+
+        ''' <summary>Moves and sizes the item controls from their designer bounds to the control's size.</summary>
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            If _designBounds.Count = 0 Then Return
+            Dim x = EdgeMap(True), y = EdgeMap(False)
+            For Each kv In _designBounds
+                If kv.Key.Parent IsNot Me Then Continue For
+                Dim r = kv.Value
+                kv.Key.SetBounds(x(r.Left), y(r.Top), x(r.Right) - x(r.Left), y(r.Bottom) - y(r.Top))
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Maps a designer coordinate on one axis to the present size. The controls' edges cut the
+        ''' designer length into pieces; the difference in length is shared among the pieces that a
+        ''' control covers and no control of fixed length (its item's maximum size) does.
+        ''' </summary>
+        Private Function EdgeMap(horizontal As Boolean) As Func(Of Integer, Integer)
+            Dim inicio As Func(Of Rectangle, Integer) = Function(r) If(horizontal, r.Left, r.Top)
+            Dim fin As Func(Of Rectangle, Integer) = Function(r) If(horizontal, r.Right, r.Bottom)
+            Dim total = If(horizontal, _designSize.Width, _designSize.Height)
+            Dim edges As New SortedSet(Of Integer) From {0, total}
+            For Each r In _designBounds.Values
+                edges.Add(inicio(r))
+                edges.Add(fin(r))
+            Next
+            Dim e = edges.ToList()
+            Dim flexible As New List(Of Point)
+            For i As Integer = 0 To e.Count - 2
+                Dim a = e(i), b = e(i + 1)
+                Dim covering = _designBounds.Where(Function(kv) inicio(kv.Value) <= a AndAlso fin(kv.Value) >= b).ToList()
+                If covering.Count > 0 AndAlso Not covering.Any(Function(kv)
+                                                                   Dim max = GetItemByControl(kv.Key).MaxSize
+                                                                   Return If(horizontal, max.Width, max.Height) > 0
+                                                               End Function) Then flexible.Add(New Point(a, b))
+            Next
+            Dim flexTotal = flexible.Sum(Function(p) p.Y - p.X)
+            Dim extra = Math.Max(If(horizontal, ClientSize.Width, ClientSize.Height) - total, -flexTotal)
+            Return Function(v)
+                       If flexTotal = 0 Then Return v
+                       Dim before = flexible.Sum(Function(p) Math.Max(0, Math.Min(v, p.Y) - p.X))
+                       Return v + CInt(extra * before / flexTotal)
+                   End Function
+        End Function
 
         Public Sub BeginUpdate()
             SuspendLayout()

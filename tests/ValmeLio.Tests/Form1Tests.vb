@@ -134,6 +134,28 @@ Public Class Form1Tests
         Assert.True(Icono(ventana, 2).Left > Icono(ventana, 1).Left)
     End Sub
 
+    ' A start without a settings file lays the cards out as the grid, and each card carries the
+    ' instance menu.
+    <Fact>
+    Public Sub UnPrimerInicioColocaLasTarjetasConSuMenu()
+        Dim ventana = Refrescar()
+        File.Delete(Path.Combine(Programa.Carpeta, "ConfiguracionMMDL.json"))
+        For i As Integer = 1 To 40
+            Icono(ventana, i).Location = New Point(40, 40)
+        Next
+        ventana.BackgroundLoad.RunWorkerAsync()
+        Programa.EsperarQuietud(1)
+        Assert.Equal(40, Enumerable.Range(1, 40).Select(Function(i) Icono(ventana, i).Location).Distinct().Count())
+
+        Dim menu = Icono(ventana, 1).ContextMenuStrip
+        menu.Show(Icono(ventana, 1), Point.Empty)
+        Try
+            Assert.Contains("Iniciar >", menu.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+        Finally
+            menu.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CerrarGuardaLosAjustesYAlArrancarSeLeen()
         Dim ventana = Refrescar()
