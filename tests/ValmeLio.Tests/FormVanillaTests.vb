@@ -99,6 +99,7 @@ Public Class FormVanillaTests
         JObject.Parse(File.ReadAllText(carpeta & "\Extraccion.zip"))
         Dim etiqueta = Programa.Principal().XtraScrollableControl1.Controls("l_p" & n)
         Assert.Equal("Mi Vanilla", etiqueta.Text)
+        Assert.True(etiqueta.Visible)
         Assert.True(Programa.Principal().XtraScrollableControl1.Controls("b_p" & n).Visible)
         Assert.NotEqual(n, AppHelpers.FindFreeFolderIndex())
     End Sub
