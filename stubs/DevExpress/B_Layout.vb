@@ -70,6 +70,9 @@ Namespace DevExpress.XtraLayout
         ' The size and the child controls' bounds the designer gave, scaled with the control.
         Private _designSize As Size
         Private ReadOnly _designBounds As New Dictionary(Of Control, Rectangle)
+        ' The bounds last given to each control: a control that then sizes itself (a label's
+        ' height) keeps its size until the layout gives it other bounds.
+        Private ReadOnly _placed As New Dictionary(Of Control, Rectangle)
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
@@ -119,7 +122,11 @@ Namespace DevExpress.XtraLayout
             For Each kv In _designBounds
                 If kv.Key.Parent IsNot Me Then Continue For
                 Dim r = kv.Value
-                kv.Key.SetBounds(x(r.Left), y(r.Top), x(r.Right) - x(r.Left), y(r.Bottom) - y(r.Top))
+                Dim b = Rectangle.FromLTRB(x(r.Left), y(r.Top), x(r.Right), y(r.Bottom))
+                Dim anterior As Rectangle
+                If _placed.TryGetValue(kv.Key, anterior) AndAlso anterior = b Then Continue For
+                _placed(kv.Key) = b
+                kv.Key.Bounds = b
             Next
         End Sub
 
