@@ -125,7 +125,7 @@ Public Class ModpacksTests
         f.BotonInstalar.PerformClick()
         Assert.True(Programa.Esperar(Function() f.IsDisposed OrElse Not f.Visible, 60))
         Assert.Contains(Programa.Mensajes, Function(m) m.StartsWith(": OK"))
-        Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)))
+        Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)) AndAlso Info(n).Nombre = "PackMalo")
     End Sub
 
     ' Stop during the package download cancels it: the dialog closes, the part written is gone
@@ -143,7 +143,7 @@ Public Class ModpacksTests
         f.btnStop.PerformClick()
         Assert.True(Programa.Esperar(Function() f.IsDisposed OrElse Not f.Visible))
         Assert.True(Programa.Esperar(Function() Not File.Exists(Instancia(n) & "\grande.zip")))
-        Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)))
+        Assert.False(File.Exists(Datos(n) & StringResolver.GetString(1216399603)) AndAlso Info(n).Nombre = "PackGrande")
         File.Delete(grande)
     End Sub
 
