@@ -16,7 +16,6 @@ Namespace DevExpress.XtraGrid
         Implements ISupportInitialize
 
         Public Const InvalidRowHandle As Integer = -2147483648
-        Public Const NewItemRowHandle As Integer = -2147483647
 
         Friend ReadOnly Display As GridDisplay
         Private _mainView As BaseView
@@ -63,7 +62,6 @@ Namespace DevExpress.XtraGrid
 
         Public ReadOnly Property EmbeddedNavigator As New GridEmbeddedNavigator()
         Public Property ToolTipController As Object
-        Public Property UseEmbeddedNavigator As Boolean
 
         ''' <summary>A List, BindingList, DataTable or DataView; setting it shows its rows.</summary>
         Public Property DataSource As Object
@@ -153,10 +151,6 @@ Namespace DevExpress.XtraGrid
             OnDragDrop(e)
         End Sub
 
-        Public Sub RefreshDataSource()
-            RequestRebuild()
-        End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _init += 1
         End Sub
@@ -164,14 +158,6 @@ Namespace DevExpress.XtraGrid
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _init > 0 Then _init -= 1
             If _init = 0 Then RequestRebuild()
-        End Sub
-
-        Public Sub BeginUpdate()
-            BeginInit()
-        End Sub
-
-        Public Sub EndUpdate()
-            EndInit()
         End Sub
     End Class
 
@@ -188,7 +174,6 @@ Namespace DevExpress.XtraGrid
 
     Public Class GridEmbeddedNavigator
         Public Property AllowDrop As Boolean
-        Public Property Enabled As Boolean = True
     End Class
 
     ''' <summary>Reads and writes record fields of a data source.</summary>
@@ -605,7 +590,6 @@ Namespace DevExpress.XtraGrid
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)
-            If View IsNot Nothing Then View.RaiseMouseDownFromDisplay(e)
             _owner.RaiseMouseDownFromDisplay(e)
         End Sub
 
@@ -627,8 +611,6 @@ Namespace DevExpress.XtraGrid
 
         Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
             MyBase.OnMouseDoubleClick(e)
-            Dim v = View
-            If v IsNot Nothing Then v.RaiseDoubleClickFromDisplay(e)
             _owner.RaiseDoubleClickFromDisplay(e)
         End Sub
 
@@ -660,12 +642,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _init As Integer
 
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property BorderStyle As Object
 
         Public Event Click As EventHandler
-        Public Event DoubleClick As EventHandler
-        Public Event MouseDown As MouseEventHandler
 
         Public Property GridControl As Global.DevExpress.XtraGrid.GridControl
             Get
@@ -690,24 +669,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             RaiseEvent Click(Me, e)
         End Sub
 
-        Friend Sub RaiseMouseDownFromDisplay(e As MouseEventArgs)
-            RaiseEvent MouseDown(Me, e)
-        End Sub
-
-        Friend Sub RaiseDoubleClickFromDisplay(e As MouseEventArgs)
-            RaiseEvent DoubleClick(Me, e)
-        End Sub
-
         Friend Overridable Sub RaiseRowClickFromDisplay(e As Global.DevExpress.XtraGrid.Views.Grid.RowClickEventArgs)
         End Sub
 
         ''' <summary>Shows the view's data again.</summary>
         Public Overridable Sub RefreshData()
             If _grid IsNot Nothing Then _grid.RequestRebuild()
-        End Sub
-
-        Public Sub LayoutChanged()
-            RefreshData()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -718,26 +685,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _init > 0 Then _init -= 1
             If _init = 0 Then RefreshData()
         End Sub
-
-        Public Sub BeginUpdate()
-            BeginInit()
-        End Sub
-
-        Public Sub EndUpdate()
-            EndInit()
-        End Sub
-    End Class
-
-    Public Delegate Sub FocusedRowChangedEventHandler(sender As Object, e As FocusedRowChangedEventArgs)
-
-    Public Class FocusedRowChangedEventArgs
-        Inherits EventArgs
-        Public Sub New(prevFocusedRowHandle As Integer, focusedRowHandle As Integer)
-            Me.PrevFocusedRowHandle = prevFocusedRowHandle
-            Me.FocusedRowHandle = focusedRowHandle
-        End Sub
-        Public ReadOnly Property PrevFocusedRowHandle As Integer
-        Public ReadOnly Property FocusedRowHandle As Integer
     End Class
 
     ''' <summary>A view with columns: reads and writes the rows of the grid's DataSource.</summary>
@@ -747,8 +694,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private ReadOnly _columns As GridColumnCollection
         Private _focused As Integer = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Private ReadOnly _extra As New Dictionary(Of Object, Dictionary(Of String, Object))(New Global.DevExpress.XtraGrid.ReferenceComparer())
-
-        Public Event FocusedRowChanged As FocusedRowChangedEventHandler
 
         Public Sub New()
             _columns = New GridColumnCollection(Me)
@@ -785,24 +730,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Public ReadOnly Property DataRowCount As Integer
-            Get
-                Return RowCount
-            End Get
-        End Property
-
         Public Function GetRowHandle(visibleIndex As Integer) As Integer
             If visibleIndex < 0 OrElse visibleIndex >= RowCount Then Return Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
             Return visibleIndex
-        End Function
-
-        Public Function GetVisibleIndex(rowHandle As Integer) As Integer
-            If rowHandle < 0 OrElse rowHandle >= RowCount Then Return -1
-            Return rowHandle
-        End Function
-
-        Public Function IsValidRowHandle(rowHandle As Integer) As Boolean
-            Return rowHandle >= 0 AndAlso rowHandle < RowCount
         End Function
 
         ''' <summary>The list item of a row (a DataRowView for a DataTable).</summary>
@@ -810,14 +740,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim l = DataList()
             If l Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= l.Count Then Return Nothing
             Return l(rowHandle)
-        End Function
-
-        Public Function GetDataRow(rowHandle As Integer) As DataRow
-            Return TryCast(Global.DevExpress.XtraGrid.GridData.RecordOf(GetRow(rowHandle)), DataRow)
-        End Function
-
-        Public Function GetFocusedRow() As Object
-            Return GetRow(FocusedRowHandle)
         End Function
 
         Private Function FieldOf(column As Object) As String
@@ -847,20 +769,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return Nothing
         End Function
 
-        Public Function GetRowCellDisplayText(rowHandle As Integer, column As Object) As String
-            Dim v = GetRowCellValue(rowHandle, column)
-            If v Is Nothing OrElse TypeOf v Is DBNull Then Return ""
-            Return v.ToString()
-        End Function
-
-        Public Function GetFocusedRowCellValue(column As Object) As Object
-            Return GetRowCellValue(FocusedRowHandle, column)
-        End Function
-
-        Public Function GetFocusedRowCellDisplayText(column As Object) As String
-            Return GetRowCellDisplayText(FocusedRowHandle, column)
-        End Function
-
         ''' <summary>Writes a cell to the underlying row or item and shows the new value.</summary>
         Public Sub SetRowCellValue(rowHandle As Integer, column As Object, value As Object)
             Dim item = GetRow(rowHandle)
@@ -888,10 +796,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                 End SyncLock
             End If
             OnDisplay(Sub(disp) disp.UpdateRow(rowHandle))
-        End Sub
-
-        Public Sub SetFocusedRowCellValue(column As Object, value As Object)
-            SetRowCellValue(FocusedRowHandle, column, value)
         End Sub
 
         ''' <summary>Adds a new record to the DataSource and focuses it.</summary>
@@ -938,14 +842,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _focused >= l.Count Then _focused = l.Count - 1
         End Sub
 
-        Public Sub DeleteSelectedRows()
-            DeleteRow(FocusedRowHandle)
-        End Sub
-
-        Public Sub RefreshRow(rowHandle As Integer)
-            OnDisplay(Sub(disp) disp.UpdateRow(rowHandle))
-        End Sub
-
         Public Sub RefreshRowCell(rowHandle As Integer, column As Object)
             OnDisplay(Sub(disp) disp.UpdateRow(rowHandle))
         End Sub
@@ -958,51 +854,15 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Return _focused
             End Get
             Set(value As Integer)
-                Dim old = _focused
                 _focused = value
                 OnDisplay(Sub(disp) disp.ShowFocus(value))
-                If old <> value Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(old, value))
             End Set
         End Property
 
         Friend Sub SetFocusedFromDisplay(h As Integer)
             If h = _focused Then Return
-            Dim old = _focused
             _focused = h
-            RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(old, h))
         End Sub
-
-        Public Sub MoveFirst()
-            FocusedRowHandle = 0
-        End Sub
-
-        Public Sub MoveLast()
-            FocusedRowHandle = RowCount - 1
-        End Sub
-
-        Public Sub ClearSelection()
-        End Sub
-
-        Public Sub SelectRow(rowHandle As Integer)
-            FocusedRowHandle = rowHandle
-        End Sub
-
-        Public Sub PopulateColumns()
-            For Each f In Global.DevExpress.XtraGrid.GridData.FieldNames(DataList())
-                If Columns.ColumnByFieldName(f) Is Nothing Then
-                    Dim c = CreateColumn()
-                    c.FieldName = f
-                    c.Caption = f
-                    c.Visible = True
-                    Columns.Add(c)
-                End If
-            Next
-            RefreshData()
-        End Sub
-
-        Protected Overridable Function CreateColumn() As GridColumn
-            Return New GridColumn()
-        End Function
 
         ''' <summary>The visible columns in their visible order.</summary>
         Friend Function ShownColumns() As List(Of GridColumn)
@@ -1012,10 +872,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Applies what a DataGridView can show of the view's settings.</summary>
         Friend Overridable Sub ApplyTo(d As DataGridView)
         End Sub
-
-        Public Function CalcHitInfo(x As Integer, y As Integer) As Object
-            Return CalcHitInfoCore(New Point(x, y))
-        End Function
 
         Friend Function HitRow(pt As Point, ByRef column As GridColumn) As Integer
             column = Nothing
@@ -1038,15 +894,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum DrawFocusRectStyle
         None
         CellFocus
-        RowFocus
         RowFullFocus
     End Enum
 
     <Flags>
     Public Enum ScrollStyleFlags
-        None = 0
         LiveVertScroll = 1
-        LiveHorzScroll = 2
     End Enum
 
     Public Delegate Sub RowClickEventHandler(sender As Object, e As RowClickEventArgs)
@@ -1059,23 +912,15 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Me.RowHandle = rowHandle
         End Sub
         Public ReadOnly Property RowHandle As Integer
-        Public Property Handled As Boolean
     End Class
 
     Public Class GridViewAppearances
         Public ReadOnly Property HeaderPanel As New AppearanceObject()
         Public ReadOnly Property Row As New AppearanceObject()
-        Public ReadOnly Property FocusedRow As New AppearanceObject()
-        Public ReadOnly Property SelectedRow As New AppearanceObject()
-        Public ReadOnly Property EvenRow As New AppearanceObject()
-        Public ReadOnly Property OddRow As New AppearanceObject()
-        Public ReadOnly Property Empty As New AppearanceObject()
     End Class
 
     Public Class GridOptionsBehavior
         Public Property Editable As Boolean = True
-        Public Property [ReadOnly] As Boolean
-        Public Property AllowSmoothScrolling As Boolean
     End Class
 
     Public Class GridOptionsEditForm
@@ -1092,7 +937,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsSelection
         Public Property EnableAppearanceFocusedCell As Boolean = True
         Public Property EnableAppearanceFocusedRow As Boolean = True
-        Public Property MultiSelect As Boolean
         Public Property ShowCheckBoxSelectorInColumnHeader As DefaultBoolean = DefaultBoolean.Default
         Public Property ShowCheckBoxSelectorInGroupRow As DefaultBoolean = DefaultBoolean.Default
         Public Property ShowCheckBoxSelectorInPrintExport As DefaultBoolean = DefaultBoolean.Default
@@ -1104,8 +948,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ShowGroupExpandCollapseButtons As Boolean = True
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowIndicator As Boolean = True
-        Public Property ShowHorizontalLines As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowVerticalLines As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     Public Class GridColumnSortInfoCollection
@@ -1155,10 +997,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
-        Public Overloads Function CalcHitInfo(pt As Point) As ViewInfo.GridHitInfo
-            Return CType(CalcHitInfoCore(pt), ViewInfo.GridHitInfo)
-        End Function
-
         Protected Overrides Function CalcHitInfoCore(pt As Point) As Object
             Dim col As GridColumn = Nothing
             Dim h = HitRow(pt, col)
@@ -1178,45 +1016,23 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         Public ReadOnly Property HitPoint As Point
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property InRow As Boolean
-            Get
-                Return RowHandle >= 0
-            End Get
-        End Property
-        Public ReadOnly Property InRowCell As Boolean
-            Get
-                Return RowHandle >= 0 AndAlso Column IsNot Nothing
-            End Get
-        End Property
-        Public ReadOnly Property InDataRow As Boolean
-            Get
-                Return RowHandle >= 0
-            End Get
-        End Property
     End Class
 End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Tile
 
     Public Enum TileViewLayoutMode
-        [Default]
         List
         Kanban
     End Enum
 
     Public Enum DrawItemSeparatorsMode
-        [Default]
-        None
         Tile
-        All
     End Enum
 
     Public Class TileViewAppearances
         Public ReadOnly Property Group As New AppearanceObject()
         Public ReadOnly Property ItemNormal As New AppearanceObject()
-        Public ReadOnly Property ItemFocused As New AppearanceObject()
-        Public ReadOnly Property ItemSelected As New AppearanceObject()
-        Public ReadOnly Property ItemHovered As New AppearanceObject()
     End Class
 
     Public Class TileViewPrintAppearances
@@ -1235,7 +1051,6 @@ Namespace DevExpress.XtraGrid.Views.Tile
 
     Public Class TileViewOptionsBehavior
         Public Property AllowSmoothScrolling As Boolean
-        Public Property Editable As Boolean = True
     End Class
 
     Public Class TileViewKanbanFooterButton
@@ -1262,7 +1077,6 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public Property Orientation As Orientation = Orientation.Horizontal
         Public Property Padding As Padding
         Public Property RowCount As Integer
-        Public Property ColumnCount As Integer
         Public Property ScrollMode As Object
         Public Property VerticalContentAlignment As VertAlignment
     End Class
@@ -1286,12 +1100,10 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public Property ImageVisible As Boolean = True
         Public Property MaxWidth As Integer
         Public Property StretchVertical As Boolean
-        Public Property StretchHorizontal As Boolean
         Public Property Text As String = ""
         Public Property TextAlignment As Object
         Public Property TextLocation As Point
         Public Property TextVisible As Boolean = True
-        Public Property Name As String = ""
     End Class
 
     Public Class TileViewItemElementCollection
@@ -1313,10 +1125,6 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public ReadOnly Property TileRows As New Global.DevExpress.XtraEditors.TableLayout.TableRowDefinitionCollection()
         Public ReadOnly Property TileSpans As New Global.DevExpress.XtraEditors.TableLayout.TableSpanCollection()
         Public ReadOnly Property TileTemplate As New TileViewItemElementCollection()
-
-        Protected Overrides Function CreateColumn() As GridColumn
-            Return New TileViewColumn()
-        End Function
 
         Friend Overrides Sub ApplyTo(d As DataGridView)
             d.ColumnHeadersVisible = False
@@ -1356,11 +1164,6 @@ Namespace DevExpress.XtraGrid.Views.Tile.ViewInfo
                 Return RowHandle >= 0
             End Get
         End Property
-        Public ReadOnly Property InRow As Boolean
-            Get
-                Return RowHandle >= 0
-            End Get
-        End Property
     End Class
 End Namespace
 
@@ -1368,15 +1171,9 @@ Namespace DevExpress.XtraGrid.Columns
 
     Public Class OptionsColumn
         Public Property ShowCaption As Boolean = True
-        Public Property AllowEdit As Boolean = True
-        Public Property [ReadOnly] As Boolean
-        Public Property AllowFocus As Boolean = True
-        Public Property AllowSort As DefaultBoolean = DefaultBoolean.Default
-        Public Property FixedWidth As Boolean
     End Class
 
     Public Class GridColumnImageOptions
-        Public Property Image As Image
         Public Property Alignment As Object
     End Class
 
@@ -1413,25 +1210,15 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property FieldName As String = ""
         Public Property Caption As String = ""
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property Width As Integer
         Public Property MinWidth As Integer
         Public Property MaxWidth As Integer
         Public Property ColumnEdit As Global.DevExpress.XtraEditors.Repository.RepositoryItem
         Public ReadOnly Property OptionsColumn As New OptionsColumn()
         Public ReadOnly Property AppearanceCell As New AppearanceObject()
-        Public ReadOnly Property AppearanceHeader As New AppearanceObject()
         Public ReadOnly Property ImageOptions As New GridColumnImageOptions()
         Public ReadOnly Property DisplayFormat As New Global.DevExpress.XtraEditors.Repository.FormatInfo()
-        Public Property UnboundType As Object
-        Public Property SortOrder As Object
         Friend Owner As ColumnView
-
-        Public ReadOnly Property View As ColumnView
-            Get
-                Return Owner
-            End Get
-        End Property
 
         Public Property Visible As Boolean
             Get
@@ -1476,7 +1263,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property SortOrder As Global.DevExpress.Data.ColumnSortOrder
     End Class
 
-    ''' <summary>The columns of a view; Item(name) finds a column by FieldName, then by Name.</summary>
+    ''' <summary>The columns of a view.</summary>
     Public Class GridColumnCollection
         Inherits System.Collections.ObjectModel.Collection(Of GridColumn)
 
@@ -1493,14 +1280,6 @@ Namespace DevExpress.XtraGrid.Columns
             Next
         End Sub
 
-        Public Function AddField(fieldName As String) As GridColumn
-            Dim c As New GridColumn()
-            c.FieldName = fieldName
-            c.Caption = fieldName
-            Add(c)
-            Return c
-        End Function
-
         Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
             MyBase.InsertItem(index, item)
             item.Owner = _view
@@ -1511,27 +1290,5 @@ Namespace DevExpress.XtraGrid.Columns
             MyBase.RemoveItem(index)
             If _view IsNot Nothing AndAlso Not _view.IsInitializing Then _view.RefreshData()
         End Sub
-
-        Default Public Overloads ReadOnly Property Item(name As String) As GridColumn
-            Get
-                Dim c = ColumnByFieldName(name)
-                If c Is Nothing Then c = ColumnByName(name)
-                Return c
-            End Get
-        End Property
-
-        Public Function ColumnByFieldName(fieldName As String) As GridColumn
-            For Each c In Me
-                If String.Equals(c.FieldName, fieldName, StringComparison.Ordinal) Then Return c
-            Next
-            Return Nothing
-        End Function
-
-        Public Function ColumnByName(name As String) As GridColumn
-            For Each c In Me
-                If String.Equals(c.Name, name, StringComparison.Ordinal) Then Return c
-            Next
-            Return Nothing
-        End Function
     End Class
 End Namespace
