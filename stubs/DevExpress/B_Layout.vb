@@ -57,7 +57,6 @@ Namespace DevExpress.XtraLayout
 
     Public Class LayoutOptionsCustomizationForm
         Public Property DesignTimeCustomizationFormPositionAndSize As Rectangle
-        Public Property ShowPropertyGrid As Boolean
     End Class
 
     ''' <summary>A panel that keeps its child controls where the designer put them.</summary>
@@ -83,8 +82,6 @@ Namespace DevExpress.XtraLayout
         End Property
 
         Public ReadOnly Property OptionsCustomizationForm As New LayoutOptionsCustomizationForm()
-        Public Property AllowCustomizationMenu As Boolean = True
-        Public Property StyleController As Object
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -156,7 +153,6 @@ Namespace DevExpress.XtraLayout
         Public Property Spacing As Utils.Padding
         Public Property AllowHotTrack As Boolean = True
         Public Property Tag As Object
-        Public Property CustomizationFormText As String = ""
         Public Property ShowInCustomizationForm As Boolean = True
         Public Property Visibility As Utils.LayoutVisibility
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject()
@@ -188,8 +184,6 @@ Namespace DevExpress.XtraLayout
     End Class
 
     Public Class LayoutItemOptionsPrint
-        Public ReadOnly Property AppearanceItem As New AppearanceObject()
-        Public ReadOnly Property AppearanceItemControl As New AppearanceObject()
         Public ReadOnly Property AppearanceItemText As New AppearanceObject()
     End Class
 
@@ -204,7 +198,6 @@ Namespace DevExpress.XtraLayout
         Public Property MinSize As Size
         Public Property SizeConstraintsType As SizeConstraintsType
         Public ReadOnly Property OptionsPrint As New LayoutItemOptionsPrint()
-        Public Property ImageOptions As New ImageOptions()
     End Class
 
     Public Class EmptySpaceItem
@@ -212,10 +205,6 @@ Namespace DevExpress.XtraLayout
     End Class
 
     Public Class SimpleSeparator
-        Inherits BaseLayoutItem
-    End Class
-
-    Public Class SimpleLabelItem
         Inherits BaseLayoutItem
     End Class
 
@@ -259,7 +248,6 @@ Namespace DevExpress.XtraLayout
         End Property
 
         Public ReadOnly Property AppearanceGroup As New AppearanceObject()
-        Public ReadOnly Property AppearanceTabPage As New AppearanceObject()
         Public Property DefaultLayoutType As Utils.LayoutType
         Public Property EnableIndentsWithoutBorders As DefaultBoolean = DefaultBoolean.Default
         Public Property ExpandButtonVisible As Boolean
@@ -267,21 +255,6 @@ Namespace DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property ShowTabPageCloseButton As Boolean
         Public Property LayoutMode As Object
-        Public Property ImageOptions As New ImageOptions()
-
-        Public Function AddItem() As LayoutControlItem
-            Dim it As New LayoutControlItem()
-            _items.Add(it)
-            Return it
-        End Function
-
-        Public Function AddItem(text As String, control As Control) As LayoutControlItem
-            Dim it As New LayoutControlItem()
-            it.Text = text
-            it.Control = control
-            _items.Add(it)
-            Return it
-        End Function
 
         Friend Function FindItem(c As Control) As LayoutControlItem
             For Each it In _items
@@ -310,37 +283,21 @@ Namespace DevExpress.XtraLayout
             Return r
         End Function
     End Class
-
-    Public Class TabbedControlGroup
-        Inherits LayoutControlGroup
-    End Class
 End Namespace
 
 Namespace DevExpress.XtraEditors.TableLayout
 
-    Public Enum TableDefinitionLengthType
-        [Default]
-        Pixel
-        Star
-        AutoSize
-    End Enum
-
     ''' <summary>The length of a table row or column.</summary>
     Public Class TableDefinitionLength
         Public Property Value As Double
-        Public Property Type As TableDefinitionLengthType
     End Class
 
     Public Class TableColumnDefinition
         Public ReadOnly Property Length As New TableDefinitionLength()
-        Public Property PaddingLeft As Integer
-        Public Property PaddingRight As Integer
     End Class
 
     Public Class TableRowDefinition
         Public ReadOnly Property Length As New TableDefinitionLength()
-        Public Property PaddingTop As Integer
-        Public Property PaddingBottom As Integer
     End Class
 
     Public Class TableSpan
