@@ -8,47 +8,21 @@ Namespace DevExpress.XtraTab
 
     Public Class XtraTabPage
         Inherits TabPage
-        Public Property PageVisible As Boolean = True
-        Public Property Tooltip As String = ""
-        Public ReadOnly Property Appearance As New XtraTabPageAppearance()
-        Public Property ImageOptions As New ImageOptions()
     End Class
 
     Public Class XtraTabPageAppearance
         Public ReadOnly Property Header As New AppearanceObject()
-        Public ReadOnly Property HeaderActive As New AppearanceObject()
-        Public ReadOnly Property HeaderHotTracked As New AppearanceObject()
-        Public ReadOnly Property PageClient As New AppearanceObject()
     End Class
-
-    Public Class TabPageChangedEventArgs
-        Inherits EventArgs
-        Public Sub New(prevPage As XtraTabPage, page As XtraTabPage)
-            Me.PrevPage = prevPage
-            Me.Page = page
-        End Sub
-        Public ReadOnly Property PrevPage As XtraTabPage
-        Public ReadOnly Property Page As XtraTabPage
-    End Class
-
-    Public Delegate Sub TabPageChangedEventHandler(sender As Object, e As TabPageChangedEventArgs)
 
     ''' <summary>A TabControl with the DevExpress property names.</summary>
     Public Class XtraTabControl
         Inherits TabControl
         Implements ISupportInitialize
 
-        Private _prev As XtraTabPage
-
-        Public Event SelectedPageChanged As TabPageChangedEventHandler
-
         Public ReadOnly Property AppearancePage As New XtraTabPageAppearance()
         Public Property HeaderAutoFill As DefaultBoolean = DefaultBoolean.Default
         Public Property ShowHeaderFocus As DefaultBoolean = DefaultBoolean.Default
         Public Property ShowTabHeader As DefaultBoolean = DefaultBoolean.Default
-        Public Property ClosePageButtonShowMode As Object
-        Public Property HeaderLocation As Object
-        Public Property BorderStyle As Object
 
         Public Property SelectedTabPage As XtraTabPage
             Get
@@ -59,27 +33,10 @@ Namespace DevExpress.XtraTab
             End Set
         End Property
 
-        Public Property SelectedTabPageIndex As Integer
-            Get
-                Return SelectedIndex
-            End Get
-            Set(value As Integer)
-                If value >= 0 AndAlso value < TabPages.Count Then SelectedIndex = value
-            End Set
-        End Property
-
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            Dim page = SelectedTabPage
-            RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(_prev, page))
-            _prev = page
-        End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            _prev = SelectedTabPage
         End Sub
     End Class
 End Namespace
@@ -102,25 +59,6 @@ Namespace DevExpress.XtraBars.Navigation
                 If owner IsNot Nothing Then owner.RefreshHeaders()
             End Set
         End Property
-
-        Public Property PageText As String
-            Get
-                Return Caption
-            End Get
-            Set(value As String)
-                Caption = value
-            End Set
-        End Property
-
-        Public Property ImageOptions As New ImageOptions()
-        Public Property PageVisible As Boolean = True
-        Public Property Properties As New NavigationPageProperties()
-    End Class
-
-    Public Class NavigationPageProperties
-        Public Property ShowMode As Object
-        Public Property ShowExpandButton As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowCollapseButton As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     Public Class NavigationPage
@@ -173,7 +111,6 @@ Namespace DevExpress.XtraBars.Navigation
 
     Public Class TransitionAnimationProperties
         Public Property FrameInterval As Integer
-        Public Property FrameCount As Integer
     End Class
 
     ''' <summary>Shows one of its pages at a time.</summary>
@@ -200,7 +137,6 @@ Namespace DevExpress.XtraBars.Navigation
 
         Public ReadOnly Property TransitionAnimationProperties As New TransitionAnimationProperties()
         Public Property TransitionType As Object
-        Public Property AllowTransitionAnimation As DefaultBoolean = DefaultBoolean.Default
 
         Public Property SelectedPage As NavigationPageBase
             Get
@@ -316,7 +252,6 @@ Namespace DevExpress.XtraBars.Navigation
         Public ReadOnly Property AppearanceButton As New TabPaneButtonAppearances()
         Public Property RegularSize As Size
         Public Property TabAlignment As Object
-        Public Property AllowCollapse As DefaultBoolean = DefaultBoolean.Default
 
         Protected Overrides Function PageArea() As Rectangle
             Dim r = DisplayRectangle
