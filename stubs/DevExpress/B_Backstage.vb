@@ -20,14 +20,10 @@ Namespace DevExpress.XtraBars.Ribbon
 
     Public Class BackstageViewItemImage
         Public Property Image As Image
-        Public Property SvgImage As Object
     End Class
 
     Public Class BackstageViewItemImageOptions
         Public ReadOnly Property ItemNormal As New BackstageViewItemImage()
-        Public ReadOnly Property ItemHovered As New BackstageViewItemImage()
-        Public ReadOnly Property ItemPressed As New BackstageViewItemImage()
-        Public ReadOnly Property ItemDisabled As New BackstageViewItemImage()
     End Class
 
     ''' <summary>Base of the items in the backstage's left column.</summary>
@@ -40,7 +36,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Friend Owner As BackstageViewControl
 
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
         Public ReadOnly Property AppearanceHover As New AppearanceObject()
@@ -157,13 +152,6 @@ Namespace DevExpress.XtraBars.Ribbon
             _owner = owner
         End Sub
 
-        Public Sub AddRange(items As BackstageViewItemBase())
-            If items Is Nothing Then Return
-            For Each i In items
-                If i IsNot Nothing Then Add(i)
-            Next
-        End Sub
-
         Protected Overrides Sub InsertItem(index As Integer, item As BackstageViewItemBase)
             MyBase.InsertItem(index, item)
             If item IsNot Nothing Then item.Owner = _owner
@@ -206,11 +194,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Private ReadOnly _items As BackstageViewItemCollection
         Private ReadOnly _nav As FlowLayoutPanel
         Private _selected As BackstageViewTabItem
-        Private _init As Integer
-
-        Public Event ItemPressed As BackstageViewItemEventHandler
-        Public Event ItemClick As BackstageViewItemEventHandler
-        Public Event SelectedTabChanged As EventHandler
 
         Public Sub New()
             _items = New BackstageViewItemCollection(Me)
@@ -232,10 +215,6 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public Property VisibleInDesignTime As Boolean
-        Public Property Ribbon As Object
-        Public Property OwnerControl As Object
-        Public Property Style As Object
-        Public Property ColorScheme As Object
 
         Public Property SelectedTab As BackstageViewTabItem
             Get
@@ -248,7 +227,6 @@ Namespace DevExpress.XtraBars.Ribbon
                 End If
                 _selected = value
                 ShowSelected()
-                If _init = 0 Then RaiseEvent SelectedTabChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -386,22 +364,18 @@ Namespace DevExpress.XtraBars.Ribbon
             If tab IsNot Nothing Then
                 SelectedTab = tab
                 tab.RaiseItemPressed(args)
-                RaiseEvent ItemPressed(Me, args)
                 Return
             End If
             Dim button = TryCast(item, BackstageViewButtonItem)
             If button IsNot Nothing Then
                 button.RaiseItemClick(args)
-                RaiseEvent ItemClick(Me, args)
             End If
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            _init += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            If _init > 0 Then _init -= 1
             _navWidth = -1
             ShowSelected()
             PerformLayout()

@@ -11,23 +11,16 @@ Imports DevExpress.XtraBars.Ribbon.ViewInfo
 Namespace DevExpress.XtraBars.Ribbon.Gallery
 
     Public Enum GalleryScrollMode
-        [Default]
-        Standard
         Smooth
     End Enum
 
     Public Enum ShowScrollBar
-        [Default]
         Auto
         Show
-        Hide
     End Enum
 
     Public Enum GalleryItemAutoSizeMode
-        [Default]
-        None
         Vertical
-        Both
     End Enum
 
     Public Delegate Sub GalleryThumbnailImageEventHandler(sender As Object, e As GalleryThumbnailImageEventArgs)
@@ -64,14 +57,11 @@ Namespace DevExpress.XtraBars.Ribbon.Gallery
     Public Class GalleryOptionsImageLoad
         Public Property AnimationType As Object
         Public Property AsyncLoad As Boolean
-        Public Property DesiredThumbnailSize As Size
     End Class
 
     Public Class GalleryAppearances
         Public ReadOnly Property GroupCaption As New AppearanceObject()
         Public ReadOnly Property ItemCaptionAppearance As New StateAppearances()
-        Public ReadOnly Property ItemDescriptionAppearance As New StateAppearances()
-        Public ReadOnly Property Backgroud As New AppearanceObject()
     End Class
 
     ''' <summary>The gallery of a GalleryControl: groups of items and the display settings.</summary>
@@ -109,8 +99,6 @@ Namespace DevExpress.XtraBars.Ribbon.Gallery
         Public Property ShowItemText As Boolean
         Public Property ShowScrollBar As ShowScrollBar
         Public Property ColumnCount As Integer
-        Public Property CheckDrawMode As Object
-        Public Property ItemCheckMode As Object
 
         Public Sub BeginUpdate()
             _update += 1
@@ -172,10 +160,7 @@ End Namespace
 Namespace DevExpress.XtraBars.Ribbon
 
     Public Enum GalleryItemGroupCaptionAlignment
-        Left
         Center
-        Right
-        Stretch
     End Enum
 
     Public Delegate Sub GalleryItemClickEventHandler(sender As Object, e As GalleryItemClickEventArgs)
@@ -200,11 +185,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Me.Bounds = bounds
         End Sub
         Public ReadOnly Property Cache As Graphics
-        Public ReadOnly Property Graphics As Graphics
-            Get
-                Return Cache
-            End Get
-        End Property
         Public ReadOnly Property ItemInfo As GalleryItemViewInfo
         Public ReadOnly Property Item As GalleryItem
             Get
@@ -255,19 +235,8 @@ Namespace DevExpress.XtraBars.Ribbon
         End Property
 
         Public Property Description As String
-        Public Property Value As Object
         Public Property Tag As Object
-        Public Property Hint As String
-        Public Property Checked As Boolean
         Public Property Visible As Boolean = True
-        Public Property HoverImage As Image
-        Public Property ImageOptions As New ImageOptions()
-
-        Public ReadOnly Property GalleryGroup As GalleryItemGroup
-            Get
-                Return Group
-            End Get
-        End Property
 
         Private Sub Notify()
             If Group IsNot Nothing Then Group.Notify()
@@ -328,7 +297,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property Caption As String = ""
         Public Property CaptionAlignment As GalleryItemGroupCaptionAlignment
         Public Property Visible As Boolean = True
-        Public Property Tag As Object
 
         Friend Sub Notify()
             If Gallery IsNot Nothing Then Gallery.Changed()
@@ -389,9 +357,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Private _hot As GalleryItem
         Private _layoutDirty As Boolean = True
 
-        Public Event ItemClick As GalleryItemClickEventHandler
-        Public Event GetThumbnailImage As GalleryThumbnailImageEventHandler
-
         Public Sub New()
             _gallery.Owner = Me
             SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.Selectable, True)
@@ -408,7 +373,6 @@ Namespace DevExpress.XtraBars.Ribbon
         End Property
 
         Public Property StyleController As Object
-        Public Property BorderStyle As Object
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _gallery.BeginUpdate()
@@ -501,10 +465,6 @@ Namespace DevExpress.XtraBars.Ribbon
                 Dim e As New GalleryThumbnailImageEventArgs(item, ImageBox())
                 Try
                     _gallery.RaiseGetThumbnailImage(e)
-                Catch
-                End Try
-                Try
-                    RaiseEvent GetThumbnailImage(Me, e)
                 Catch
                 End Try
                 item.Thumbnail = e.ThumbnailImage
@@ -610,7 +570,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Invalidate()
             Dim args As New GalleryItemClickEventArgs(_gallery, it)
             _gallery.RaiseItemClick(args)
-            RaiseEvent ItemClick(Me, args)
         End Sub
     End Class
 End Namespace
