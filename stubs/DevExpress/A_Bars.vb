@@ -11,86 +11,51 @@ Namespace DevExpress.XtraBars
     Public Enum BarItemVisibility
         Always = 0
         Never = 1
-        OnlyInCustomizing = 2
         OnlyInRuntime = 3
     End Enum
 
     Public Enum BarItemPaintStyle
-        Standard = 0
         Caption = 1
-        CaptionInMenu = 2
         CaptionGlyph = 3
     End Enum
 
     Public Enum BarLinkUserDefines
-        None = 0
         Caption = 1
-        Glyph = 2
         PaintStyle = 4
         Width = 8
-        KeyTip = 16
-        DropDownKeyTip = 32
     End Enum
 
     Public Enum BarItemLinkAlignment
-        [Default] = 0
-        Left = 1
         Right = 2
     End Enum
 
     Public Enum BarStaticItemSize
-        None = 0
         Content = 1
         Spring = 2
     End Enum
 
     Public Enum BarButtonStyle
-        [Default] = 0
         DropDown = 1
-        Check = 2
-        CheckDropDown = 3
     End Enum
 
     Public Enum BarDockStyle
-        None = 0
         Left = 1
         Top = 2
         Right = 3
         Bottom = 4
-        Standalone = 5
     End Enum
 
     Public Enum BarCanDockStyle
-        None = 0
-        Floating = 1
-        Left = 2
-        Top = 4
-        Right = 8
         Bottom = 16
-        Standalone = 32
         All = 63
     End Enum
 
     Public Enum BarItemContentAlignment
-        [Default] = 0
-        Near = 1
-        Center = 2
         Far = 3
     End Enum
 
     Public Enum BarItemImageToTextAlignment
-        None = 0
         BeforeText = 1
-        AfterText = 2
-        AboveText = 3
-        BelowText = 4
-    End Enum
-
-    Public Enum BarMenuMerge
-        Add = 0
-        Replace = 1
-        MergeItems = 2
-        Remove = 3
     End Enum
 
     ''' <summary>Where and how an item is linked into a bar, sub item or popup menu.</summary>
@@ -159,27 +124,10 @@ Namespace DevExpress.XtraBars
     Public Class BarItemLink
         Public ReadOnly Property Item As BarItem
         Public ReadOnly Property Info As LinkPersistInfo
-        Friend View As ToolStripItem
         Friend Sub New(item As BarItem, info As LinkPersistInfo)
             Me.Item = item
             Me.Info = info
         End Sub
-        Public ReadOnly Property Caption As String
-            Get
-                Return Item.Caption
-            End Get
-        End Property
-        Public ReadOnly Property BeginGroup As Boolean
-            Get
-                Return Info IsNot Nothing AndAlso Info.BeginGroup
-            End Get
-        End Property
-        Public ReadOnly Property Bounds As Rectangle
-            Get
-                If View IsNot Nothing Then Return View.Bounds
-                Return Rectangle.Empty
-            End Get
-        End Property
     End Class
 
     Public Class ItemClickEventArgs
@@ -210,8 +158,6 @@ Namespace DevExpress.XtraBars
         Private _hint As String = ""
 
         Public Event ItemClick As ItemClickEventHandler
-        Public Event ItemPress As ItemClickEventHandler
-        Public Event ItemDoubleClick As ItemClickEventHandler
 
         Public Sub New()
             AddHandler _imageOptions.Changed, Sub(s, e) UpdateViews()
@@ -220,22 +166,12 @@ Namespace DevExpress.XtraBars
         Public Property Manager As BarManager
         Public Property Id As Integer
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property Alignment As BarItemLinkAlignment
-        Public Property PaintStyle As BarItemPaintStyle
         Public Property Border As Global.DevExpress.XtraEditors.Controls.BorderStyles
-        Public Property CategoryGuid As Guid
         Public Property AccessibleDescription As String
-        Public Property AccessibleName As String
-        Public Property ItemShortcut As Object
-        Public Property ShortcutKeyDisplayString As String
         Public Property ContentHorizontalAlignment As BarItemContentAlignment
         Public Property ImageToTextAlignment As BarItemImageToTextAlignment
         Public Property AllowRightClickInMenu As Boolean = True
-        Public Property MergeType As BarMenuMerge
-        Public Property MergeOrder As Integer
-        Public Property Size As Size
-        Public Property Width As Integer
         Public ReadOnly Property ItemAppearance As New ItemAppearances()
         Public ReadOnly Property ItemInMenuAppearance As New ItemAppearances()
         Public ReadOnly Property Appearance As New AppearanceObject()
@@ -244,15 +180,6 @@ Namespace DevExpress.XtraBars
             Get
                 Return _imageOptions
             End Get
-        End Property
-
-        Public Property Glyph As Image
-            Get
-                Return _imageOptions.Image
-            End Get
-            Set(value As Image)
-                _imageOptions.Image = value
-            End Set
         End Property
 
         Public Property Caption As String
@@ -295,31 +222,9 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        Public Property Hint As String
-            Get
-                Return _hint
-            End Get
-            Set(value As String)
-                _hint = If(value, "")
-                UpdateViews()
-            End Set
-        End Property
-
         Friend ReadOnly Property IsShown As Boolean
             Get
                 Return _visibility = BarItemVisibility.Always OrElse _visibility = BarItemVisibility.OnlyInRuntime
-            End Get
-        End Property
-
-        ''' <summary>All links (shown places) of this item.</summary>
-        Public ReadOnly Property Links As List(Of BarItemLink)
-            Get
-                Dim result As New List(Of BarItemLink)()
-                For Each v In LiveViews()
-                    Dim l = TryCast(v.Tag, BarItemLink)
-                    If l IsNot Nothing Then result.Add(l)
-                Next
-                Return result
             End Get
         End Property
 
@@ -334,7 +239,6 @@ Namespace DevExpress.XtraBars
         Friend Function CreateView(info As LinkPersistInfo, inMenu As Boolean, inStatusBar As Boolean) As ToolStripItem
             Dim v = CreateViewCore(inMenu, inStatusBar)
             Dim link As New BarItemLink(Me, info)
-            link.View = v
             v.Tag = link
             If info IsNot Nothing AndAlso (info.UserDefine And BarLinkUserDefines.Width) <> 0 AndAlso info.UserWidth > 0 Then
                 v.AutoSize = False
@@ -413,17 +317,7 @@ Namespace DevExpress.XtraBars
         Public Overridable Sub PerformClick(Optional link As BarItemLink = Nothing)
             If Not _enabled Then Return
             Dim args As New ItemClickEventArgs(Me, link)
-            RaiseEvent ItemPress(Me, args)
             RaiseEvent ItemClick(Me, args)
-            If Manager IsNot Nothing Then Manager.RaiseItemClick(Me, args)
-        End Sub
-
-        Public Sub Refresh()
-            UpdateViews()
-        End Sub
-
-        Public Sub ResetSuperTip()
-            SuperTip = Nothing
         End Sub
     End Class
 
@@ -432,36 +326,13 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Private _down As Boolean
 
-        Public Event DownChanged As ItemClickEventHandler
-
         Public Sub New()
-        End Sub
-        Public Sub New(manager As BarManager, caption As String)
-            Me.Manager = manager
-            Me.Caption = caption
-            If manager IsNot Nothing Then manager.Items.Add(Me)
         End Sub
 
         Public Property ButtonStyle As BarButtonStyle
         Public Property DropDownControl As PopupMenu
         Public Property ActAsDropDown As Boolean
         Public Property AllowDrawArrow As DefaultBoolean = DefaultBoolean.Default
-        Public Property DropDownEnabled As Boolean = True
-        Public Property RememberLastCommand As Boolean
-        Public Property AllowAllUp As Boolean
-        Public Property GroupIndex As Integer
-
-        Public Property Down As Boolean
-            Get
-                Return _down
-            End Get
-            Set(value As Boolean)
-                If _down = value Then Return
-                _down = value
-                UpdateViews()
-                RaiseEvent DownChanged(Me, New ItemClickEventArgs(Me, Nothing))
-            End Set
-        End Property
 
         Protected Overrides Function CreateViewCore(inMenu As Boolean, inStatusBar As Boolean) As ToolStripItem
             Dim popup = DropDownControl
@@ -477,11 +348,7 @@ Namespace DevExpress.XtraBars
                     AddHandler CType(dd, ToolStripSplitButton).ButtonClick, AddressOf OnViewClick
                 End If
                 popup.FillItems(dd.DropDownItems)
-                AddHandler dd.DropDownOpening, Sub(s, e)
-                                                   popup.FillItems(dd.DropDownItems)
-                                                   popup.RaisePopup()
-                                               End Sub
-                AddHandler dd.DropDownClosed, Sub(s, e) popup.RaiseCloseUp()
+                AddHandler dd.DropDownOpening, Sub(s, e) popup.FillItems(dd.DropDownItems)
                 If inMenu Then AddHandler dd.Click, AddressOf OnViewClick
                 Return dd
             End If
@@ -495,28 +362,15 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    Public Class BarLargeButtonItem
-        Inherits BarButtonItem
-    End Class
-
     ''' <summary>A check item: a checkable ToolStripButton / menu item.</summary>
     Public Class BarCheckItem
         Inherits BarItem
         Private _checked As Boolean
-        Private _applying As Boolean
 
         Public Event CheckedChanged As ItemClickEventHandler
 
         Public Sub New()
         End Sub
-        Public Sub New(manager As BarManager, checked As Boolean)
-            Me.Manager = manager
-            _checked = checked
-        End Sub
-
-        Public Property CheckBoxVisibility As Object
-        Public Property CheckStyle As Object
-        Public Property GroupIndex As Integer
 
         Public Property Checked As Boolean
             Get
@@ -555,14 +409,6 @@ Namespace DevExpress.XtraBars
     ''' <summary>A toggle switch item: shown like a check item.</summary>
     Public Class BarToggleSwitchItem
         Inherits BarCheckItem
-        Public Property BindableChecked As Boolean
-            Get
-                Return Checked
-            End Get
-            Set(value As Boolean)
-                Checked = value
-            End Set
-        End Property
     End Class
 
     ''' <summary>A text item: a ToolStripLabel (a ToolStripStatusLabel in a status bar).</summary>
@@ -570,10 +416,6 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Public Property AutoSize As BarStaticItemSize = BarStaticItemSize.Content
         Public Property TextAlignment As StringAlignment = StringAlignment.Near
-        Public Property LeftIndent As Integer
-        Public Property RightIndent As Integer
-        Public Property AllowHtmlText As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowImageInToolbar As Boolean = True
 
         Protected Overrides Function CreateViewCore(inMenu As Boolean, inStatusBar As Boolean) As ToolStripItem
             Dim v As ToolStripItem
@@ -620,11 +462,7 @@ Namespace DevExpress.XtraBars
         Private _value As Object
         Private _edit As RepositoryItem
 
-        Public Event EditValueChanged As EventHandler
-
         Public Property EditWidth As Integer = 100
-        Public Property EditHeight As Integer
-        Public Property CaptionAlignment As Object
 
         Public Property Edit As RepositoryItem
             Get
@@ -642,7 +480,6 @@ Namespace DevExpress.XtraBars
             Set(value As Object)
                 _value = value
                 UpdateViews()
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -665,7 +502,6 @@ Namespace DevExpress.XtraBars
             AddHandler tb.TextChanged, Sub(s, e)
                                            If Not Object.Equals(Convert.ToString(_value), tb.Text) Then
                                                _value = tb.Text
-                                               RaiseEvent EditValueChanged(Me, EventArgs.Empty)
                                            End If
                                        End Sub
             Return tb
@@ -696,17 +532,10 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Private ReadOnly _links As New LinksInfo()
 
-        Public Event Popup As EventHandler
         Public Event CloseUp As EventHandler
-        Public Event GetItemData As EventHandler
 
         Public Sub New()
             AddHandler _links.CollectionChanged, Sub(s, e) RebuildDropDowns()
-        End Sub
-        Public Sub New(manager As BarManager, caption As String)
-            Me.New()
-            Me.Manager = manager
-            Me.Caption = caption
         End Sub
 
         Public ReadOnly Property LinksPersistInfo As LinksInfo
@@ -715,31 +544,10 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
-        Public ReadOnly Property ItemLinks As LinksInfo
-            Get
-                Return _links
-            End Get
-        End Property
-
-        Public Property MenuDrawMode As Object
-        Public Property MenuCaption As String = ""
-        Public Property ShowMenuCaption As Boolean
-        Public Property AllowDrawArrow As DefaultBoolean = DefaultBoolean.Default
-        Public Property MultiColumn As DefaultBoolean = DefaultBoolean.Default
-        Public ReadOnly Property OptionsMultiColumn As New OptionsMultiColumn()
-
-        Public Function AddItem(item As BarItem) As LinkPersistInfo
-            Dim l As New LinkPersistInfo(item)
-            _links.Add(l)
-            Return l
-        End Function
         Public Sub AddItems(items As BarItem())
             For Each i In items
                 _links.Add(New LinkPersistInfo(i))
             Next
-        End Sub
-        Public Sub ClearLinks()
-            _links.Clear()
         End Sub
 
         Private ReadOnly _dropDowns As New List(Of ToolStripDropDownItem)()
@@ -752,7 +560,6 @@ Namespace DevExpress.XtraBars
                 dd = New ToolStripDropDownButton()
             End If
             BarManager.FillItems(dd.DropDownItems, _links, True, False)
-            AddHandler dd.DropDownOpening, Sub(s, e) RaiseEvent Popup(Me, EventArgs.Empty)
             AddHandler dd.DropDownClosed, Sub(s, e) RaiseEvent CloseUp(Me, EventArgs.Empty)
             AddHandler dd.Click, AddressOf OnViewClick
             SyncLock _dropDowns
@@ -784,18 +591,11 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    Public Class BarLinkContainerItem
-        Inherits BarSubItem
-    End Class
-
     Public Class OptionsMultiColumn
-        Public Property ColumnCount As Integer
         Public Property ImageHorizontalAlignment As Global.DevExpress.Utils.Drawing.ItemHorizontalAlignment
         Public Property ImageVerticalAlignment As Global.DevExpress.Utils.Drawing.ItemVerticalAlignment
         Public Property LargeImages As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowItemText As DefaultBoolean = DefaultBoolean.Default
         Public Property TextHorizontalAlignment As Global.DevExpress.Utils.Drawing.ItemHorizontalAlignment
-        Public Property UseMaxItemWidth As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     Public Class BarOptions
@@ -807,10 +607,6 @@ Namespace DevExpress.XtraBars
         Public Property MultiLine As Boolean
         Public Property RotateWhenVertical As Boolean = True
         Public Property UseWholeRow As Boolean
-        Public Property AllowCollapse As Boolean
-        Public Property AllowRename As Boolean
-        Public Property DrawSizeGrip As Boolean
-        Public Property Hidden As Boolean
     End Class
 
     ''' <summary>A bar: a ToolStrip at the top or a StatusStrip at the bottom of the manager's form.</summary>
@@ -822,15 +618,6 @@ Namespace DevExpress.XtraBars
         Public Sub New()
             AddHandler _links.CollectionChanged, Sub(s, e) Rebuild()
         End Sub
-        Public Sub New(manager As BarManager)
-            Me.New()
-            Me.Manager = manager
-        End Sub
-        Public Sub New(manager As BarManager, name As String)
-            Me.New(manager)
-            Me.BarName = name
-            Me.Text = name
-        End Sub
 
         Public Property Manager As BarManager
         Public Property BarName As String = ""
@@ -839,12 +626,7 @@ Namespace DevExpress.XtraBars
         Public Property DockRow As Integer
         Public Property DockStyle As BarDockStyle = BarDockStyle.Top
         Public Property CanDockStyle As BarCanDockStyle = BarCanDockStyle.All
-        Public Property FloatLocation As Point
-        Public Property FloatSize As Size
-        Public Property Offset As Integer
-        Public Property StandaloneBarDockControl As Control
         Public ReadOnly Property OptionsBar As New BarOptions()
-        Public ReadOnly Property BarAppearance As New StateAppearances()
 
         Public Property Visible As Boolean
             Get
@@ -861,22 +643,6 @@ Namespace DevExpress.XtraBars
                 Return _links
             End Get
         End Property
-        Public ReadOnly Property ItemLinks As LinksInfo
-            Get
-                Return _links
-            End Get
-        End Property
-
-        Public Function AddItem(item As BarItem) As LinkPersistInfo
-            Dim l As New LinkPersistInfo(item)
-            _links.Add(l)
-            Return l
-        End Function
-        Public Sub AddItems(items As BarItem())
-            For Each i In items
-                _links.Add(New LinkPersistInfo(i))
-            Next
-        End Sub
 
         Friend ReadOnly Property IsStatus As Boolean
             Get
@@ -904,18 +670,6 @@ Namespace DevExpress.XtraBars
                 Add(b)
             Next
         End Sub
-        Public Overloads Function Add(name As String) As Bar
-            Dim b As New Bar()
-            b.BarName = name
-            b.Text = name
-            MyBase.Add(b)
-            Return b
-        End Function
-        Default Public Overloads ReadOnly Property Item(name As String) As Bar
-            Get
-                Return Me.FirstOrDefault(Function(b) b.BarName = name)
-            End Get
-        End Property
     End Class
 
     Public Class BarItems
@@ -926,11 +680,6 @@ Namespace DevExpress.XtraBars
                 Add(i)
             Next
         End Sub
-        Default Public Overloads ReadOnly Property Item(name As String) As BarItem
-            Get
-                Return Me.FirstOrDefault(Function(i) i.Name = name)
-            End Get
-        End Property
     End Class
 
     ''' <summary>A place-holder for a docking area; the ToolStrips do the showing, so it is empty and invisible.</summary>
@@ -941,7 +690,6 @@ Namespace DevExpress.XtraBars
             MyBase.Visible = False
         End Sub
         Public Property Manager As BarManager
-        Public Property IsVertical As Boolean
         Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
             MyBase.SetBoundsCore(x, y, 0, 0, specified)
         End Sub
@@ -957,8 +705,6 @@ Namespace DevExpress.XtraBars
     Public Class BarManagerProperties
         Public Property AllowLinkLighting As Boolean = True
         Public Property DefaultGlyphSize As Size
-        Public Property DefaultLargeGlyphSize As Size
-        Public Property ScaleIcons As Boolean
     End Class
 
     ''' <summary>Look settings shared by bar managers.</summary>
@@ -971,8 +717,6 @@ Namespace DevExpress.XtraBars
             If container IsNot Nothing Then container.Add(Me)
         End Sub
         Public ReadOnly Property PropertiesBar As New BarManagerProperties()
-        Public ReadOnly Property AppearancesBar As New StateAppearances()
-        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -993,8 +737,6 @@ Namespace DevExpress.XtraBars
         Private _initializing As Integer
         Private _built As Boolean
 
-        Public Event ItemClick As ItemClickEventHandler
-
         Public Sub New()
         End Sub
         Public Sub New(container As IContainer)
@@ -1010,18 +752,11 @@ Namespace DevExpress.XtraBars
         Public Property StatusBar As Bar
         Public Property Controller As BarAndDockingController
         Public Property MaxItemId As Integer
-        Public Property Images As Object
-        Public Property LargeImages As Object
         Public Property AllowCustomization As Boolean = True
         Public Property AllowMoveBarOnToolbar As Boolean = True
         Public Property AllowQuickCustomization As Boolean = True
-        Public Property AllowShowToolbarsPopup As Boolean = True
         Public Property ShowFullMenus As Boolean
         Public Property ShowScreenTipsInMenus As Boolean
-        Public Property ShowScreenTipsInToolbars As Boolean = True
-        Public Property ToolTipController As ToolTipController
-        Public Property TransparentEditors As Boolean
-        Public Property CloseButtonAffectAllTabs As Boolean
 
         Public Property Form As Control
             Get
@@ -1049,10 +784,6 @@ Namespace DevExpress.XtraBars
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _initializing > 0 Then _initializing -= 1
             If _initializing = 0 Then BuildStrips()
-        End Sub
-
-        Friend Sub RaiseItemClick(item As BarItem, e As ItemClickEventArgs)
-            RaiseEvent ItemClick(item, e)
         End Sub
 
         ''' <summary>Puts one strip per bar (that has links) on the form: ToolStrips docked top, a StatusStrip at the bottom.</summary>
@@ -1141,27 +872,10 @@ Namespace DevExpress.XtraBars
             If menu.Manager Is Nothing Then menu.Manager = Me
             control.ContextMenuStrip = menu.GetStrip()
         End Sub
-
-        Public Function GetPopupContextMenu(control As Control) As PopupMenu
-            If control Is Nothing OrElse control.ContextMenuStrip Is Nothing Then Return Nothing
-            Return TryCast(control.ContextMenuStrip.Tag, PopupMenu)
-        End Function
-
-        Public Sub BeginUpdate()
-        End Sub
-        Public Sub EndUpdate()
-        End Sub
-        Public Sub ForceInitialize()
-            BuildStrips()
-        End Sub
     End Class
 
     Public Class PopupMenuAppearance
         Public ReadOnly Property MenuCaption As New AppearanceObject()
-        Public ReadOnly Property Menu As New AppearanceObject()
-        Public ReadOnly Property AppearanceMenu As New StateAppearances()
-        Public ReadOnly Property HeaderItemAppearance As New AppearanceObject()
-        Public ReadOnly Property SideStrip As New AppearanceObject()
     End Class
 
     ''' <summary>A popup menu: a ContextMenuStrip filled with its links.</summary>
@@ -1171,28 +885,17 @@ Namespace DevExpress.XtraBars
         Private ReadOnly _links As New LinksInfo()
         Private _strip As ContextMenuStrip
 
-        Public Event Popup As EventHandler
-        Public Event CloseUp As EventHandler
-        Public Event BeforePopup As CancelEventHandler
-
         Public Sub New()
         End Sub
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
-        Public Sub New(manager As BarManager)
-            Me.Manager = manager
-        End Sub
 
         Public Property Manager As BarManager
         Public Property Name As String = ""
-        Public Property MenuCaption As String = ""
-        Public Property ShowCaption As Boolean
         Public Property AutoFillEditorWidth As Boolean = True
         Public Property DrawMenuRightIndent As DefaultBoolean = DefaultBoolean.Default
         Public Property DrawMenuSideStrip As DefaultBoolean = DefaultBoolean.Default
-        Public Property MultiColumn As DefaultBoolean = DefaultBoolean.Default
-        Public Property MenuDrawMode As Object
         Public ReadOnly Property OptionsMultiColumn As New OptionsMultiColumn()
         Public ReadOnly Property MenuAppearance As New PopupMenuAppearance()
 
@@ -1201,34 +904,9 @@ Namespace DevExpress.XtraBars
                 Return _links
             End Get
         End Property
-        Public ReadOnly Property ItemLinks As LinksInfo
-            Get
-                Return _links
-            End Get
-        End Property
-
-        Public Function AddItem(item As BarItem) As LinkPersistInfo
-            Dim l As New LinkPersistInfo(item)
-            _links.Add(l)
-            Return l
-        End Function
-        Public Sub AddItems(items As BarItem())
-            For Each i In items
-                _links.Add(New LinkPersistInfo(i))
-            Next
-        End Sub
-        Public Sub ClearLinks()
-            _links.Clear()
-        End Sub
 
         Friend Sub FillItems(target As ToolStripItemCollection)
             BarManager.FillItems(target, _links, True, False)
-        End Sub
-        Friend Sub RaisePopup()
-            RaiseEvent Popup(Me, EventArgs.Empty)
-        End Sub
-        Friend Sub RaiseCloseUp()
-            RaiseEvent CloseUp(Me, EventArgs.Empty)
         End Sub
 
         Friend Function GetStrip() As ContextMenuStrip
@@ -1237,17 +915,9 @@ Namespace DevExpress.XtraBars
                 _strip.Tag = Me
                 _strip.ShowItemToolTips = True
                 AddHandler _strip.Opening, Sub(s, e)
-                                               Dim c As New CancelEventArgs()
-                                               RaiseEvent BeforePopup(Me, c)
-                                               If c.Cancel Then
-                                                   e.Cancel = True
-                                                   Return
-                                               End If
                                                FillItems(_strip.Items)
                                                If _strip.Items.Count = 0 Then e.Cancel = True : Return
-                                               RaiseEvent Popup(Me, EventArgs.Empty)
                                            End Sub
-                AddHandler _strip.Closed, Sub(s, e) RaiseEvent CloseUp(Me, EventArgs.Empty)
                 FillItems(_strip.Items)
             End If
             Return _strip
@@ -1258,21 +928,6 @@ Namespace DevExpress.XtraBars
             Dim strip = GetStrip()
             strip.Show(location)
         End Sub
-
-        Public Sub ShowPopup(manager As BarManager, location As Point)
-            If manager IsNot Nothing Then Me.Manager = manager
-            ShowPopup(location)
-        End Sub
-
-        Public Sub HidePopup()
-            If _strip IsNot Nothing Then _strip.Close()
-        End Sub
-
-        Public ReadOnly Property Visible As Boolean
-            Get
-                Return _strip IsNot Nothing AndAlso _strip.Visible
-            End Get
-        End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -1306,9 +961,6 @@ Namespace DevExpress.XtraBars.Helpers
                 buttons.Add(b)
             Next
             item.AddItems(buttons.ToArray())
-        End Sub
-
-        Public Shared Sub InitSkinGallery(gallery As Object)
         End Sub
     End Class
 End Namespace
