@@ -18,108 +18,57 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum FormBorderEffect
-        [Default] = 0
-        None = 1
         Shadow = 2
         Glow = 3
     End Enum
 
     Public Enum Alignment
-        [Default] = 0
         Near = 1
         Center = 2
         Far = 3
     End Enum
 
     Public Enum ImageAlignToText
-        None = 0
-        LeftTop = 1
         LeftCenter = 2
-        LeftBottom = 3
         RightTop = 4
         RightCenter = 5
         RightBottom = 6
-        TopLeft = 7
-        TopCenter = 8
-        TopRight = 9
-        BottomLeft = 10
-        BottomCenter = 11
-        BottomRight = 12
     End Enum
 
     Public Enum ImageLocation
-        [Default] = 0
-        TopLeft = 1
-        TopCenter = 2
-        TopRight = 3
-        MiddleLeft = 4
         MiddleCenter = 5
-        MiddleRight = 6
-        BottomLeft = 7
-        BottomCenter = 8
-        BottomRight = 9
     End Enum
 
     Public Enum HighlightStyle
-        [Default] = 0
-        Standard = 1
         Skinned = 2
     End Enum
 
     Public Enum TileItemContentAlignment
-        [Default] = 0
         TopLeft = 1
-        TopCenter = 2
-        TopRight = 3
         MiddleLeft = 4
         MiddleCenter = 5
         MiddleRight = 6
         BottomLeft = 7
-        BottomCenter = 8
-        BottomRight = 9
-        Manual = 10
     End Enum
 
     Public Enum TileItemImageScaleMode
-        [Default] = 0
         NoScale = 1
-        Stretch = 2
-        StretchHorizontal = 3
-        StretchVertical = 4
         ZoomInside = 5
         ZoomOutside = 6
         Squeeze = 7
     End Enum
 
     Public Enum TileItemBorderVisibility
-        Auto = 0
         Always = 1
-        Never = 2
     End Enum
 
     Public Enum TileControlScrollMode
-        [Default] = 0
-        None = 1
-        ScrollButtons = 2
         ScrollBar = 3
-        Auto = 4
     End Enum
 
     Public Enum TileControlImageToTextAlignment
-        [Default] = 0
-        None = 1
         Left = 2
         Top = 3
-        Right = 4
-        Bottom = 5
-    End Enum
-
-    Public Enum TileItemSize
-        [Default] = 0
-        Small = 1
-        Medium = 2
-        Wide = 3
-        Large = 4
     End Enum
 
     ''' <summary>Icon settings of an XtraForm; Icon and Image become the Form's icon.</summary>
@@ -161,7 +110,6 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
         Public Property LargeImage As Image
-        Public Property SvgImage As Object
         Public Property ShowIcon As Boolean
             Get
                 Return _form.ShowIcon
@@ -176,7 +124,6 @@ Namespace DevExpress.XtraEditors
     Public Class XtraForm
         Inherits Form
         Private _iconOptions As FormIconOptions
-        Private ReadOnly _lookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
 
         Public Sub New()
             MyBase.New()
@@ -188,17 +135,7 @@ Namespace DevExpress.XtraEditors
                 Return _iconOptions
             End Get
         End Property
-        Public ReadOnly Property LookAndFeel As Global.DevExpress.LookAndFeel.UserLookAndFeel
-            Get
-                Return _lookAndFeel
-            End Get
-        End Property
         Public Property FormBorderEffect As FormBorderEffect
-        Public Property FormBorderColor As Color
-        Public Property AllowFormGlass As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowMdiBar As Boolean
-        Public Property ShowMdiChildCaptionInParentTitle As Boolean
-        Public ReadOnly Property Appearance As New AppearanceObject()
 
         ''' <summary>The designer's stored background image; shown as the BackgroundImage.</summary>
         Public Property BackgroundImageStore As Image
@@ -297,9 +234,6 @@ Namespace DevExpress.XtraEditors
                 Return _appearance
             End Get
         End Property
-        Public ReadOnly Property AppearanceHovered As New AppearanceObject()
-        Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
         Public ReadOnly Property LookAndFeel As Global.DevExpress.LookAndFeel.UserLookAndFeel
             Get
                 Return _lookAndFeel
@@ -310,8 +244,6 @@ Namespace DevExpress.XtraEditors
         Public Property ButtonStyle As BorderStyles
         Public Property AutoWidthInLayoutControl As Boolean
         Public Property AllowFocus As Boolean = True
-        Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
-        Public Property PaintStyle As Object
         Private _toolTip As String = ""
         Public Property ToolTip As String
             Get
@@ -321,7 +253,6 @@ Namespace DevExpress.XtraEditors
                 _toolTip = value
             End Set
         End Property
-        Public Property SuperTip As SuperToolTip
     End Class
 
     ''' <summary>A Label; Appearance font/colours/alignment and a limited HTML text are applied.</summary>
@@ -363,9 +294,6 @@ Namespace DevExpress.XtraEditors
                 Return _appearance
             End Get
         End Property
-        Public ReadOnly Property AppearanceHovered As New AppearanceObject()
-        Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
         Public ReadOnly Property ImageOptions As ImageOptions
             Get
                 Return _imageOptions
@@ -374,11 +302,6 @@ Namespace DevExpress.XtraEditors
         Public Property ImageAlignToText As ImageAlignToText
         Public Property StyleController As Object
         Public Property AllowHtmlTextInToolTip As DefaultBoolean = DefaultBoolean.Default
-        Public Property LineVisible As Boolean
-        Public Property LineLocation As Object
-        Public Property LineOrientation As Object
-        Public Property ShowLineShadow As Boolean
-        Public Property Properties As New RepositoryItemTextEdit()
 
         Public Property AllowHtmlString As Boolean
             Get
@@ -427,15 +350,6 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property EditValue As Object
-            Get
-                Return Me.Text
-            End Get
-            Set(value As Object)
-                Me.Text = If(value Is Nothing, "", value.ToString())
-            End Set
-        End Property
-
         Private Sub FitHeight()
             If _autoSizeMode <> LabelAutoSizeMode.Vertical OrElse Me.Width <= 0 Then Return
             Try
@@ -480,7 +394,6 @@ Namespace DevExpress.XtraEditors
         Private _applying As Boolean
 
         Public Event EditValueChanged As EventHandler
-        Public Event EditValueChanging As EventHandler
 
         Public Sub New()
             Me.New(New RepositoryItemTextEdit())
@@ -527,15 +440,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property StyleController As Object
-        Public Property MenuManager As Object
-        Public Property AutoSizeInLayoutControl As Boolean
-        Public Property ToolTip As String = ""
-        Public Property SuperTip As SuperToolTip
-        Public Property EnterMoveNextControl As Boolean
-
-        Public Property IsModified As Boolean
-
-        Public Property AutoSizeMode As Object
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
@@ -548,7 +452,6 @@ Namespace DevExpress.XtraEditors
         Inherits TextEdit
         Private ReadOnly _shown As New List(Of Button)()
 
-        Public Event ButtonClick As ButtonPressedEventHandler
         Public Event ButtonPressed As ButtonPressedEventHandler
 
         Public Sub New()
@@ -594,7 +497,6 @@ Namespace DevExpress.XtraEditors
                 AddHandler btn.MouseDown, Sub(s, e)
                                               If e.Button = MouseButtons.Left Then RaiseEvent ButtonPressed(Me, New ButtonPressedEventArgs(target))
                                           End Sub
-                AddHandler btn.Click, Sub(s, e) RaiseEvent ButtonClick(Me, New ButtonPressedEventArgs(target))
                 _shown.Add(btn)
                 Me.Controls.Add(btn)
             Next
@@ -602,7 +504,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub PerformClick(button As EditorButton)
             RaiseEvent ButtonPressed(Me, New ButtonPressedEventArgs(button))
-            RaiseEvent ButtonClick(Me, New ButtonPressedEventArgs(button))
         End Sub
     End Class
 
@@ -637,8 +538,6 @@ Namespace DevExpress.XtraEditors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
         Private ReadOnly _properties As New RepositoryItemCheckEdit()
-
-        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             AddHandler _properties.PropertiesChanged, Sub(s, e)
@@ -675,14 +574,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property StyleController As Object
-        Public Property MenuManager As Object
-        Public Property ToolTip As String = ""
-        Public Property SuperTip As SuperToolTip
-
-        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
-            MyBase.OnCheckedChanged(e)
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     ''' <summary>A ComboBox; Properties.Items are its items.</summary>
@@ -696,10 +587,7 @@ Namespace DevExpress.XtraEditors
         End Sub
         Private ReadOnly _properties As RepositoryItemComboBox
 
-        Public Event EditValueChanged As EventHandler
         Public Event QueryCloseUp As CancelEventHandler
-        Public Event CloseUp As EventHandler
-        Public Event QueryPopUp As CancelEventHandler
 
         Public Sub New()
             Me.New(New RepositoryItemComboBox())
@@ -757,44 +645,11 @@ Namespace DevExpress.XtraEditors
 
         Public Property StyleController As Object
         Public Property MenuManager As Object
-        Public Property ToolTip As String = ""
-        Public Property SuperTip As SuperToolTip
-
-        Public Sub ShowPopup()
-            Me.DroppedDown = True
-        End Sub
-        Public Sub ClosePopup()
-            Me.DroppedDown = False
-        End Sub
-
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            If Me.SelectedIndex < 0 Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-        End Sub
 
         Protected Overrides Sub OnDropDownClosed(e As EventArgs)
             Dim c As New CancelEventArgs()
             RaiseEvent QueryCloseUp(Me, c)
             MyBase.OnDropDownClosed(e)
-            RaiseEvent CloseUp(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub OnDropDown(e As EventArgs)
-            Dim c As New CancelEventArgs()
-            RaiseEvent QueryPopUp(Me, c)
-            MyBase.OnDropDown(e)
-        End Sub
-    End Class
-
-    Public Class ImageComboBoxEdit
-        Inherits ComboBoxEdit
-        Public Sub New()
-            MyBase.New(New RepositoryItemImageComboBox())
         End Sub
     End Class
 
@@ -802,8 +657,6 @@ Namespace DevExpress.XtraEditors
     Public Class PictureEdit
         Inherits PictureBox
         Private ReadOnly _properties As New RepositoryItemPictureEdit()
-
-        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             MyBase.SizeMode = PictureBoxSizeMode.Normal
@@ -840,7 +693,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Image)
                 MyBase.Image = value
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -868,11 +720,9 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property MenuManager As Object
         Public Property ToolTip As String = ""
-        Public Property SuperTip As SuperToolTip
-        Public Property AllowFocused As Boolean
     End Class
 
-    ''' <summary>A ProgressBar; EditValue and Position set its Value (clamped).</summary>
+    ''' <summary>A ProgressBar; EditValue sets its Value (clamped).</summary>
     Public Class ProgressBarControl
         Inherits ProgressBar
         Implements ISupportInitialize
@@ -883,8 +733,6 @@ Namespace DevExpress.XtraEditors
         End Sub
         Private ReadOnly _properties As New RepositoryItemProgressBar()
         Private _value As Object = 0
-
-        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             AddHandler _properties.PropertiesChanged, Sub(s, e)
@@ -913,40 +761,14 @@ Namespace DevExpress.XtraEditors
                 Dim v = CInt(Math.Round(d))
                 v = Math.Max(Me.Minimum, Math.Min(Me.Maximum, v))
                 Me.Value = v
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
-
-        Public Property Position As Integer
-            Get
-                Return Me.Value
-            End Get
-            Set(value As Integer)
-                Me.EditValue = value
-            End Set
-        End Property
-
-        Public Sub Increment(amount As Integer)
-            Me.EditValue = Me.Value + amount
-        End Sub
-
-        Public Property StyleController As Object
-        Public Property ShowProgressInTaskBar As Boolean
-    End Class
-
-    Public Class MarqueeProgressBarControl
-        Inherits ProgressBarControl
-        Public Sub New()
-            Me.Style = ProgressBarStyle.Marquee
-        End Sub
     End Class
 
     ''' <summary>A TrackBar; Properties.Minimum/Maximum apply, Labels are kept.</summary>
     Public Class TrackBarControl
         Inherits TrackBar
         Private ReadOnly _properties As New RepositoryItemTrackBar()
-
-        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             Me.Minimum = _properties.Minimum
@@ -979,11 +801,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property StyleController As Object
-
-        Protected Overrides Sub OnValueChanged(e As EventArgs)
-            MyBase.OnValueChanged(e)
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     ''' <summary>A GroupBox with its Text as caption; ContentImage is drawn in its client area.</summary>
@@ -1038,23 +855,13 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public ReadOnly Property Appearance As AppearanceObject
-            Get
-                Return _appearance
-            End Get
-        End Property
         Public ReadOnly Property AppearanceCaption As AppearanceObject
             Get
                 Return _appearanceCaption
             End Get
         End Property
         Public Property CaptionLocation As Locations
-        Public Property GroupStyle As Object
         Public Property BorderStyle As BorderStyles
-        Public Property StyleController As Object
-        Public Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
-        Public Property CaptionImageOptions As New ImageOptions()
-        Public Property AllowHtmlText As Boolean
         Public Property FireScrollEventOnMouseWheel As Boolean
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -1084,7 +891,7 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ''' <summary>A Panel; BorderStyle takes the DevExpress border styles.</summary>
+    ''' <summary>A Panel; its Appearance is applied to it.</summary>
     Public Class PanelControl
         Inherits Panel
         Implements ISupportInitialize
@@ -1093,38 +900,17 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Private _border As BorderStyles = BorderStyles.Default
         Private ReadOnly _appearance As New AppearanceObject()
 
         Public Sub New()
             AddHandler _appearance.Changed, Sub(s, e) _appearance.ApplyTo(Me)
         End Sub
 
-        Public Shadows Property BorderStyle As BorderStyles
-            Get
-                Return _border
-            End Get
-            Set(value As BorderStyles)
-                _border = value
-                MyBase.BorderStyle = If(value = BorderStyles.NoBorder, System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
-            End Set
-        End Property
         Public ReadOnly Property Appearance As AppearanceObject
             Get
                 Return _appearance
             End Get
         End Property
-        Public Property ContentImage As Image
-            Get
-                Return Me.BackgroundImage
-            End Get
-            Set(value As Image)
-                Me.BackgroundImage = value
-            End Set
-        End Property
-        Public Property ContentImageAlignment As ContentAlignment
-        Public Property StyleController As Object
-        Public Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
     End Class
 
     ''' <summary>The vertical scroll of an XtraScrollableControl (a VScrollProperties over it).</summary>
@@ -1164,11 +950,6 @@ Namespace DevExpress.XtraEditors
                 Return _appearance
             End Get
         End Property
-        Public Property FireScrollEventOnMouseWheel As Boolean
-        Public Property AlwaysScrollActiveControlIntoView As Boolean = True
-        Public Property ScrollBarSmallChange As Integer = 5
-        Public Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
-        Public Property StyleController As Object
     End Class
 
     ''' <summary>A thin line: a Control that paints a horizontal line.</summary>
@@ -1189,7 +970,6 @@ Namespace DevExpress.XtraEditors
         Public Property LineColor As Color = Color.Empty
         Public Property LineThickness As Integer = 1
         Public Property LineOrientation As Orientation = Orientation.Horizontal
-        Public Property LineStyle As Drawing2D.DashStyle = Drawing2D.DashStyle.Solid
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
@@ -1212,37 +992,8 @@ Namespace DevExpress.XtraEditors
     Public NotInheritable Class XtraMessageBox
         Private Sub New()
         End Sub
-        Public Shared Property AllowHtmlText As Boolean
-        Public Shared Property SmartTextWrap As Boolean
-        Public Shared Function Show(text As String) As DialogResult
-            Return MessageBox.Show(text)
-        End Function
-        Public Shared Function Show(text As String, caption As String) As DialogResult
-            Return MessageBox.Show(text, caption)
-        End Function
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return MessageBox.Show(text, caption, buttons)
-        End Function
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
             Return MessageBox.Show(text, caption, buttons, icon)
-        End Function
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return MessageBox.Show(text, caption, buttons, icon, defaultButton)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
-            Return MessageBox.Show(owner, text)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String) As DialogResult
-            Return MessageBox.Show(owner, text, caption)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon, defaultButton)
         End Function
     End Class
 
@@ -1265,14 +1016,6 @@ Namespace DevExpress.XtraEditors
                 _dlg.SelectedPath = value
             End Set
         End Property
-        Public Property Description As String
-            Get
-                Return _dlg.Description
-            End Get
-            Set(value As String)
-                _dlg.Description = value
-            End Set
-        End Property
         Public Property ShowNewFolderButton As Boolean
             Get
                 Return _dlg.ShowNewFolderButton
@@ -1281,23 +1024,9 @@ Namespace DevExpress.XtraEditors
                 _dlg.ShowNewFolderButton = value
             End Set
         End Property
-        Public Property RootFolder As Environment.SpecialFolder
-            Get
-                Return _dlg.RootFolder
-            End Get
-            Set(value As Environment.SpecialFolder)
-                _dlg.RootFolder = value
-            End Set
-        End Property
-        Public Property Title As String = ""
-        Public Property DialogStyle As Object
-        Public Property UseParentFormIcon As Boolean
 
         Public Function ShowDialog() As DialogResult
             Return _dlg.ShowDialog()
-        End Function
-        Public Function ShowDialog(owner As IWin32Window) As DialogResult
-            Return _dlg.ShowDialog(owner)
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)

@@ -9,16 +9,12 @@ Namespace DevExpress.XtraEditors.Controls
     Public Enum BorderStyles
         [Default] = 0
         NoBorder = 1
-        Simple = 2
         Flat = 3
-        HotFlat = 4
         UltraFlat = 5
         Style3D = 6
-        Office2003 = 7
     End Enum
 
     Public Enum ButtonPredefines
-        Glyph = 0
         Close = 1
         Right = 2
         Left = 3
@@ -32,13 +28,10 @@ Namespace DevExpress.XtraEditors.Controls
         SpinDown = 11
         Plus = 12
         Minus = 13
-        Redo = 14
-        Undo = 15
         OK = 16
         Delete = 17
         Clear = 18
         Search = 19
-        Separator = 20
         DropDown = 21
     End Enum
 
@@ -53,7 +46,6 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum CameraMenuItemVisibility
         Auto = 0
-        Always = 1
         Never = 2
     End Enum
 
@@ -61,12 +53,6 @@ Namespace DevExpress.XtraEditors.Controls
         Standard = 0
         DisableTextEditor = 1
         HideTextEditor = 2
-    End Enum
-
-    Public Enum ShowDropDown
-        SingleClick = 0
-        DoubleClick = 1
-        Never = 2
     End Enum
 
     ''' <summary>A button shown at the right of a ButtonEdit.</summary>
@@ -82,10 +68,6 @@ Namespace DevExpress.XtraEditors.Controls
         Public Sub New(kind As ButtonPredefines)
             _kind = kind
         End Sub
-        Public Sub New(kind As ButtonPredefines, caption As String)
-            _kind = kind
-            _caption = caption
-        End Sub
 
         Public Property Kind As ButtonPredefines
             Get
@@ -93,15 +75,6 @@ Namespace DevExpress.XtraEditors.Controls
             End Get
             Set(value As ButtonPredefines)
                 _kind = value
-                RaiseEvent Changed(Me, EventArgs.Empty)
-            End Set
-        End Property
-        Public Property Caption As String
-            Get
-                Return _caption
-            End Get
-            Set(value As String)
-                _caption = value
                 RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
@@ -123,12 +96,8 @@ Namespace DevExpress.XtraEditors.Controls
                 RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
-        Public Property Tag As Object
         Public Property Width As Integer = -1
-        Public Property ToolTip As String = ""
-        Public Property IsLeft As Boolean
         Public ReadOnly Property ImageOptions As New ImageOptions()
-        Public ReadOnly Property Appearance As New AppearanceObject()
 
         ''' <summary>The text drawn on the WinForms button for this kind.</summary>
         Public Function DisplayText() As String
@@ -239,73 +208,26 @@ Namespace DevExpress.XtraEditors.Controls
                 List.Add(o)
             Next
         End Sub
-        Public Sub Insert(index As Integer, item As Object)
-            List.Insert(index, item)
-        End Sub
-        Public Sub Remove(item As Object)
-            List.Remove(item)
-        End Sub
-        Public Sub RemoveAt(index As Integer)
-            List.RemoveAt(index)
-        End Sub
         Public Sub Clear()
             List.Clear()
         End Sub
-        Public Function Contains(item As Object) As Boolean
-            Return List.Contains(item)
-        End Function
-        Public Function IndexOf(item As Object) As Integer
-            Return List.IndexOf(item)
-        End Function
         Public ReadOnly Property Count As Integer
             Get
                 Return List.Count
             End Get
         End Property
-        Default Public Property Item(index As Integer) As Object
-            Get
-                Return List(index)
-            End Get
-            Set(value As Object)
-                List(index) = value
-            End Set
-        End Property
-        Public Sub BeginUpdate()
-        End Sub
-        Public Sub EndUpdate()
-        End Sub
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return List.GetEnumerator()
-        End Function
-    End Class
-
-    ''' <summary>An item of an image combo box.</summary>
-    Public Class ImageComboBoxItem
-        Public Property Description As String = ""
-        Public Property Value As Object
-        Public Property ImageIndex As Integer = -1
-        Public Sub New()
-        End Sub
-        Public Sub New(description As String, value As Object, imageIndex As Integer)
-            Me.Description = description
-            Me.Value = value
-            Me.ImageIndex = imageIndex
-        End Sub
-        Public Overrides Function ToString() As String
-            Return Description
         End Function
     End Class
 
     Public Class ContextButtonOptions
         Public Property ItemCursor As Cursor
         Public Property PanelCursor As Cursor
-        Public Property AllowHtmlText As Boolean
     End Class
 
     Public Class PictureCaption
         Public Property Text As String = ""
-        Public Property Alignment As ContentAlignment
-        Public ReadOnly Property Appearance As New AppearanceObject()
     End Class
 End Namespace
 
@@ -333,18 +255,9 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property AutoHeight As Boolean = True
         Public Property AllowFocused As Boolean = True
-        Public Property AllowMouseWheel As Boolean = True
-        Public Property Enabled As Boolean = True
-        Public Property NullText As String = ""
         Public Property Padding As Padding
-        Public Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
-        Public Property AccessibleName As String
-        Public Property ExportMode As Object
-        Public Property DisplayFormat As New FormatInfo()
-        Public Property EditFormat As New FormatInfo()
 
         Public Property [ReadOnly] As Boolean
             Get
@@ -371,9 +284,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return _appearance
             End Get
         End Property
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
-        Public ReadOnly Property AppearanceFocused As New AppearanceObject()
-        Public ReadOnly Property AppearanceReadOnly As New AppearanceObject()
 
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initCount += 1
@@ -381,12 +291,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
             If _initCount > 0 Then _initCount -= 1
             OnPropertiesChanged()
-        End Sub
-        Public Sub BeginUpdate()
-            _initCount += 1
-        End Sub
-        Public Sub EndUpdate()
-            EndInit()
         End Sub
     End Class
 
@@ -439,19 +343,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
         Public Property AllowNullInput As DefaultBoolean = DefaultBoolean.Default
         Public Property UseReadOnlyAppearance As Boolean = True
-        Public Property CharacterCasing As CharacterCasing
-        Public Property HideSelection As Boolean = True
-        Public Property ValidateOnEnterKey As Boolean
-        Public Property AdvancedModeOptions As Object
-        Public Property ContextImageOptions As New ImageOptions()
-        Public Property Mask As New MaskProperties()
         Public Property ShowToolTipForTrimmedText As DefaultBoolean = DefaultBoolean.Default
-    End Class
-
-    Public Class MaskProperties
-        Public Property EditMask As String = ""
-        Public Property MaskType As Object
-        Public Property UseMaskAsDisplayFormat As Boolean
     End Class
 
     Public Class RepositoryItemButtonEdit
@@ -493,7 +385,6 @@ Namespace DevExpress.XtraEditors.Repository
                 OnPropertiesChanged()
             End Set
         End Property
-        Public Property ButtonsStyle As Controls.BorderStyles
         Public Property Control As Object
     End Class
 
@@ -502,9 +393,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub New()
             SetDefaultButton(New Controls.EditorButton(Controls.ButtonPredefines.Combo))
         End Sub
-        Public Property ShowDropDown As Controls.ShowDropDown
-        Public Property PopupSizeable As Boolean
-        Public Property CloseOnOuterMouseClick As Boolean = True
         Public ReadOnly Property AppearanceDropDown As New AppearanceObject()
         Public Property AllowDropDownWhenReadOnly As DefaultBoolean = DefaultBoolean.Default
     End Class
@@ -519,19 +407,11 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
         Public Property DropDownRows As Integer = 7
         Public Property AutoComplete As Boolean = True
-        Public Property Sorted As Boolean
-        Public Property CaseSensitiveSearch As Boolean
         Public Property HighlightedItemStyle As HighlightStyle
-        Public Property DropDownItemHeight As Integer
-        Public Property CycleOnDblClick As Boolean = True
-        Public Property UseCtrlScroll As Boolean
     End Class
 
     Public Class RepositoryItemImageComboBox
         Inherits RepositoryItemComboBox
-        Public Property SmallImages As Object
-        Public Property LargeImages As Object
-        Public Property GlyphAlignment As HorzAlignment
     End Class
 
     Public Class RepositoryItemMemoEdit
@@ -547,17 +427,10 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
         Public Property WordWrap As Boolean = True
-        Public Property AcceptsTab As Boolean
-        Public Property AcceptsReturn As Boolean = True
-        Public Property LinesCount As Integer
     End Class
 
     Public Class RepositoryItemSpinEdit
         Inherits RepositoryItemButtonEdit
-        Public Property MinValue As Decimal
-        Public Property MaxValue As Decimal
-        Public Property Increment As Decimal = 1D
-        Public Property IsFloatValue As Boolean = True
     End Class
 
     Public Class RepositoryItemCheckEdit
@@ -573,13 +446,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
         Public Property ContentAlignment As HorzAlignment
-        Public Property GlyphAlignment As HorzAlignment
-        Public Property CheckStyle As Object
-        Public Property AllowGrayed As Boolean
-        Public Property ValueChecked As Object = True
-        Public Property ValueUnchecked As Object = False
-        Public Property ValueGrayed As Object
-        Public Property FullFocusRect As Boolean
     End Class
 
     Public Class RepositoryItemPictureEdit
@@ -596,25 +462,14 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
         Public Property ShowMenu As Boolean = True
         Public Property ShowCameraMenuItem As Controls.CameraMenuItemVisibility
-        Public Property ShowZoomSubMenu As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowEditMenuItem As DefaultBoolean = DefaultBoolean.Default
         Public Property PictureAlignment As ContentAlignment = ContentAlignment.MiddleCenter
-        Public Property PictureStoreMode As Object
-        Public Property ZoomAccelerationFactor As Double = 1
-        Public Property NullText As String = ""
         Public Property Caption As New Controls.PictureCaption()
         Public Property ContextButtonOptions As New Controls.ContextButtonOptions()
-        Public Property CustomHeight As Integer
-        Public Property AllowScrollViaMouseDrag As Boolean
-        Public Property AllowZoomOnMouseWheel As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowScrollBars As Boolean
     End Class
 
     Public Class RepositoryItemImageEdit
         Inherits RepositoryItemPopupBase
         Public Property SizeMode As Controls.PictureSizeMode
-        Public Property ShowMenu As Boolean = True
-        Public Property PopupFormSize As Size
     End Class
 
     Public Class RepositoryItemProgressBar
@@ -640,31 +495,13 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
         Public Property ShowTitle As Boolean
-        Public Property PercentView As Boolean = True
-        Public Property [Step] As Integer = 10
-        Public Property StartColor As Color
-        Public Property EndColor As Color
-        Public Property ProgressViewStyle As Object
-        Public Property ProgressKind As Object
-        Public Property FlowAnimationEnabled As Boolean
-    End Class
-
-    Public Class RepositoryItemMarqueeProgressBar
-        Inherits RepositoryItemProgressBar
-        Public Property MarqueeAnimationSpeed As Integer = 100
-        Public Property Stopped As Boolean
     End Class
 
     ''' <summary>One label of a track bar.</summary>
     Public Class TrackBarLabel
         Public Property Label As String = ""
         Public Property Value As Integer
-        Public Property Visible As Boolean = True
         Public Sub New()
-        End Sub
-        Public Sub New(label As String, value As Integer)
-            Me.Label = label
-            Me.Value = value
         End Sub
     End Class
 
@@ -704,39 +541,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property ShowLabels As Boolean
         Public ReadOnly Property LabelAppearance As New AppearanceObject()
         Public Property TickFrequency As Integer = 1
-        Public Property SmallChange As Integer = 1
-        Public Property LargeChange As Integer = 5
-        Public Property TickStyle As TickStyle = TickStyle.BottomRight
-        Public Property Orientation As Orientation
-        Public Property HighlightSelectedRange As Boolean
-    End Class
-
-    Public Class RepositoryItemHyperLinkEdit
-        Inherits RepositoryItemButtonEdit
-        Public Property Caption As String = ""
-        Public Property SingleClick As Boolean
-    End Class
-
-    Public Class RepositoryItemDateEdit
-        Inherits RepositoryItemPopupBase
-    End Class
-
-    Public Class RepositoryItemLookUpEdit
-        Inherits RepositoryItemPopupBase
-        Public Property DataSource As Object
-        Public Property DisplayMember As String = ""
-        Public Property ValueMember As String = ""
-    End Class
-
-    Public Class RepositoryItemToggleSwitch
-        Inherits RepositoryItemCheckEdit
-        Public Property OnText As String = ""
-        Public Property OffText As String = ""
-        Public Property ShowText As Boolean = True
-    End Class
-
-    Public Class RepositoryItemColorEdit
-        Inherits RepositoryItemPopupBase
     End Class
 End Namespace
 
