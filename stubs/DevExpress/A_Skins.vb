@@ -1,16 +1,7 @@
 ' Stand-in for the DevExpress controls: look and feel, skins and palettes. Skin and palette names
 ' the code sets are remembered and read back; nothing is painted differently.
-Imports System.ComponentModel
 
 Namespace DevExpress.LookAndFeel
-
-    Public Enum LookAndFeelStyle
-        Flat = 0
-        UltraFlat = 1
-        Style3D = 2
-        Office2003 = 3
-        Skin = 4
-    End Enum
 
     ''' <summary>A skin name; converts to and from String.</summary>
     Public NotInheritable Class SkinStyle
@@ -30,14 +21,9 @@ Namespace DevExpress.LookAndFeel
         Public Shared ReadOnly DevExpressDark As New SkinStyle("DevExpress Dark Style")
         Public Shared ReadOnly Office2013 As New SkinStyle("Office 2013")
         Public Shared ReadOnly Office2016Colorful As New SkinStyle("Office 2016 Colorful")
-        Public Shared ReadOnly Office2019Colorful As New SkinStyle("Office 2019 Colorful")
         Public Shared ReadOnly VisualStudio2013Blue As New SkinStyle("Visual Studio 2013 Blue")
         Public Shared ReadOnly VisualStudio2013Dark As New SkinStyle("Visual Studio 2013 Dark")
-        Public Shared ReadOnly VisualStudio2013Light As New SkinStyle("Visual Studio 2013 Light")
         Public Shared ReadOnly Bezier As New SkinStyle("The Bezier")
-        Public Shared ReadOnly Basic As New SkinStyle("Basic")
-        Public Shared ReadOnly WXI As New SkinStyle("WXI")
-        Public Shared ReadOnly NightForest As New SkinStyle("NightForest")
 
         ''' <summary>The skin names offered in skin menus.</summary>
         Public Shared Function KnownNames() As String()
@@ -62,8 +48,6 @@ Namespace DevExpress.LookAndFeel
         Private _skinName As String = ""
         Private _palette As String = ""
 
-        Public Event StyleChanged As EventHandler
-
         Public Shared ReadOnly Property [Default] As UserLookAndFeel
             Get
                 Return _default
@@ -76,7 +60,6 @@ Namespace DevExpress.LookAndFeel
             End Get
             Set(value As String)
                 _skinName = If(value, "")
-                RaiseEvent StyleChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -86,21 +69,10 @@ Namespace DevExpress.LookAndFeel
             End Get
             Set(value As String)
                 _palette = If(value, "")
-                RaiseEvent StyleChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
-        Public ReadOnly Property ActiveSkinName As String
-            Get
-                Return _skinName
-            End Get
-        End Property
-
         Public Property UseDefaultLookAndFeel As Boolean = True
-        Public Property UseWindowsXPTheme As Boolean
-        Public Property Style As LookAndFeelStyle = LookAndFeelStyle.Skin
-        Public Property SkinMaskColor As Color
-        Public Property SkinMaskColor2 As Color
 
         Public Sub SetSkinStyle(skin As SkinStyle)
             SkinName = If(skin Is Nothing, "", skin.Name)
@@ -116,29 +88,9 @@ Namespace DevExpress.LookAndFeel
             _palette = If(palette, "")
             Me.SkinName = skinName
         End Sub
-        Public Sub SetDefaultStyle()
-            SkinName = "DevExpress Style"
-        End Sub
-        Public Sub SetFlatStyle()
-            Style = LookAndFeelStyle.Flat
-        End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
-    End Class
-
-    Public Class DefaultLookAndFeel
-        Inherits Component
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-        Public ReadOnly Property LookAndFeel As UserLookAndFeel
-            Get
-                Return UserLookAndFeel.Default
-            End Get
-        End Property
     End Class
 End Namespace
 
@@ -146,19 +98,7 @@ Namespace DevExpress.Skins
     Public NotInheritable Class SkinManager
         Private Sub New()
         End Sub
-        Private Shared _formSkins As Boolean
         Public Shared Sub EnableFormSkins()
-            _formSkins = True
-        End Sub
-        Public Shared Sub DisableFormSkins()
-            _formSkins = False
-        End Sub
-        Public Shared ReadOnly Property FormSkinsEnabled As Boolean
-            Get
-                Return _formSkins
-            End Get
-        End Property
-        Public Shared Sub EnableMdiFormSkins()
         End Sub
     End Class
 End Namespace
@@ -167,15 +107,8 @@ Namespace DevExpress.UserSkins
     Public NotInheritable Class BonusSkins
         Private Sub New()
         End Sub
-        Private Shared _registered As Boolean
         Public Shared Sub Register()
-            _registered = True
         End Sub
-        Public Shared ReadOnly Property Registered As Boolean
-            Get
-                Return _registered
-            End Get
-        End Property
     End Class
 End Namespace
 

@@ -18,75 +18,39 @@ Namespace DevExpress.Utils
     End Enum
 
     Public Enum VertAlignment
-        [Default] = 0
         Top = 1
         Center = 2
         Bottom = 3
     End Enum
 
     Public Enum WordWrap
-        [Default] = 0
         Wrap = 1
         NoWrap = 2
     End Enum
 
     Public Enum Trimming
-        [Default] = 0
         None = 1
-        Character = 2
-        Word = 3
         EllipsisCharacter = 4
         EllipsisWord = 5
         EllipsisPath = 6
     End Enum
 
-    Public Enum HKeyPrefix
-        [Default] = 0
-        None = 1
-        Show = 2
-        Hide = 3
-    End Enum
-
     Public Enum Locations
-        [Default] = 0
-        Top = 1
-        Bottom = 2
         Left = 3
         Right = 4
     End Enum
 
     Public Enum AnchorAlignment
-        [Default] = 0
-        Near = 1
-        Center = 2
         Far = 3
     End Enum
 
     Public Enum FormatType
-        None = 0
-        Numeric = 1
-        DateTime = 2
         Custom = 3
     End Enum
 
     Public Enum ImageContentAnimationType
         None = 0
-        Expand = 1
-        Fade = 2
-        Push = 3
         SegmentedFade = 4
-        Slide = 5
-    End Enum
-
-    Public Enum ToolTipIconType
-        None = 0
-        Application = 1
-        Asterisk = 2
-        [Error] = 3
-        Exclamation = 4
-        Information = 5
-        Question = 6
-        Warning = 7
     End Enum
 
     ''' <summary>Text layout settings of an appearance.</summary>
@@ -131,7 +95,6 @@ Namespace DevExpress.Utils
                 _t = value
             End Set
         End Property
-        Public Property HotkeyPrefix As HKeyPrefix
 
         ''' <summary>The horizontal alignment as a WinForms ContentAlignment (with the vertical one).</summary>
         Public Function ToContentAlignment() As ContentAlignment
@@ -154,9 +117,7 @@ Namespace DevExpress.Utils
         Public Property UseFont As Boolean
         Public Property UseForeColor As Boolean
         Public Property UseBackColor As Boolean
-        Public Property UseBorderColor As Boolean
         Public Property UseTextOptions As Boolean
-        Public Property UseImage As Boolean
     End Class
 
     ''' <summary>Font, colours and text options; owners listen to Changed and apply what WinForms can show.</summary>
@@ -204,12 +165,6 @@ Namespace DevExpress.Utils
                 RaiseChanged()
             End Set
         End Property
-        Public Property BackColor2 As Color
-        Public Property BorderColor As Color
-        Public Property Image As Image
-        Public Property GradientMode As System.Drawing.Drawing2D.LinearGradientMode
-        Public Property FontSizeDelta As Integer
-        Public Property FontStyleDelta As FontStyle
 
         Public ReadOnly Property TextOptions As TextOptions
             Get
@@ -234,14 +189,6 @@ Namespace DevExpress.Utils
                 End Try
             End If
         End Sub
-
-        Public Sub Assign(other As AppearanceObject)
-            If other Is Nothing Then Return
-            _font = other.Font
-            _fore = other.ForeColor
-            _back = other.BackColor
-            RaiseChanged()
-        End Sub
     End Class
 
     ''' <summary>Appearances of an item in its states.</summary>
@@ -250,8 +197,6 @@ Namespace DevExpress.Utils
         Public ReadOnly Property Hovered As New AppearanceObject()
         Public ReadOnly Property Pressed As New AppearanceObject()
         Public ReadOnly Property Disabled As New AppearanceObject()
-        Public ReadOnly Property Focused As New AppearanceObject()
-        Public ReadOnly Property Selected As New AppearanceObject()
     End Class
 
     ''' <summary>Image settings shared by buttons, labels and bar items.</summary>
@@ -268,30 +213,17 @@ Namespace DevExpress.Utils
             End Set
         End Property
         Public Property LargeImage As Image
-        Public Property SvgImage As Object
-        Public Property SvgImageSize As Size
         Public Property ImageIndex As Integer = -1
-        Public Property LargeImageIndex As Integer = -1
-        Public Property Images As Object
-        Public Property ImageList As Object
         Public Property Alignment As Object
-        Public Property ImageAlignment As Object
-        Public Property ImageScaleMode As Object
-        Public Property ImageSize As Size
         Public Property ImageToTextAlignment As Object
-        Public Property ImageToTextIndent As Integer
         Public Property Location As Object
         Public Property AllowGlyphSkinning As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     ''' <summary>One line of a SuperToolTip.</summary>
     Public Class BaseToolTipItem
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public Property Text As String = ""
-        Public Property Image As Image
-        Public Property LeftIndent As Integer
-        Public Property AllowHtmlText As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     Public Class ToolTipItem
@@ -302,32 +234,13 @@ Namespace DevExpress.Utils
         Inherits BaseToolTipItem
     End Class
 
-    Public Class ToolTipSeparatorItem
-        Inherits BaseToolTipItem
-    End Class
-
     Public Class ToolTipItemCollection
         Inherits System.Collections.ObjectModel.Collection(Of BaseToolTipItem)
-        Public Overloads Function Add(text As String) As ToolTipItem
-            Dim t As New ToolTipItem()
-            t.Text = text
-            MyBase.Add(t)
-            Return t
-        End Function
-        Public Function AddTitle(text As String) As ToolTipTitleItem
-            Dim t As New ToolTipTitleItem()
-            t.Text = text
-            MyBase.Add(t)
-            Return t
-        End Function
     End Class
 
     ''' <summary>A tool tip made of items; its text is the items' text joined by lines.</summary>
     Public Class SuperToolTip
         Public ReadOnly Property Items As New ToolTipItemCollection()
-        Public Property FixedTooltipWidth As Boolean
-        Public Property MaxWidth As Integer
-        Public Property AllowHtmlText As DefaultBoolean = DefaultBoolean.Default
 
         Public Overrides Function ToString() As String
             Return String.Join(Environment.NewLine, Items.Select(Function(i) i.Text).Where(Function(s) Not String.IsNullOrEmpty(s)))
@@ -342,15 +255,7 @@ Namespace DevExpress.Utils
             If container IsNot Nothing Then container.Add(Me)
         End Sub
         Public Property AutoPopDelay As Integer = 5000
-        Public Property InitialDelay As Integer = 500
-        Public Property ReshowDelay As Integer = 100
         Public Property CloseOnClick As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowHtmlText As Boolean
-        Public Property Rounded As Boolean
-        Public Property ShowBeak As Boolean
-        Public Property ToolTipType As Object
-        Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearanceTitle As New AppearanceObject()
     End Class
 
     ''' <summary>A link clicked in an HTML-formatted label.</summary>
@@ -369,48 +274,19 @@ Namespace DevExpress.Utils
 
     Public Delegate Sub HyperlinkClickEventHandler(sender As Object, e As HyperlinkClickEventArgs)
 
-    Public Class ImageCollection
-        Inherits Component
-        Implements ISupportInitialize
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-        Public ReadOnly Property Images As New List(Of Image)()
-        Public Property ImageSize As Size = New Size(16, 16)
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
-    End Class
-
 End Namespace
 
 Namespace DevExpress.Utils.Drawing
     Public Enum ItemHorizontalAlignment
-        [Default] = 0
-        Left = 1
         Center = 2
-        Right = 3
-        Stretch = 4
     End Enum
 
     Public Enum ItemVerticalAlignment
-        [Default] = 0
-        Top = 1
         Center = 2
-        Bottom = 3
-        Stretch = 4
     End Enum
 
     Public Enum ImageLayoutMode
-        [Default] = 0
-        Stretch = 1
         ZoomInside = 2
-        ZoomOutside = 3
-        Squeeze = 4
-        MiddleCenter = 5
     End Enum
 
     ''' <summary>Named by an Imports line only.</summary>
@@ -420,15 +296,7 @@ End Namespace
 
 Namespace DevExpress.Utils.Animation
     Public Enum Transitions
-        Fade = 0
         Slide = 1
-        Push = 2
-        Shape = 3
-        Dissolve = 4
-        Cover = 5
-        Clock = 6
-        Comb = 7
-        SlideFade = 8
     End Enum
 End Namespace
 
@@ -449,40 +317,21 @@ Namespace DevExpress.Utils.Behaviors
 End Namespace
 
 Namespace DevExpress.Utils.Svg
-    Public Class SvgImage
-    End Class
 End Namespace
 
 Namespace DevExpress.Utils.Menu
-    Public Class DXMenuItem
-        Public Property Caption As String = ""
-    End Class
 End Namespace
 
 Namespace DevExpress.Utils.Win
-    Public Interface IPopupControl
-    End Interface
 End Namespace
 
 Namespace DevExpress.Utils.Extensions
-    Public Module ControlExtensions
-    End Module
 End Namespace
 
 Namespace DevExpress.Data
     Public Enum ColumnSortOrder
-        None = 0
         Ascending = 1
         Descending = 2
-    End Enum
-    Public Enum UnboundColumnType
-        Bound = 0
-        [Integer] = 1
-        [Decimal] = 2
-        DateTime = 3
-        [String] = 4
-        [Boolean] = 5
-        [Object] = 6
     End Enum
 End Namespace
 
