@@ -10,9 +10,6 @@ Namespace DevExpress.XtraLayout.Utils
 
     ''' <summary>Item padding or spacing (left, right, top, bottom).</summary>
     Public Structure Padding
-        Public Sub New(all As Integer)
-            Left = all : Right = all : Top = all : Bottom = all
-        End Sub
         Public Sub New(left As Integer, right As Integer, top As Integer, bottom As Integer)
             Me.Left = left : Me.Right = right : Me.Top = top : Me.Bottom = bottom
         End Sub
@@ -20,38 +17,16 @@ Namespace DevExpress.XtraLayout.Utils
         Public Property Right As Integer
         Public Property Top As Integer
         Public Property Bottom As Integer
-        Public Property All As Integer
-            Get
-                Return If(Left = Right AndAlso Left = Top AndAlso Left = Bottom, Left, -1)
-            End Get
-            Set(value As Integer)
-                Left = value : Right = value : Top = value : Bottom = value
-            End Set
-        End Property
-        Public Shared ReadOnly Property Empty As Padding
-            Get
-                Return New Padding(0)
-            End Get
-        End Property
     End Structure
 
     Public Enum LayoutType
         Horizontal
-        Vertical
-    End Enum
-
-    Public Enum LayoutVisibility
-        Always
-        Never
-        OnlyInCustomization
-        OnlyInRuntime
     End Enum
 End Namespace
 
 Namespace DevExpress.XtraLayout
 
     Public Enum SizeConstraintsType
-        [Default]
         SupportHorzAlignment
         Custom
     End Enum
@@ -83,7 +58,6 @@ Namespace DevExpress.XtraLayout
             End Get
             Set(value As LayoutControlGroup)
                 _root = value
-                If value IsNot Nothing Then value.Owner = Me
                 Invalidate()
             End Set
         End Property
@@ -160,15 +134,6 @@ Namespace DevExpress.XtraLayout
                    End Function
         End Function
 
-        Public Sub BeginUpdate()
-            SuspendLayout()
-        End Sub
-
-        Public Sub EndUpdate()
-            ResumeLayout()
-            Invalidate()
-        End Sub
-
         Public Function GetItemByControl(c As Control) As LayoutControlItem
             If _root Is Nothing Then Return Nothing
             Return _root.FindItem(c)
@@ -216,7 +181,6 @@ Namespace DevExpress.XtraLayout
         Public Property Text As String = ""
         Public Property TextVisible As Boolean = True
         Public Property TextSize As Size
-        Public Property TextLocation As Object
         Public Property Location As Point
         Public Property Size As Size
         Public Property Padding As Utils.Padding
@@ -224,27 +188,7 @@ Namespace DevExpress.XtraLayout
         Public Property AllowHotTrack As Boolean = True
         Public Property Tag As Object
         Public Property ShowInCustomizationForm As Boolean = True
-        Public Property Visibility As Utils.LayoutVisibility
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject()
-        Friend Parent As LayoutControlGroup
-
-        Public Property Width As Integer
-            Get
-                Return Size.Width
-            End Get
-            Set(value As Integer)
-                Size = New Size(value, Size.Height)
-            End Set
-        End Property
-
-        Public Property Height As Integer
-            Get
-                Return Size.Height
-            End Get
-            Set(value As Integer)
-                Size = New Size(Size.Width, value)
-            End Set
-        End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -281,22 +225,11 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutGroupItemCollection
         Inherits System.Collections.ObjectModel.Collection(Of BaseLayoutItem)
 
-        Private ReadOnly _owner As LayoutControlGroup
-
-        Public Sub New(owner As LayoutControlGroup)
-            _owner = owner
-        End Sub
-
         Public Sub AddRange(items As BaseLayoutItem())
             If items Is Nothing Then Return
             For Each i In items
                 If i IsNot Nothing Then Add(i)
             Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As BaseLayoutItem)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Parent = _owner
         End Sub
     End Class
 
@@ -304,30 +237,17 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutControlGroup
         Inherits BaseLayoutItem
 
-        Private ReadOnly _items As LayoutGroupItemCollection
-        Friend Owner As LayoutControl
-
-        Public Sub New()
-            _items = New LayoutGroupItemCollection(Me)
-        End Sub
-
-        Public ReadOnly Property Items As LayoutGroupItemCollection
-            Get
-                Return _items
-            End Get
-        End Property
+        Public ReadOnly Property Items As New LayoutGroupItemCollection()
 
         Public ReadOnly Property AppearanceGroup As New AppearanceObject()
         Public Property DefaultLayoutType As Utils.LayoutType
         Public Property EnableIndentsWithoutBorders As DefaultBoolean = DefaultBoolean.Default
         Public Property ExpandButtonVisible As Boolean
-        Public Property Expanded As Boolean = True
         Public Property GroupBordersVisible As Boolean = True
         Public Property ShowTabPageCloseButton As Boolean
-        Public Property LayoutMode As Object
 
         Friend Function FindItem(c As Control) As LayoutControlItem
-            For Each it In _items
+            For Each it In Items
                 Dim li = TryCast(it, LayoutControlItem)
                 If li IsNot Nothing AndAlso li.Control Is c Then Return li
                 Dim g = TryCast(it, LayoutControlGroup)
@@ -342,7 +262,7 @@ Namespace DevExpress.XtraLayout
         ''' <summary>The union of the bounds of the visible controls in the group.</summary>
         Friend Function ControlBounds() As Rectangle
             Dim r = Rectangle.Empty
-            For Each it In _items
+            For Each it In Items
                 Dim b = Rectangle.Empty
                 Dim li = TryCast(it, LayoutControlItem)
                 If li IsNot Nothing AndAlso li.Control IsNot Nothing AndAlso li.Control.Visible Then b = li.Control.Bounds
