@@ -525,6 +525,10 @@ Partial Public Class FormVanilla
             AppHelpers.InvokeOnControl(AltCardImage, Sub()
                                                          AltCardImage.Image = If(AltCardImagePath Is Nothing, My.Resources.Imagenn0, RutasIconos.IconoPeque(AltCardImagePath))
                                                      End Sub)
+            ' The main window loads a selected card's picture from the path in its Tag.
+            AppHelpers.InvokeOnControl(AltCardImage, Sub()
+                                                         AltCardImage.Tag = AltCardImagePath
+                                                     End Sub)
             AppHelpers.InvokeOnControl(AltCardImage, Sub()
                                                          AltCardImage.Visible = True
                                                      End Sub)

@@ -96,7 +96,7 @@ Module MinecraftVersionLoader
                     Dim obj As ViewModelFactory.Vanilla = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.Vanilla)(array)
                     ' If o has no selection, ToString throws and the message ends up in
                     ' ErrorMessage.
-                    o.SelectedItem.ToString()
+                    Dim tv As String = o.SelectedItem.ToString()
                     ' The channels are told apart by position (release, second channel, all), since
                     ' each form words its items in its own way.
                     If o.SelectedIndex = 0 Then

@@ -102,6 +102,9 @@ Public Class FormVanillaTests
         Assert.True(etiqueta.Visible)
         Assert.True(Programa.Principal().XtraScrollableControl1.Controls("b_p" & n).Visible)
         Assert.NotEqual(n, AppHelpers.FindFreeFolderIndex())
+        ' The card carries the platform's default icon from the library: a click shows it in the side panel.
+        Programa.Clic(Programa.Principal().XtraScrollableControl1.Controls("b_p" & n))
+        Assert.True(Programa.Esperar(Function() Programa.Principal().SeleccionNombre.Text = "Mi Vanilla"))
     End Sub
 
     <Fact>

@@ -40,6 +40,11 @@ Public Module Programa
             Environment.SetEnvironmentVariable("appdata", Carpeta & "appdata")
             Environment.SetEnvironmentVariable("localappdata", Carpeta & "localappdata")
             ValmeLio.Form1.UbicacionActualApp = Carpeta
+            ' The program's folder holds the icon library the build ships.
+            Directory.CreateDirectory(Carpeta & "images/icon")
+            For Each icono In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "images", "icon"))
+                File.Copy(icono, Carpeta & "images/icon/" & Path.GetFileName(icono))
+            Next
             Cerrador = New System.Windows.Forms.Timer() With {.Interval = 200}
             AddHandler Cerrador.Tick, AddressOf CerrarDialogos
             Cerrador.Start()
