@@ -7,6 +7,17 @@ Imports ValmeLio
 ''' window selects, the selection set as a click on icon N sets it, then FormOpInsta on a tab.
 ''' </summary>
 Public Class FormOpInstaTests
+    Implements IDisposable
+
+    ' The slots a test made: freed after it, as the install tests need free slots within the 20.
+    Private Shared ReadOnly Hechas As New List(Of String)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each dir As String In Hechas
+            If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Next
+        Hechas.Clear()
+    End Sub
 
     Private Shared Function Oculto(id As Integer) As String
         Return StringResolver.GetString(id)
@@ -20,6 +31,7 @@ Public Class FormOpInstaTests
         For Each dir As String In {inst, datos}
             If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Next
+        Hechas.AddRange({inst, datos})
         Directory.CreateDirectory(inst & "\.minecraft\mods")
         Directory.CreateDirectory(datos)
         Directory.CreateDirectory(app & "\images\icon")
