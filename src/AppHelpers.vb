@@ -174,20 +174,11 @@ Module AppHelpers
     End Function
 
     ''' <summary>
-    ''' Every piece of the text between a start mark and the next end mark.
+    ''' Every piece of the text between a start mark and the next end mark: the mod browser's
+    ''' GetTagContents.
     ''' </summary>
     Public Function SplitBetween(Source As String, startTag As String, endTag As String) As List(Of String)
-        Dim index As Integer, result = New List(Of String)()
-        index = Source.IndexOf(startTag) + startTag.Length
-
-        Do Until index = startTag.Length - 1
-            ' If the last start tag has no end tag after it, the length is negative and Substring
-            ' throws.
-            result.Add(Source.Substring(index, Source.IndexOf(endTag, index) - index))
-            index = Source.IndexOf(startTag, index) + startTag.Length
-        Loop
-
-        Return result
+        Return FormModManager.GetTagContents(Source, startTag, endTag)
     End Function
 
     ''' <summary>

@@ -438,7 +438,7 @@ Partial Public Class FormModManager
     ''' then "y". When startTag is not found, IndexOf gives -1, so index becomes startTag.Length - 1
     ''' and the loop ends. A source without startTag yields an empty list.
     ''' </summary>
-    Private Function GetTagContents(Source As String, startTag As String, endTag As String) As List(Of String)
+    Friend Shared Function GetTagContents(Source As String, startTag As String, endTag As String) As List(Of String)
         Dim index As Integer, result = New List(Of String)()
         index = Source.IndexOf(startTag) + startTag.Length
 
