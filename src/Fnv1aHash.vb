@@ -4,7 +4,7 @@ Friend NotInheritable Class Fnv1aHash
         ' Hashes UTF-16 code units; Nothing and empty input both return 2166136261.
         If s IsNot Nothing Then
             For i As Integer = 0 To s.Length - 1
-                hash = (CUInt(AscW(s(i))) Xor hash) * 16777619UI
+                hash = CUInt((CULng(CUInt(AscW(s(i))) Xor hash) * 16777619UL) And &HFFFFFFFFUL)
             Next
         End If
         Return hash
