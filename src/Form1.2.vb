@@ -192,6 +192,7 @@ Partial Public Class Form1
             End Select
 
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -201,6 +202,10 @@ Partial Public Class Form1
     ''' LauncherIntento 2 means the check after a download, which only reports the result.
     ''' </summary>
     Private Sub BackgroundLauncherJson2_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundLauncherJson2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            AppHelpers.ShowMessageBox("Error actualizando los lanzadores" + vbNewLine + e.Error.Message, "Error al actualizar", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            LauncherList.Clear()
+        End If
         Select Case LauncherIntento
             Case 1
                 Try
