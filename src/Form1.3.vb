@@ -279,6 +279,7 @@ Partial Public Class Form1
 
                 ' CancelAsync only asks the worker to stop and does not wait for it.
                 If BackgroundPlay.IsBusy Then BackgroundPlay.CancelAsync()
+                Do While BackgroundPlay.IsBusy : Application.DoEvents() : Loop
 
                 BackgroundPlay.RunWorkerAsync()
 
@@ -375,10 +376,10 @@ Partial Public Class Form1
                                                                ToolStripButton1.Enabled = False
 
                                                            End Sub))
-            ' If the earlier run has not finished stopping, RunWorkerAsync throws and the Catch
-            ' discards this click. The button then stays disabled until Cuadricula enables it
+            ' If the earlier run has not finished stopping, this waits for it before starting
             ' again.
             If BackgroundWorker1.IsBusy Then BackgroundWorker1.CancelAsync()
+            Do While BackgroundWorker1.IsBusy : Application.DoEvents() : Loop
             BackgroundWorker1.RunWorkerAsync()
 
         Catch
@@ -486,6 +487,7 @@ Partial Public Class Form1
             Vista = "Cuadricula"
             LauncherConfig.IsLoading = True
             If BackgroundVista.IsBusy Then BackgroundVista.CancelAsync()
+            Do While BackgroundVista.IsBusy : Application.DoEvents() : Loop
             BackgroundVista.RunWorkerAsync()
 
         Catch ex As Exception
@@ -531,6 +533,7 @@ Partial Public Class Form1
             Me.Size = New Size(622, 527)
 
             If BackgroundWorker1.IsBusy Then BackgroundWorker1.CancelAsync()
+            Do While BackgroundWorker1.IsBusy : Application.DoEvents() : Loop
             BackgroundWorker1.RunWorkerAsync()
 
         Catch ex As Exception
