@@ -124,8 +124,9 @@ Partial Public Class Form1
                     Else
                         If Me.BackgroundLauncherJson.IsBusy Then
                             Me.BackgroundLauncherJson.CancelAsync()
+                        Else
+                            Me.BackgroundLauncherJson.RunWorkerAsync()
                         End If
-                        Me.BackgroundLauncherJson.RunWorkerAsync()
                     End If
                 End If
             End If
