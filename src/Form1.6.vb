@@ -99,8 +99,9 @@ Partial Public Class Form1
                     ' handler returns. Nothing is launched or recorded.
                     If BackgroundLauncherJson.IsBusy Then
                         BackgroundLauncherJson.CancelAsync()
+                    Else
+                        BackgroundLauncherJson.RunWorkerAsync()
                     End If
-                    BackgroundLauncherJson.RunWorkerAsync()
                     AppHelpers.ShowMessageBox(StringResolver.GetString(1216413664), StringResolver.GetString(1216401808), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return
                 End If
@@ -129,8 +130,9 @@ Partial Public Class Form1
                 Else
                     If BackgroundLauncherJson.IsBusy Then
                         BackgroundLauncherJson.CancelAsync()
+                    Else
+                        BackgroundLauncherJson.RunWorkerAsync()
                     End If
-                    BackgroundLauncherJson.RunWorkerAsync()
                     AppHelpers.ShowMessageBox(StringResolver.GetString(1216413664), StringResolver.GetString(1216401808), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return
                 End If
@@ -154,8 +156,9 @@ Partial Public Class Form1
                 Else
                     If BackgroundLauncherJson.IsBusy Then
                         BackgroundLauncherJson.CancelAsync()
+                    Else
+                        BackgroundLauncherJson.RunWorkerAsync()
                     End If
-                    BackgroundLauncherJson.RunWorkerAsync()
                     AppHelpers.ShowMessageBox(StringResolver.GetString(1216413664), StringResolver.GetString(1216401808), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return
                 End If
@@ -179,8 +182,9 @@ Partial Public Class Form1
                 Else
                     If BackgroundLauncherJson.IsBusy Then
                         BackgroundLauncherJson.CancelAsync()
+                    Else
+                        BackgroundLauncherJson.RunWorkerAsync()
                     End If
-                    BackgroundLauncherJson.RunWorkerAsync()
                     AppHelpers.ShowMessageBox(StringResolver.GetString(1216413664), StringResolver.GetString(1216401808), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return
                 End If
@@ -271,6 +275,7 @@ Partial Public Class Form1
         AppState.LastSetting = Nothing
         ' When several files are dropped, only the last path is kept in LastSetting.
         Dim filepath() As String = e.Data.GetData(DataFormats.FileDrop)
+        If filepath Is Nothing Then Return
         Dim path As String
         For Each path In filepath
             AppState.LastSetting = path

@@ -319,5 +319,8 @@ Public Class ModpacksTests
         Assert.Equal("Copia de seguridad " & n, Info(n).Nombre)
         Assert.True(ventana.XtraScrollableControl1.Controls("b_p" & n).Visible)
         Assert.Equal("Copia de seguridad " & n, ventana.XtraScrollableControl1.Controls("l_p" & n).Text)
+
+        ' Dropped text carries no file list: nothing is opened.
+        Programa.Llamar(ventana, "XtraScrollableControl1_DragDrop", ventana.XtraScrollableControl1, New DragEventArgs(New DataObject(DataFormats.Text, "texto"), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 End Class
