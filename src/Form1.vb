@@ -207,7 +207,7 @@ Partial Public Class Form1
 
         'Saved skin name and palette
         If (My.Settings.ApplicationSkinName IsNot Nothing) AndAlso (My.Settings.ApplicationSkinName <> String.Empty) Then
-            If (My.Settings.ApplicationSkinName = SkinStyle.Office2013) OrElse (My.Settings.ApplicationSkinName = SkinStyle.VisualStudio2013Blue) OrElse (My.Settings.ApplicationSkinName = SkinStyle.VisualStudio2013Dark) OrElse (My.Settings.ApplicationSkinName = SkinStyle.Bezier) _
+            If ((My.Settings.ApplicationSkinName = SkinStyle.Office2013) OrElse (My.Settings.ApplicationSkinName = SkinStyle.VisualStudio2013Blue) OrElse (My.Settings.ApplicationSkinName = SkinStyle.VisualStudio2013Dark) OrElse (My.Settings.ApplicationSkinName = SkinStyle.Bezier)) _
                 AndAlso My.Settings.Palette IsNot Nothing AndAlso My.Settings.Palette <> String.Empty Then
                 UserLookAndFeel.Default.SetSkinStyle(My.Settings.ApplicationSkinName, My.Settings.Palette)
 
