@@ -12,8 +12,9 @@ Partial Public Class FormAjustes
         ' CancelAsync does not wait for the worker to stop; it only requests it.
         If BackgroundGuardar.IsBusy Then
             BackgroundGuardar.CancelAsync()
+        Else
+            BackgroundGuardar.RunWorkerAsync()
         End If
-        BackgroundGuardar.RunWorkerAsync()
     End Sub
 
     Private Sub BackgroundGuardar_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundGuardar.DoWork
@@ -378,13 +379,20 @@ Partial Public Class FormAjustes
                                                         End Sub)
         Else
 
-            ' The request is made inside the delegate given to InvokeOnControl, so it runs
-            ' wherever that delegate runs. A bad URL or a failed download throws outside the Try
+            ' The request is made on this worker thread, and only the finished image is set
+            ' through InvokeOnControl. A bad URL or a failed download throws outside the Try
             ' and does not reset the settings.
             If AppHelpers.IsOnline = True Then
+                Dim imagenUsuario As Image
+                Using respuesta = WebRequest.Create(Form1.code5).GetResponse()
+                    Dim copia As New IO.MemoryStream()
+                    respuesta.GetResponseStream().CopyTo(copia)
+                    copia.Position = 0
+                    imagenUsuario = Image.FromStream(copia)
+                End Using
                 AppHelpers.InvokeOnControl(PictureIconUser, Sub()
 
-                                                                PictureIconUser.Image = Image.FromStream(WebRequest.Create(Form1.code5).GetResponse().GetResponseStream)
+                                                                PictureIconUser.Image = imagenUsuario
 
                                                             End Sub)
             Else
@@ -440,6 +448,8 @@ Partial Public Class FormAjustes
 
 
 
+    Private RelanzarSeleccion As Boolean
+
     ''' <summary>
     ''' Runs both on a new launcher selection and when BackstageViewTabItem2 is pressed, so opening
     ''' that tab refreshes the description and image.
@@ -447,9 +457,11 @@ Partial Public Class FormAjustes
     Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged, BackstageViewTabItem2.ItemPressed
         If BackgroundSelectLauncher.IsBusy Then
             BackgroundSelectLauncher.CancelAsync()
+            RelanzarSeleccion = True
+            Return
         End If
-        ' CancelAsync only sets a request flag, so the worker may still be busy here;
-        ' RunWorkerAsync then throws, and the empty Catch drops that request.
+        ' CancelAsync only sets a request flag, so a busy worker is started again from its
+        ' completed handler instead of here.
         Try
             BackgroundSelectLauncher.RunWorkerAsync()
         Catch
@@ -629,6 +641,10 @@ Partial Public Class FormAjustes
     End Sub
 
     Private Sub BackgroundSelectLauncher_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundSelectLauncher.RunWorkerCompleted
+        If RelanzarSeleccion Then
+            RelanzarSeleccion = False
+            BackgroundSelectLauncher.RunWorkerAsync()
+        End If
 
     End Sub
 
