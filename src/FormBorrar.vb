@@ -90,6 +90,7 @@ Public Class FormBorrar
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         If Form1.BackgroundWorker1.IsBusy Then Form1.BackgroundWorker1.CancelAsync()
+        Do While Form1.BackgroundWorker1.IsBusy : Application.DoEvents() : Loop
         Form1.BackgroundWorker1.RunWorkerAsync()
 
         AppHelpers.InvokeOnControl(PictureEdit1, Sub() PictureEdit1.Visible = False)
