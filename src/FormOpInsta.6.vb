@@ -199,8 +199,18 @@ Partial Public Class FormOpInsta
         AppHelpers.InvokeOnControl(BotonDev, Sub() BotonDev.Enabled = True)
         If BackgroundWorker2.IsBusy Then
             BackgroundWorker2.CancelAsync()
+            RemoveHandler BackgroundWorker2.RunWorkerCompleted, AddressOf ReiniciarWorker2
+            AddHandler BackgroundWorker2.RunWorkerCompleted, AddressOf ReiniciarWorker2
+        Else
+            BackgroundWorker2.RunWorkerAsync()
         End If
-        BackgroundWorker2.RunWorkerAsync()
+    End Sub
+
+    Private Sub ReiniciarWorker2(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        RemoveHandler BackgroundWorker2.RunWorkerCompleted, AddressOf ReiniciarWorker2
+        If Not BackgroundWorker2.IsBusy Then
+            BackgroundWorker2.RunWorkerAsync()
+        End If
     End Sub
 
     Private Function RutaDentroDe(ByVal carpeta As String, ByVal ruta As String) As Boolean
@@ -323,11 +333,14 @@ Partial Public Class FormOpInsta
         requestWriter.Write(postData)
         requestWriter.Close()
 
-        Dim responseStream As Stream = request.GetResponse().GetResponseStream()
-        Dim responseReader As StreamReader = New StreamReader(responseStream)
-
-        'Handle the response from Imgur
-        Dim jsonResponse As String = responseReader.ReadToEnd()
+        Dim jsonResponse As String
+        Using webResponse As WebResponse = request.GetResponse()
+            Dim responseStream As Stream = webResponse.GetResponseStream()
+            Using responseReader As StreamReader = New StreamReader(responseStream)
+                'Handle the response from Imgur
+                jsonResponse = responseReader.ReadToEnd()
+            End Using
+        End Using
         Dim response As ViewModelFactory.ImgurAPI = JsonConvert.DeserializeObject(Of ViewModelFactory.ImgurAPI)(jsonResponse)
         ' If the reply has no data object this throws, and the caller's catch leaves UrlScreen as
         ' Nothing.
