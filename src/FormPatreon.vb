@@ -43,6 +43,11 @@ Public Class FormPatreon
             ' goes on either way.
             Do
 
+                If BackgroundWorker1.CancellationPending Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
+
                 'Ver si hay conexión al JSON Cache
                 If Form1.MMjsonCache <> Nothing Then Exit Do
                 'Si no hay, dejar 3 segundos de espera y reintentar
@@ -62,6 +67,13 @@ Public Class FormPatreon
             Dim JsonParseo As ViewModelFactory.RensaVelJson = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.RensaVelJson)(Form1.MMjsonCache)
 
             For Each patr As ViewModelFactory.patrones In JsonParseo.patrones
+
+                If BackgroundWorker1.CancellationPending Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
+
+                If num > imgPictures.GetUpperBound(0) Then ReDim Preserve imgPictures(num)
 
                 listaNombre.Add(patr.nombre)
                 listaCantidad.Add(patr.cantidad)
@@ -84,6 +96,8 @@ Public Class FormPatreon
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+
+        If e.Cancelled OrElse Me.IsDisposed Then Return
 
         Dim counter As Integer = 0
 
