@@ -5,6 +5,7 @@ Imports System.IO
 
 Partial Public Class FormVanilla
     Inherits XtraForm
+    Private PlataformaPendiente As Boolean
 
 
     ''' <summary>
@@ -208,9 +209,11 @@ Partial Public Class FormVanilla
             End If
 
             If BackgroundPlataformas.IsBusy = True Then
+                PlataformaPendiente = True
                 BackgroundPlataformas.CancelAsync()
+            Else
+                BackgroundPlataformas.RunWorkerAsync()
             End If
-            BackgroundPlataformas.RunWorkerAsync()
         Catch
         End Try
     End Sub
@@ -226,9 +229,11 @@ Partial Public Class FormVanilla
             End If
 
             If BackgroundPlataformas.IsBusy = True Then
+                PlataformaPendiente = True
                 BackgroundPlataformas.CancelAsync()
+            Else
+                BackgroundPlataformas.RunWorkerAsync()
             End If
-            BackgroundPlataformas.RunWorkerAsync()
         Catch
         End Try
     End Sub
@@ -245,9 +250,11 @@ Partial Public Class FormVanilla
             End If
 
             If BackgroundPlataformas.IsBusy = True Then
+                PlataformaPendiente = True
                 BackgroundPlataformas.CancelAsync()
+            Else
+                BackgroundPlataformas.RunWorkerAsync()
             End If
-            BackgroundPlataformas.RunWorkerAsync()
         Catch
         End Try
     End Sub
@@ -264,9 +271,11 @@ Partial Public Class FormVanilla
 
 
             If BackgroundPlataformas.IsBusy = True Then
+                PlataformaPendiente = True
                 BackgroundPlataformas.CancelAsync()
+            Else
+                BackgroundPlataformas.RunWorkerAsync()
             End If
-            BackgroundPlataformas.RunWorkerAsync()
         Catch
         End Try
     End Sub
@@ -282,9 +291,11 @@ Partial Public Class FormVanilla
             End If
 
             If BackgroundPlataformas.IsBusy = True Then
+                PlataformaPendiente = True
                 BackgroundPlataformas.CancelAsync()
+            Else
+                BackgroundPlataformas.RunWorkerAsync()
             End If
-            BackgroundPlataformas.RunWorkerAsync()
         Catch
         End Try
     End Sub
@@ -346,6 +357,7 @@ Partial Public Class FormVanilla
                     If BackgroundVanilla.IsBusy = True Then
                         BackgroundVanilla.CancelAsync()
                     End If
+                    System.Threading.SpinWait.SpinUntil(Function() Not BackgroundVanilla.IsBusy)
                     BackgroundVanilla.RunWorkerAsync()
                 Else
                     AppHelpers.InvokeOnControl(GridControl1, New MethodInvoker(Sub()
@@ -389,6 +401,7 @@ Partial Public Class FormVanilla
                     If BackgroundForge.IsBusy = True Then
                         BackgroundForge.CancelAsync()
                     End If
+                    System.Threading.SpinWait.SpinUntil(Function() Not BackgroundForge.IsBusy)
                     BackgroundForge.RunWorkerAsync()
                 Else
                     AppHelpers.InvokeOnControl(GridControl1, New MethodInvoker(Sub()
@@ -434,9 +447,13 @@ Partial Public Class FormVanilla
     ''' Any error while switching platforms closes the whole form.
     ''' </summary>
     Private Sub BackgroundPlataformas_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundPlataformas.RunWorkerCompleted
+        If e.Error IsNot Nothing Then MinecraftVersionLoader.ErrorMessage = e.Error.Message
         If MinecraftVersionLoader.ErrorMessage <> Nothing Then
             AppHelpers.ShowMessageBox(MinecraftVersionLoader.ErrorMessage, StringResolver.GetString(1216357207), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
+        ElseIf PlataformaPendiente Then
+            PlataformaPendiente = False
+            BackgroundPlataformas.RunWorkerAsync()
         End If
     End Sub
 
@@ -593,10 +610,14 @@ Partial Public Class FormVanilla
                 End If
                 BackInstallVanilla.RunWorkerAsync()
 
-            ' Visual Basic Case blocks do not fall through, so this empty Case starts no
-            ' install for this platform. It still reaches the control-disabling steps after
-            ' End Select.
+            ' Visual Basic Case blocks do not fall through, so this Case starts no install
+            ' for this platform. It re-enables the button and returns before the controls are
+            ' locked.
             Case StringResolver.GetString(1216358208)
+                AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub()
+                                                                            CrearNueva.Enabled = True
+                                                                        End Sub))
+                Exit Sub
             Case StringResolver.GetString(1216358170)
                 ' Both labels come from a Forge row click.
                 If MinecraftVersionLoader.ForgeLabel = Nothing Or MinecraftVersionLoader.OptifineLabel = Nothing Then
@@ -614,12 +635,17 @@ Partial Public Class FormVanilla
                 End If
                 BackInstallForge.RunWorkerAsync()
             Case StringResolver.GetString(1216357896)
-
+                AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub()
+                                                                            CrearNueva.Enabled = True
+                                                                        End Sub))
+                Exit Sub
             Case StringResolver.GetString(1216358028)
-
+                AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub()
+                                                                            CrearNueva.Enabled = True
+                                                                        End Sub))
+                Exit Sub
         End Select
-        ' This runs for every platform that did not exit above, including the ones whose Case
-        ' blocks are empty.
+        ' This runs for every platform that did not exit above.
         AppHelpers.InvokeOnControl(GifColores, New MethodInvoker(Sub()
                                                                     GifColores.Visible = True
                                                                 End Sub))
