@@ -160,19 +160,23 @@ Module MinecraftVersionLoader
 
         DownloadUrls.Clear()
         ErrorMessage = Nothing
-        Dim array As String = AppHelpers.DownloadText(VersionJsonUrl)
-        If array = Nothing Then
-            ErrorMessage = StringResolver.GetString(1216803308)
-            Exit Sub
-        End If
-        Dim objParsed As ViewModelFactory.JSONvanilla2 = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.JSONvanilla2)(array)
-        ' Order is client file first, then the version JSON. ResolveClientUrl appends them in the
-        ' reverse order.
-        DownloadUrls.Add(objParsed.downloads.client.url)
-        DownloadUrls.Add(VersionJsonUrl)
-        If Not My.Computer.FileSystem.DirectoryExists(InstallDirectory + SelectedVersion) Then
-            IO.Directory.CreateDirectory(InstallDirectory + SelectedVersion)
-        End If
+        Try
+            Dim array As String = AppHelpers.DownloadText(VersionJsonUrl)
+            If array = Nothing Then
+                ErrorMessage = StringResolver.GetString(1216803308)
+                Exit Sub
+            End If
+            Dim objParsed As ViewModelFactory.JSONvanilla2 = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.JSONvanilla2)(array)
+            ' Order is client file first, then the version JSON. ResolveClientUrl appends them in the
+            ' reverse order.
+            DownloadUrls.Add(objParsed.downloads.client.url)
+            DownloadUrls.Add(VersionJsonUrl)
+            If Not My.Computer.FileSystem.DirectoryExists(InstallDirectory + SelectedVersion) Then
+                IO.Directory.CreateDirectory(InstallDirectory + SelectedVersion)
+            End If
+        Catch ex As Exception
+            ErrorMessage = ex.Message
+        End Try
     End Sub
     Public Sub LoadForgeVersions(ByVal e As ComboBoxEdit)
         ErrorMessage = Nothing

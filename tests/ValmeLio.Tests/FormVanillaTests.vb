@@ -107,6 +107,18 @@ Public Class FormVanillaTests
         Assert.True(Programa.Esperar(Function() Programa.Principal().SeleccionNombre.Text = "Mi Vanilla"))
     End Sub
 
+    ' A version JSON without its downloads part ends in ErrorMessage, the one thing the install's
+    ' handlers read, instead of leaving the download list half filled.
+    <Fact>
+    Public Sub UnaVersionSinDescargasQuedaEnElMensajeDeError()
+        Preparar()
+        MinecraftVersionLoader.VersionJsonUrl = Path.Combine(Datos, "roto.json")
+        File.WriteAllText(MinecraftVersionLoader.VersionJsonUrl, "{}")
+        MinecraftVersionLoader.PrepareVersionDownload()
+        Assert.NotNull(MinecraftVersionLoader.ErrorMessage)
+        Assert.Empty(MinecraftVersionLoader.DownloadUrls)
+    End Sub
+
     <Fact>
     Public Sub ImportaUnaCarpetaEnUnaRanuraNueva()
         Dim f = AbrirVanilla()
