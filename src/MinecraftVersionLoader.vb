@@ -29,62 +29,62 @@ Module MinecraftVersionLoader
     ''' Adds every add-on build whose version equals SelectedVersion and whose forge flag is set. If
     ''' no JSON text is passed in, it is downloaded.
     ''' </summary>
-    Public Sub LoadOptifineVersions(ByVal e As String, ByVal o As ComboBoxEdit, ByVal [as] As CheckEdit)
+    Public Sub LoadOptifineVersions(ByVal json As String, ByVal combo As ComboBoxEdit, ByVal check As CheckEdit)
 
         Try
 
             ' In VB, comparing a String to Nothing is also true for an empty string, so passing ""
             ' also triggers the download.
-            If e = Nothing Then
-                e = AppHelpers.DownloadText(ValmeLio.Form1.VersionesOptifine)
+            If json = Nothing Then
+                json = AppHelpers.DownloadText(ValmeLio.Form1.VersionesOptifine)
             End If
-            Dim obj As ViewModelFactory.Optifine = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.Optifine)(e)
-            Dim by As ViewModelFactory.Minecraft() = obj.Minecraft
-            For Each dat2 As ViewModelFactory.Minecraft In by
+            Dim obj As ViewModelFactory.Optifine = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.Optifine)(json)
+            Dim builds As ViewModelFactory.Minecraft() = obj.Minecraft
+            For Each dat2 As ViewModelFactory.Minecraft In builds
                 If dat2.version = SelectedVersion And dat2.forge Then
-                    AppHelpers.InvokeOnControl(o, Sub() o.Properties.Items.Add(dat2.id))
+                    AppHelpers.InvokeOnControl(combo, Sub() combo.Properties.Items.Add(dat2.id))
 
                 End If
             Next
             ' Items are appended without clearing first, so this count includes anything already
             ' in the combo.
-            If o.Properties.Items.Count > 0 Then
-                AppHelpers.InvokeOnControl([as], Sub() [as].Enabled = True)
+            If combo.Properties.Items.Count > 0 Then
+                AppHelpers.InvokeOnControl(check, Sub() check.Enabled = True)
                 ' The list can only be picked while the checkbox is checked. With no builds, the
                 ' checkbox is unchecked and locked so no add-on can be requested.
-                If [as].CheckState = CheckState.Checked Then
-                    AppHelpers.InvokeOnControl(o, Sub() o.Enabled = True)
+                If check.CheckState = CheckState.Checked Then
+                    AppHelpers.InvokeOnControl(combo, Sub() combo.Enabled = True)
                 Else
-                    AppHelpers.InvokeOnControl(o, Sub() o.Enabled = False)
+                    AppHelpers.InvokeOnControl(combo, Sub() combo.Enabled = False)
                 End If
             Else
-                AppHelpers.InvokeOnControl(o, Sub() o.Properties.Items.Add(StringResolver.GetString(1216803206)))
-                AppHelpers.InvokeOnControl([as], Sub() [as].Enabled = False)
-                AppHelpers.InvokeOnControl([as], Sub() [as].CheckState = CheckState.Unchecked)
-                AppHelpers.InvokeOnControl(o, Sub() o.Enabled = False)
+                AppHelpers.InvokeOnControl(combo, Sub() combo.Properties.Items.Add(StringResolver.GetString(1216803206)))
+                AppHelpers.InvokeOnControl(check, Sub() check.Enabled = False)
+                AppHelpers.InvokeOnControl(check, Sub() check.CheckState = CheckState.Unchecked)
+                AppHelpers.InvokeOnControl(combo, Sub() combo.Enabled = False)
             End If
         Catch
             ' Any failure, from download to parse, leaves the controls in the same locked state as
             ' an empty result.
-            AppHelpers.InvokeOnControl(o, Sub() o.Properties.Items.Add(StringResolver.GetString(1216803236)))
-            AppHelpers.InvokeOnControl([as], Sub() [as].Enabled = False)
-            AppHelpers.InvokeOnControl([as], Sub() [as].CheckState = CheckState.Unchecked)
-            AppHelpers.InvokeOnControl(o, Sub() o.Enabled = False)
+            AppHelpers.InvokeOnControl(combo, Sub() combo.Properties.Items.Add(StringResolver.GetString(1216803236)))
+            AppHelpers.InvokeOnControl(check, Sub() check.Enabled = False)
+            AppHelpers.InvokeOnControl(check, Sub() check.CheckState = CheckState.Unchecked)
+            AppHelpers.InvokeOnControl(combo, Sub() combo.Enabled = False)
         End Try
     End Sub
     ''' <summary>
     ''' Shows a loading row first, then replaces the grid source with versions filtered by the
-    ''' release type picked in o.
+    ''' release type picked in channelCombo.
     ''' </summary>
-    Public Sub LoadVersionGrid(ByVal e As ComboBoxEdit, ByVal o As ComboBoxEdit, ByVal [as] As DevExpress.XtraGrid.GridControl)
+    Public Sub LoadVersionGrid(ByVal versionCombo As ComboBoxEdit, ByVal channelCombo As ComboBoxEdit, ByVal grid As DevExpress.XtraGrid.GridControl)
 
         ErrorMessage = Nothing
         Dim dataTable As DataTable = CreateVersionTable()
         Dim dataTable2 As DataTable = CreateVersionTable()
         dataTable2.Rows.Add(New Object() {ImageResources.LoadingIcon(), Nothing, Nothing, Nothing})
-        AppHelpers.InvokeOnControl([as], Sub() [as].DataSource = dataTable2)
-        AppHelpers.InvokeOnControl(e, Sub() e.Properties.Items.Clear())
-        AppHelpers.InvokeOnControl(e, Sub() e.SelectedItem = Nothing)
+        AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = dataTable2)
+        AppHelpers.InvokeOnControl(versionCombo, Sub() versionCombo.Properties.Items.Clear())
+        AppHelpers.InvokeOnControl(versionCombo, Sub() versionCombo.SelectedItem = Nothing)
 
         If AppHelpers.IsOnline = True Then
             Try
@@ -94,12 +94,12 @@ Module MinecraftVersionLoader
                     ErrorMessage = StringResolver.GetString(1216357699)
                 Else
                     Dim obj As ViewModelFactory.Vanilla = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ViewModelFactory.Vanilla)(array)
-                    ' If o has no selection, ToString throws and the message ends up in
+                    ' If channelCombo has no selection, ToString throws and the message ends up in
                     ' ErrorMessage.
-                    Dim tv As String = o.SelectedItem.ToString()
+                    Dim selectedChannel As String = channelCombo.SelectedItem.ToString()
                     ' The channels are told apart by position (release, second channel, all), since
                     ' each form words its items in its own way.
-                    If o.SelectedIndex = 0 Then
+                    If channelCombo.SelectedIndex = 0 Then
 
                         Dim vec() As ViewModelFactory.Version1 = obj.versions
 
@@ -112,7 +112,7 @@ Module MinecraftVersionLoader
                             End If
 
                         Next
-                    ElseIf o.SelectedIndex = 1 Then
+                    ElseIf channelCombo.SelectedIndex = 1 Then
 
                         Dim vec() As ViewModelFactory.Version1 = obj.versions
 
@@ -123,7 +123,7 @@ Module MinecraftVersionLoader
                             End If
 
                         Next
-                    ElseIf o.SelectedIndex = 2 Then
+                    ElseIf channelCombo.SelectedIndex = 2 Then
 
                         Dim vec() As ViewModelFactory.Version1 = obj.versions
 
@@ -136,12 +136,12 @@ Module MinecraftVersionLoader
                     End If
 
                     If dataTable.Rows.Count > 0 Then
-                        AppHelpers.InvokeOnControl([as], Sub() [as].DataSource = dataTable)
+                        AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = dataTable)
                     Else
                         ' Only three values are given, so the url column of this placeholder row
                         ' stays DBNull.
                         dataTable.Rows.Add(New Object() {ImageResources.EmptyIcon(), StringResolver.GetString(1216803272), Nothing})
-                        AppHelpers.InvokeOnControl([as], Sub() [as].DataSource = dataTable)
+                        AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = dataTable)
                     End If
                 End If
 
@@ -178,32 +178,32 @@ Module MinecraftVersionLoader
             ErrorMessage = ex.Message
         End Try
     End Sub
-    Public Sub LoadForgeVersions(ByVal e As ComboBoxEdit)
+    Public Sub LoadForgeVersions(ByVal combo As ComboBoxEdit)
         ErrorMessage = Nothing
-        Dim bz2 As New List(Of String)
+        Dim versions As New List(Of String)
         Try
-            Dim toke1 As Newtonsoft.Json.Linq.JToken = Newtonsoft.Json.Linq.JObject.Parse(AppHelpers.DownloadText(StringResolver.GetString(1216803092)))(StringResolver.GetString(1216803195))
-            For Each dat In CType(toke1, Newtonsoft.Json.Linq.JObject).Properties()
+            Dim entries As Newtonsoft.Json.Linq.JToken = Newtonsoft.Json.Linq.JObject.Parse(AppHelpers.DownloadText(StringResolver.GetString(1216803092)))(StringResolver.GetString(1216803195))
+            For Each dat In CType(entries, Newtonsoft.Json.Linq.JObject).Properties()
                 Dim dato As String = dat.Name
                 If (dato.EndsWith(StringResolver.GetString(1216803190))) Then
                     ' Keeps the text before the first hyphen: a key "A-B" yields "A". Two keys
                     ' with the same prefix give duplicate entries.
                     Dim cat As String = dato.Split("-"c)(0)
-                    bz2.Add(cat)
+                    versions.Add(cat)
                 End If
             Next
             ' Reversed so the last key in the JSON becomes index 0, which is selected below.
-            bz2.Reverse()
-            AppHelpers.InvokeOnControl(e, Sub() e.Properties.Items.Clear())
-            AppHelpers.InvokeOnControl(e, Sub() e.SelectedItem = Nothing)
-            AppHelpers.InvokeOnControl(e, Sub() e.Properties.Items.AddRange(bz2))
-            AppHelpers.InvokeOnControl(e, Sub() e.SelectedIndex = 0)
+            versions.Reverse()
+            AppHelpers.InvokeOnControl(combo, Sub() combo.Properties.Items.Clear())
+            AppHelpers.InvokeOnControl(combo, Sub() combo.SelectedItem = Nothing)
+            AppHelpers.InvokeOnControl(combo, Sub() combo.Properties.Items.AddRange(versions))
+            AppHelpers.InvokeOnControl(combo, Sub() combo.SelectedIndex = 0)
         Catch ex As Exception
             ErrorMessage = ex.Message
         End Try
     End Sub
 
-    Public Sub LoadRemoteVersions(ByVal e As DevExpress.XtraGrid.GridControl)
+    Public Sub LoadRemoteVersions(ByVal grid As DevExpress.XtraGrid.GridControl)
 
         Try
 
@@ -214,9 +214,9 @@ Module MinecraftVersionLoader
             ' Cleared so values from a previous version do not survive a failed scrape.
             LatestRelease = Nothing
             LatestSnapshot = Nothing
-            AppHelpers.InvokeOnControl(e, Sub() e.DataSource = Nothing)
+            AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = Nothing)
             dataTable2.Rows.Add(New Object() {ImageResources.LoadingIcon(), Nothing, Nothing})
-            AppHelpers.InvokeOnControl(e, Sub() e.DataSource = dataTable2)
+            AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = dataTable2)
             html = New Net.WebClient().DownloadString(StringResolver.GetString(1216802948) & SelectedVersion & StringResolver.GetString(1216803037))
             Dim fila As String = AppHelpers.SplitBetween(html, StringResolver.GetString(1216803049), StringResolver.GetString(1216464666))(0)
             'Ultimo recomendado
@@ -267,14 +267,14 @@ Module MinecraftVersionLoader
                 Next
             End If
             If dataTable.Rows.Count > 0 Then
-                AppHelpers.InvokeOnControl(e, Sub() e.DataSource = dataTable)
+                AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = dataTable)
             Else
                 dataTable.Rows.Add(New Object() {ImageResources.EmptyIcon(), StringResolver.GetString(1216803272), Nothing})
-                AppHelpers.InvokeOnControl(e, Sub() e.DataSource = dataTable)
+                AppHelpers.InvokeOnControl(grid, Sub() grid.DataSource = dataTable)
             End If
 
             ' Reached only on success; on failure the grid's Enabled state is left unchanged.
-            AppHelpers.InvokeOnControl(e, Sub() e.Enabled = True)
+            AppHelpers.InvokeOnControl(grid, Sub() grid.Enabled = True)
         Catch ex As Exception
             ErrorMessage = ex.Message
         End Try
