@@ -242,27 +242,27 @@ Module MinecraftVersionLoader
                 ' Both branches differ only in the closing marker used to cut rows.
                 Dim box As String = AppHelpers.SplitBetween(html, StringResolver.GetString(1216802939), StringResolver.GetString(1216802731))(0)
                 For Each row As String In AppHelpers.SplitBetween(box, StringResolver.GetString(1216802744), StringResolver.GetString(1216802911))
-                    Dim n As String = row.Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString().Replace(StringResolver.GetString(1216397460), Nothing).Replace(StringResolver.GetString(1216802838), Nothing).Replace(StringResolver.GetString(1216802862), Nothing)
+                    Dim version As String = row.Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString().Replace(StringResolver.GetString(1216397460), Nothing).Replace(StringResolver.GetString(1216802838), Nothing).Replace(StringResolver.GetString(1216802862), Nothing)
                     ' Takes the text between the last two quotes. For x href="u" y, the split
                     ' gives [x href=, u, y], and reversed index 1 is u.
-                    Dim b As String = row.Split(""""c).Reverse()(1).ToString().Replace(StringResolver.GetString(1216397460), Nothing)
+                    Dim link As String = row.Split(""""c).Reverse()(1).ToString().Replace(StringResolver.GetString(1216397460), Nothing)
                     ' Only LatestSnapshot drives the highlight; LatestRelease is stored but not
                     ' compared here.
-                    If n = LatestSnapshot Then
-                        dataTable.Rows.Add(New Object() {ImageResources.LatestIcon(), n, Nothing, b})
+                    If version = LatestSnapshot Then
+                        dataTable.Rows.Add(New Object() {ImageResources.LatestIcon(), version, Nothing, link})
                     Else
-                        dataTable.Rows.Add(New Object() {ImageResources.ForgeIcon(), n, Nothing, b})
+                        dataTable.Rows.Add(New Object() {ImageResources.ForgeIcon(), version, Nothing, link})
                     End If
                 Next
             Else
                 Dim box As String = AppHelpers.SplitBetween(html, StringResolver.GetString(1216802939), StringResolver.GetString(1216802731))(0)
                 For Each row As String In AppHelpers.SplitBetween(box, StringResolver.GetString(1216802744), StringResolver.GetString(1216802780))
-                    Dim n As String = row.Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString().Replace(StringResolver.GetString(1216397460), Nothing).Replace(StringResolver.GetString(1216802838), Nothing).Replace(StringResolver.GetString(1216802862), Nothing)
-                    Dim b As String = row.Split(""""c).Reverse()(1).ToString().Replace(StringResolver.GetString(1216397460), Nothing)
-                    If n = LatestSnapshot Then
-                        dataTable.Rows.Add(New Object() {ImageResources.LatestIcon(), n, Nothing, b})
+                    Dim version As String = row.Split(StringResolver.GetString(1216464719).ToCharArray())(0).ToString().Replace(StringResolver.GetString(1216397460), Nothing).Replace(StringResolver.GetString(1216802838), Nothing).Replace(StringResolver.GetString(1216802862), Nothing)
+                    Dim link As String = row.Split(""""c).Reverse()(1).ToString().Replace(StringResolver.GetString(1216397460), Nothing)
+                    If version = LatestSnapshot Then
+                        dataTable.Rows.Add(New Object() {ImageResources.LatestIcon(), version, Nothing, link})
                     Else
-                        dataTable.Rows.Add(New Object() {ImageResources.ForgeIcon(), n, Nothing, b})
+                        dataTable.Rows.Add(New Object() {ImageResources.ForgeIcon(), version, Nothing, link})
                     End If
                 Next
             End If
