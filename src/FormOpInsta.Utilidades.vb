@@ -199,18 +199,9 @@ Partial Public Class FormOpInsta
         AppHelpers.InvokeOnControl(BotonDev, Sub() BotonDev.Enabled = True)
         If BackgroundWorker2.IsBusy Then
             BackgroundWorker2.CancelAsync()
-            RemoveHandler BackgroundWorker2.RunWorkerCompleted, AddressOf ReiniciarWorker2
-            AddHandler BackgroundWorker2.RunWorkerCompleted, AddressOf ReiniciarWorker2
-        Else
-            BackgroundWorker2.RunWorkerAsync()
         End If
-    End Sub
-
-    Private Sub ReiniciarWorker2(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
-        RemoveHandler BackgroundWorker2.RunWorkerCompleted, AddressOf ReiniciarWorker2
-        If Not BackgroundWorker2.IsBusy Then
-            BackgroundWorker2.RunWorkerAsync()
-        End If
+        Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
+        BackgroundWorker2.RunWorkerAsync()
     End Sub
 
     Private Function RutaDentroDe(ByVal carpeta As String, ByVal ruta As String) As Boolean
