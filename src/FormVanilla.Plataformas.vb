@@ -634,12 +634,7 @@ Partial Public Class FormVanilla
                     BackInstallForge.CancelAsync()
                 End If
                 BackInstallForge.RunWorkerAsync()
-            Case StringResolver.GetString(1216357896)
-                AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub()
-                                                                            CrearNueva.Enabled = True
-                                                                        End Sub))
-                Exit Sub
-            Case StringResolver.GetString(1216358028)
+            Case StringResolver.GetString(1216357896), StringResolver.GetString(1216358028)
                 AppHelpers.InvokeOnControl(CrearNueva, New MethodInvoker(Sub()
                                                                             CrearNueva.Enabled = True
                                                                         End Sub))
