@@ -198,8 +198,6 @@ Partial Public Class Form1
         Try
             Dim E2 As BarItem = e.Item
 
-            ' LauncherCustom and LauncherTitan have no case here, so Launcher2 keeps whatever it
-            ' held before and the launch uses that.
             Select Case E2.Name
 
                 Case "LauncherN"
@@ -212,6 +210,10 @@ Partial Public Class Form1
                     Launcher2 = StringResolver.GetString(1216399948)
                 Case "LauncherSKjar"
                     Launcher2 = StringResolver.GetString(1216399956)
+                Case "LauncherTitan"
+                    Launcher2 = StringResolver.GetString(1216399996)
+                Case "LauncherCustom"
+                    Launcher2 = StringResolver.GetString(1216399747)
 
             End Select
 

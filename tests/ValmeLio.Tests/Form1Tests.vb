@@ -102,6 +102,16 @@ Public Class Form1Tests
         Assert.Equal("hoy", fechas.creado)
         Assert.NotEqual("nunca", fechas.jugado)
         Assert.True(ventana.iniciar11.Enabled)
+
+        ' The menu's Titan item plays through Titan's own launcher file, which is missing: the
+        ' program says so and starts nothing.
+        File.Delete(Path.Combine(lanzadores, StringResolver.GetString(1216400636)))
+        File.Delete(lanzado)
+        Programa.Mensajes.Clear()
+        ventana.LauncherTitan.PerformClick()
+        Assert.True(Programa.Esperar(Function() Programa.Mensajes.Any(Function(m) m.Contains(StringResolver.GetString(1216413664)))))
+        Programa.EsperarQuietud(2)
+        Assert.False(File.Exists(lanzado))
     End Sub
 
     <Fact>
