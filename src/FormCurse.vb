@@ -88,12 +88,16 @@ Public Class FormCurse
                                     Dim root2 = JsonConvert.DeserializeObject(Of ViewModelFactory.CurseJsonInicio)(textData)
                                     Descrip = root2.summary
                                     ' The loop exits after the first attachment, so only that
-                                    ' thumbnail is used. With no attachments, nothing is added for
-                                    ' this row.
-                                    For Each item In root2.attachments
-                                        listaModsImgLink.Add(item.thumbnailUrl)
-                                        Exit For
-                                    Next
+                                    ' thumbnail is used. With no attachments, the default image is
+                                    ' used for this row.
+                                    If root2.attachments Is Nothing OrElse root2.attachments.Length = 0 Then
+                                        listaModsImgLink.Add(ImgModDefault)
+                                    Else
+                                        For Each item In root2.attachments
+                                            listaModsImgLink.Add(item.thumbnailUrl)
+                                            Exit For
+                                        Next
+                                    End If
                                 End If
                             End If
                             ' AddNewRow followed by UpdateCurrentRow commits the row. After that,
@@ -209,12 +213,12 @@ Public Class FormCurse
                         ' On any failure the default image is fetched instead. If that fetch also
                         ' fails, the outer Catch ends the whole loop silently and the remaining
                         ' tiles keep their placeholder icon.
-                        imageKey = Image.FromStream(WebRequest.Create(item).GetResponse().GetResponseStream())
+                        imageKey = Image.FromStream(New MemoryStream(New WebClient().DownloadData(item)))
                         ' The extension is taken from the URL, e.g. ".png" for ".../logo.png". It
                         ' goes into the hidden Column5 and is later read into AppState.LastNote.
                         imageex = Path.GetExtension(item)
                     Catch
-                        imageKey = Image.FromStream(WebRequest.Create(ImgModDefault).GetResponse().GetResponseStream())
+                        imageKey = Image.FromStream(New MemoryStream(New WebClient().DownloadData(ImgModDefault)))
                         imageex = Path.GetExtension(ImgModDefault)
                     End Try
 

@@ -292,9 +292,9 @@ Partial Public Class FormModManager
                         ' If the item's image fails, the default is fetched. If that also fails,
                         ' the outer Catch ends the loop and the remaining tiles keep the
                         ' placeholder image.
-                        nuevaImg = Image.FromStream(System.Net.WebRequest.Create(ImgLink).GetResponse.GetResponseStream)
+                        nuevaImg = Image.FromStream(New MemoryStream(New WebClient().DownloadData(ImgLink)))
                     Catch
-                        nuevaImg = Image.FromStream(System.Net.WebRequest.Create(ImgModDefault).GetResponse.GetResponseStream)
+                        nuevaImg = Image.FromStream(New MemoryStream(New WebClient().DownloadData(ImgModDefault)))
                     End Try
                     ' conteo is used as the row handle, so thumbnails assume rows 0..n-1 follow
                     ' the order of listaModsImgLink.

@@ -299,6 +299,49 @@ Public Class ModpacksTests
         Assert.Equal("Mi Pack de 1.20.1", ventana.XtraScrollableControl1.Controls("l_p" & n).Text)
     End Sub
 
+    ' The CurseForge API and the default logo, served by address from files the test writes.
+    Private Class Servidor
+        Implements Net.IWebRequestCreate
+        Public Shared ReadOnly Archivos As New Dictionary(Of String, String)
+        Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            Return Net.WebRequest.Create(New Uri(Archivos(uri.AbsoluteUri)))
+        End Function
+    End Class
+
+    ' A pack whose API answer has no images gets the default logo, and the next pack's logo stays
+    ' on its own tile.
+    <Fact>
+    Public Sub UnPackSinImagenesDejaElLogoDelSiguienteEnSuFicha()
+        Programa.Principal()
+        ValmeLio.AppHelpers.IsOnline = True
+        ValmeLio.Form1.RutaLocal = Programa.Carpeta & "localappdata"
+        Dim raiz = Fuente()
+        Dim logo = Path.Combine(raiz, "logo.jpg"), defecto = Path.Combine(raiz, "defecto.png")
+        Using b As New Bitmap(4, 4)
+            b.Save(logo)
+            b.Save(defecto)
+        End Using
+        File.WriteAllText(Path.Combine(raiz, "1.json"), "{""summary"":""uno"",""attachments"":[]}")
+        File.WriteAllText(Path.Combine(raiz, "2.json"), "{""summary"":""dos"",""attachments"":[{""thumbnailUrl"":" & JsonConvert.ToString(New Uri(logo).AbsoluteUri) & "}]}")
+        Servidor.Archivos("https://api.curseforge.com/v1/mods/1") = Path.Combine(raiz, "1.json")
+        Servidor.Archivos("https://api.curseforge.com/v1/mods/2") = Path.Combine(raiz, "2.json")
+        Servidor.Archivos("https://tornerix.example/img/gameDefault.png") = defecto
+        Net.WebRequest.RegisterPrefix("https://api.curseforge.com/", New Servidor())
+        Net.WebRequest.RegisterPrefix("https://tornerix.example/", New Servidor())
+        File.WriteAllText(ValmeLio.Form1.RutaLocal & "\CurseForge.json", JsonConvert.SerializeObject({
+            New With {.projectID = "1", .name = "Uno", .gameVersion = "1.20.1", .installPath = raiz, .baseModLoader = New With {.name = "forge-47"}},
+            New With {.projectID = "2", .name = "Dos", .gameVersion = "1.20.1", .installPath = raiz, .baseModLoader = New With {.name = "forge-47"}}}))
+        Dim f = Formas.FormCurse
+        f.Show()
+        Try
+            Assert.True(Programa.Esperar(Function() f.GridControl1.Enabled AndAlso Not f.BackgroundInicio.IsBusy AndAlso Not f.BackgroundLogos.IsBusy))
+            Assert.Equal(".png", f.TileView1.GetRowCellValue(0, f.Column5))
+            Assert.Equal(".jpg", f.TileView1.GetRowCellValue(1, f.Column5))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UnaCarpetaSoltadaEnLaVentanaQuedaComoCopiaDeSeguridad()
         Dim ventana = Programa.Principal()
