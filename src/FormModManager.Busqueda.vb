@@ -180,7 +180,7 @@ Partial Public Class FormModManager
             ' WebBrowser1_DocumentCompleted writes the loaded document to the cache file that is
             ' read below. That handler is attached through Handles before PageWaiter is added, so
             ' it runs first and the file is written before Pageready is set.
-            WebBrowser1.Navigate(StringResolver.GetString(1216477757) & TextEdit1.Text.ToString())
+            AppHelpers.InvokeOnControl(WebBrowser1, Sub() WebBrowser1.Navigate(StringResolver.GetString(1216477757) & TextEdit1.Text.ToString()))
             WaitForPageLoad()
 
 

@@ -27,9 +27,9 @@ Partial Public Class FormModManager
             'PictureMod
             If LinkDeImg <> Nothing Then
                 Try
-                    AppHelpers.InvokeOnControl(PictureMod, New MethodInvoker(Sub() PictureMod.Image = Image.FromStream(WebRequest.Create(LinkDeImg).GetResponse.GetResponseStream)))
+                    AppHelpers.InvokeOnControl(PictureMod, New MethodInvoker(Sub() PictureMod.Image = Image.FromStream(New MemoryStream(New WebClient().DownloadData(LinkDeImg)))))
                 Catch
-                    AppHelpers.InvokeOnControl(PictureMod, New MethodInvoker(Sub() PictureMod.Image = Image.FromStream(WebRequest.Create(ImgModDefault).GetResponse.GetResponseStream)))
+                    AppHelpers.InvokeOnControl(PictureMod, New MethodInvoker(Sub() PictureMod.Image = Image.FromStream(New MemoryStream(New WebClient().DownloadData(ImgModDefault)))))
                 End Try
             End If
             ImageListTipoFiles.Images.Add(ImageResources.FileTypeImage0())
@@ -157,7 +157,7 @@ Partial Public Class FormModManager
                 Case StringResolver.GetString(1216358350), Nothing
                     SVELECT = Nothing
             End Select
-            WebBrowser1.Navigate(preURLLauncher & SVELECT)
+            AppHelpers.InvokeOnControl(WebBrowser1, Sub() WebBrowser1.Navigate(preURLLauncher & SVELECT))
             WaitForPageLoad()
             Dim SystemManager = AppHelpers.ReadFileText(SystemManagerCache & StringResolver.GetString(1216464900))
             Dim TotalDivLibre = GetTagContents(SystemManager, StringResolver.GetString(1216478314), StringResolver.GetString(1216478328))(0)
@@ -300,7 +300,7 @@ Partial Public Class FormModManager
     Private Sub BackgroundWorker3_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker3.DoWork
         Try
             MsgGb3 = Nothing 'Limpio Excepcion
-            WebBrowser1.Navigate(StringResolver.GetString(1216464392) & FilesUrlMod)
+            AppHelpers.InvokeOnControl(WebBrowser1, Sub() WebBrowser1.Navigate(StringResolver.GetString(1216464392) & FilesUrlMod))
             WaitForPageLoad()
             Dim SystemManager = AppHelpers.ReadFileText(SystemManagerCache & StringResolver.GetString(1216464900))
             Dim TotalDivLibre = GetTagContents(SystemManager, StringResolver.GetString(1216478009), StringResolver.GetString(1216478039))(0)
