@@ -356,8 +356,7 @@ Partial Public Class FormOpInsta
             End If
 
             If BackgroundWorker1.IsBusy Then BackgroundWorker1.CancelAsync()
-            ' If BackgroundWorker1 is still busy here, RunWorkerAsync throws, and this handler has
-            ' no Try around it.
+            Do While BackgroundWorker1.IsBusy : Application.DoEvents() : Loop
             BackgroundWorker1.RunWorkerAsync()
         End If
     End Sub

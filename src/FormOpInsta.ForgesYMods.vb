@@ -217,6 +217,7 @@ Partial Public Class FormOpInsta
     Private Sub ComboModsCarpeta_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboModsCarpeta.SelectedIndexChanged
 
         If BackgroundWorker2.IsBusy Then BackgroundWorker2.CancelAsync()
+        Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
         BackgroundWorker2.RunWorkerAsync()
 
     End Sub
@@ -570,6 +571,7 @@ Partial Public Class FormOpInsta
     ''' </summary>
     Private Sub BackgroundWorker11_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker11.RunWorkerCompleted
         If BackgroundWorker2.IsBusy Then BackgroundWorker2.CancelAsync()
+        Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
         BackgroundWorker2.RunWorkerAsync()
         InvokeOnControl(GridControl1, Sub()
                                           GridControl1.Enabled = True
@@ -591,6 +593,7 @@ Partial Public Class FormOpInsta
 
 #Region "Pestanna Saves"
     Private Sub BackstageViewTabItem4_ItemPressed(sender As Object, e As BackstageViewItemEventArgs) Handles BackstageViewTabItem4.ItemPressed
+        Do While BackgroundWorker5.IsBusy : Application.DoEvents() : Loop
         InvokeOnControl(GridControl3, Sub()
                                           ' Default rows are shown until the background scan fills
                                           ' the save lists.

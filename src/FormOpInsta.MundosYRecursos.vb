@@ -234,6 +234,7 @@ Partial Public Class FormOpInsta
 
 
     Private Sub BackstageViewTabItem5_ItemPressed(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles BackstageViewTabItem5.ItemPressed
+        Do While BackgroundWorker9.IsBusy : Application.DoEvents() : Loop
         AppHelpers.InvokeOnControl(GridControl4, New MethodInvoker(Sub() GridControl4.DataSource = ViewModelFactory.CreateDefaultRows()))
         If BackgroundWorker9.IsBusy Then
             BackgroundWorker9.CancelAsync()
@@ -275,8 +276,13 @@ Partial Public Class FormOpInsta
             ' Each branch adds exactly one description per folder, which keeps
             ' listaResourceDescrip aligned with the name lists.
             If My.Computer.FileSystem.FileExists(archivoDatos) Then
-                Dim resourceLeido As ViewModelFactory.ResourcePack = JsonConvert.DeserializeObject(Of ViewModelFactory.ResourcePack)(AppHelpers.ReadFileText(archivoDatos))
-                listaResourceDescrip.Add(AppHelpers.StripMarkers(resourceLeido.pack.description))
+                ' A file that does not read as a pack gets the default text, as a zip's does.
+                Try
+                    Dim resourceLeido As ViewModelFactory.ResourcePack = JsonConvert.DeserializeObject(Of ViewModelFactory.ResourcePack)(AppHelpers.ReadFileText(archivoDatos))
+                    listaResourceDescrip.Add(AppHelpers.StripMarkers(resourceLeido.pack.description))
+                Catch
+                    listaResourceDescrip.Add(StringResolver.GetString(1216398629))
+                End Try
             Else
                 listaResourceDescrip.Add(StringResolver.GetString(1216398629))
             End If

@@ -256,7 +256,11 @@ Public Class FormOpInstaTests
         Dim f = AbrirGestion(3)
         Dim nombre = Oculto(1216359673)
         Try
-            f.ComboModsCarpeta.SelectedIndex = f.ComboModsCarpeta.Properties.Items.Cast(Of Object)().ToList().FindIndex(Function(x) x.ToString() = "mods")
+            ' Another folder picked while the list is still read: the last pick is listed.
+            Dim indiceMods = f.ComboModsCarpeta.Properties.Items.Cast(Of Object)().ToList().FindIndex(Function(x) x.ToString() = "mods")
+            f.ComboModsCarpeta.SelectedIndex = indiceMods
+            f.ComboModsCarpeta.SelectedIndex = 0
+            f.ComboModsCarpeta.SelectedIndex = indiceMods
             Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker2.IsBusy AndAlso f.GridView1.RowCount = 2 AndAlso f.LabelModsCount.Text = "2"))
 
             ' Disable a.jar, enable b: the names keep ".jar".
@@ -307,6 +311,9 @@ Public Class FormOpInstaTests
         Dim f = AbrirGestion(4)
         Dim mundo = Path.Combine(saves, "World1")
         Try
+            ' The tab pressed again while its worlds are still read.
+            Pulsar(f, f.BackstageViewTabItem4)
+            Pulsar(f, f.BackstageViewTabItem4)
             Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker5.IsBusy AndAlso f.TileView1.RowCount = 1 AndAlso Convert.ToString(f.TileView1.GetRowCellValue(0, f.Column1)) = "World1"))
             Dim elegir = Sub()
                              ClicFila(f.GridControl3, Fila(f.TileView1, f.Column1, "World1"))
@@ -336,11 +343,18 @@ Public Class FormOpInstaTests
         Dim inst = CrearInstancia(11)
         Dim paquete = Path.Combine(inst & Oculto(1216473485), "PackA")
         Directory.CreateDirectory(paquete)
+        ' A second pack whose data file does not read as a pack.
+        Directory.CreateDirectory(Path.Combine(inst & Oculto(1216473485), "PackB"))
+        File.WriteAllText(inst & Oculto(1216473485) & Oculto(1216403910) & "PackB" & Oculto(1216473615), "{ no es un paquete")
         Dim f = AbrirGestion(1)
         Try
+            ' The tab pressed again while its packs are still read: both are listed, the second
+            ' with the default text.
             Pulsar(f, f.BackstageViewTabItem5)
-            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker9.IsBusy AndAlso f.TileView2.RowCount = 1 AndAlso Convert.ToString(f.TileView2.GetRowCellValue(0, f.TileViewColumn1)) = "PackA"))
-            ClicFila(f.GridControl4, 0)
+            Pulsar(f, f.BackstageViewTabItem5)
+            Assert.True(Programa.Esperar(Function() Not f.BackgroundWorker9.IsBusy AndAlso f.TileView2.RowCount = 2 AndAlso Fila(f.TileView2, f.TileViewColumn1, "PackA") >= 0))
+            Assert.Equal(Oculto(1216398629), f.TileView2.GetRowCellValue(Fila(f.TileView2, f.TileViewColumn1, "PackB"), f.TileViewColumn2))
+            ClicFila(f.GridControl4, Fila(f.TileView2, f.TileViewColumn1, "PackA"))
             Assert.True(f.BotonEliminarRes.Enabled)
             Programa.Mensajes.Clear()
             f.BotonEliminarRes.PerformClick()
