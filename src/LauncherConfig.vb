@@ -157,6 +157,7 @@ Module LauncherConfig
         If Form1.BackgroundVista.IsBusy Then
             Form1.BackgroundVista.CancelAsync()
         End If
+        Do While Form1.BackgroundVista.IsBusy : Application.DoEvents() : Loop
         Form1.BackgroundVista.RunWorkerAsync()
     End Sub
 End Module
