@@ -332,6 +332,7 @@ Partial Public Class FormVanilla
                     If BackVersionesForge.IsBusy Then
                         BackVersionesForge.CancelAsync()
                     End If
+                    Do While BackVersionesForge.IsBusy : Application.DoEvents() : Loop
                     BackVersionesForge.RunWorkerAsync()
 
                 Case "Neo"
