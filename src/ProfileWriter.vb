@@ -128,6 +128,8 @@ Module ProfileWriter
             Index += 1
         Loop While Index <= contents.Length - 1
         installer.Close()
+        ' The named profiles are put back into the skeleton just written, read back as the base.
+        data = JsonConvert.DeserializeObject(AppHelpers.ReadFileText(launcherpath))
         ' Profiles are keyed by their name, so of two with the same name the later one wins.
         For Each _item As JObject In listJObj
             Dim _uuid = _item("name").ToString

@@ -270,6 +270,13 @@ Public Class FormVanillaTests
         Dim perfiles = JObject.Parse(File.ReadAllText(Path.Combine(dir, "launcher_profiles.json")))
         Assert.Equal("C:\Users\Ana\.minecraft", perfiles("profiles")("(Default)")("gameDir").ToString())
         Assert.Equal("1.20.1", perfiles("profiles")("1.20.1")("lastVersionId").ToString())
+
+        ' RemoveEmptyProfiles keeps the named profiles only, once each, under their names.
+        Dim archivo = Path.Combine(dir, "launcher_profiles.json")
+        File.WriteAllText(archivo, "{""profiles"":{""a1"":{""name"":""Uno""},""b2"":{""name"":""""}}}")
+        ProfileWriter.RemoveEmptyProfiles(archivo)
+        perfiles = JObject.Parse(File.ReadAllText(archivo))
+        Assert.Equal({"(Default)", "Uno"}, perfiles("profiles").Cast(Of JProperty)().Select(Function(p) p.Name).ToArray())
     End Sub
 
     ' UpdateProfileEntry renames the profile "last" to its version; without one the file stays.
