@@ -187,6 +187,8 @@ Public Class FormProjectInstall
     End Function
     Private Sub BackgroundFinal_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundFinal.RunWorkerCompleted
         Try
+            ' An exception outside the worker's own Try blocks is reported like their errors.
+            If e.Error IsNot Nothing Then TextoError = e.Error.Message
             ' Controls on the main panel are found by name plus instance number. Instance 3 uses
             ' "b_p3" and "l_p3".
             Dim NumeroControlIcon As DevExpress.XtraEditors.PictureEdit = CType(Form1.XtraScrollableControl1.Controls.Item("b_p" & NumeroInstancia), DevExpress.XtraEditors.PictureEdit)
