@@ -249,7 +249,9 @@ Partial Public Class FormOpInsta
             Dim jarfiles() As IO.FileInfo
             Dim disableFiles() As IO.FileInfo
 
-            afiles = di.GetFiles("*.jar")
+            ' On Windows a three-letter pattern also matches longer extensions, so the ".jarr"
+            ' files listed below are kept out here.
+            afiles = di.GetFiles("*.jar").Where(Function(f) f.Extension.Equals(".jar", StringComparison.OrdinalIgnoreCase)).ToArray()
             jarfiles = di.GetFiles("*.jarr")
             disableFiles = di.GetFiles("*.jar.disable")
 
